@@ -1,0 +1,10 @@
+namespace LTRASTERDLGCLRLib_D
+{
+  /// <summary>
+  /// Single-bit flags meant to be combined.
+  /// </summary>
+  public enum HalftoneDlgConstants
+  {HALFTONE_AUTOPROCESS=1,HALFTONE_SHOW_CONTEXTHELP=2,HALFTONE_SHOW_PREVIEW=4,
+      HALFTONE_SHOW_TOOL_ZOOMLEVEL=8,HALFTONE_SHOW_TOOL_ONSCREEN=16,
+      HALFTONE_SHOW_TOOL_SHOWEFFECT=32,HALFTONE_SHOW_TOOL_RESET=64}
+}

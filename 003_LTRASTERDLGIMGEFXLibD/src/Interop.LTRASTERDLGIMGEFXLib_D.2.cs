@@ -1,0 +1,39 @@
+namespace LTRASTERDLGIMGEFXLib_D
+{
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    public enum ZoomWaveDlgConstants
+    {
+        ZOOMWAVE_AUTOPROCESS = 1,
+        /// <summary>
+        /// Values are single-bit flags, so options combine with bitwise OR; 0x80 sits apart from
+        /// the zoom tool bits 8 through 0x40.
+        /// </summary>
+        ZOOMWAVE_SHOW_APPLY = 0x80,
+        ZOOMWAVE_SHOW_CONTEXTHELP = 2,
+        ZOOMWAVE_SHOW_PREVIEW = 4,
+        ZOOMWAVE_SHOW_TOOL_ONSCREEN = 0x10,
+        ZOOMWAVE_SHOW_TOOL_RESET = 0x40,
+        ZOOMWAVE_SHOW_TOOL_SHOWEFFECT = 0x20,
+        ZOOMWAVE_SHOW_TOOL_ZOOMLEVEL = 8
+    }
+
+    /// <summary>
+    /// InterfaceType 2 marks a dispatch-only interface, so the event is delivered through IDispatch
+    /// by DispId rather than a vtable slot.
+    /// </summary>
+    [ComImport, Guid("00140BD2-B1BA-11CE-ABC6-F5B2E79D9E3F"), TypeLibType((short) 0x1000), InterfaceType((short) 2)]
+    public interface _LTRasterDlgImgEfxEvents_D
+    {
+        [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
+        void DlgHelp([In] int DlgFrom, [In] int CtlID);
+    }
+
+    /// <summary>
+    /// Not exposed to COM; handlers must keep the DlgHelp parameter list unchanged.
+    /// </summary>
+    [ComVisible(false)]
+    public delegate void _LTRasterDlgImgEfxEvents_D_DlgHelpEventHandler([In] int DlgFrom, [In] int CtlID);
+}
