@@ -184,6 +184,122 @@ namespace LTRASTERDLGIMGLib_D
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         short ShowAddBorderDlg([In] int hWnd);
         #endregion
+
+        #region ---- Properties used by the program
+        /// <summary>
+        /// Scalar properties, appended after the methods. Their DispIds (201 on) are this
+        /// wrapper's own, chosen clear of the ones above; an early-bound call goes by vtable slot,
+        /// not by DispId. The stand-in dialog object (stubs/ole32) answers every slot alike.
+        /// BackColor and the pen colours are OLE_COLOR values (0x00BBGGRR).
+        /// </summary>
+        [DispId(201)]
+        int Bitmap
+        {
+            [DispId(201)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(201)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(202)]
+        int UIFlags
+        {
+            [DispId(202)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(202)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(203)]
+        int DialogStatus
+        {
+            [DispId(203)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+        }
+
+        [DispId(204)]
+        int Angle
+        {
+            [DispId(204)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(204)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(205)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint BackColor
+        {
+            [DispId(205)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(205)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+
+        [DispId(206)]
+        bool EnableHorizontal
+        {
+            [DispId(206)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(206)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(207)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint RedChannelPenColor
+        {
+            [DispId(207)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(207)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+
+        [DispId(208)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint GreenChannelPenColor
+        {
+            [DispId(208)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(208)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+
+        [DispId(209)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint BlueChannelPenColor
+        {
+            [DispId(209)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(209)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+        #endregion
                 
     }
     [ComImport()]
@@ -293,6 +409,128 @@ namespace LTRASTERDLGIMGLib_D
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         public virtual extern short ShowAddBorderDlg([In] int hWnd);
         #endregion
+
+
+        #region ---- Properties used by the program
+        /// <summary>
+        /// The same properties, with the same DispIds, as at the end of ILEADRasterDlgImg_D.
+        /// </summary>
+        [DispId(201)]
+        public virtual extern int Bitmap
+        {
+            [DispId(201)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(201)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(202)]
+        public virtual extern int UIFlags
+        {
+            [DispId(202)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(202)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(203)]
+        public virtual extern int DialogStatus
+        {
+            [DispId(203)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+        }
+
+        [DispId(204)]
+        public virtual extern int Angle
+        {
+            [DispId(204)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(204)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(205)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColor
+        {
+            [DispId(205)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(205)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+
+        [DispId(206)]
+        public virtual extern bool EnableHorizontal
+        {
+            [DispId(206)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(206)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        [DispId(207)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint RedChannelPenColor
+        {
+            [DispId(207)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(207)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+
+        [DispId(208)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint GreenChannelPenColor
+        {
+            [DispId(208)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(208)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+
+        [DispId(209)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BlueChannelPenColor
+        {
+            [DispId(209)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(209)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In, ComAliasName("stdole.OLE_COLOR")]
+            set;
+        }
+        #endregion
+
+
+        /// <summary>
+        /// The runtime hands add and remove to _LTRasterDlgImgEvents_D_EventProvider (see the
+        /// ComEventInterface attribute of _LTRasterDlgImgEvents_D_Event).
+        /// </summary>
+        [method: MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        public virtual extern event _LTRasterDlgImgEvents_D_DlgHelpEventHandler DlgHelp;
 
 
     }
@@ -457,5 +695,102 @@ namespace LTRASTERDLGIMGLib_D
         [DispId(1)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime), PreserveSig]
         void DlgHelp([In] int DlgFrom, [In] int CtlID);
+    }
+
+    /// <summary>
+    /// The coclass interface: the type callers declare a dialog object with. It adds nothing to
+    /// the default interface and the events; "new" on it creates LEADRasterDlgImg_DClass.
+    /// </summary>
+    [ComImport()]
+    [GuidAttribute("00140BBD-B1BA-11CE-ABC6-F5B2E79D9E3F")]
+    [CoClass(typeof(LEADRasterDlgImg_DClass))]
+    public interface LEADRasterDlgImg_D : ILEADRasterDlgImg_D, _LTRasterDlgImgEvents_D_Event
+    {
+    }
+
+    /// <summary>
+    /// The events of _LTRasterDlgImgEvents_D as .NET events; the runtime routes them through
+    /// _LTRasterDlgImgEvents_D_EventProvider.
+    /// </summary>
+    [ComEventInterface(typeof(_LTRasterDlgImgEvents_D), typeof(_LTRasterDlgImgEvents_D_EventProvider))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
+    public interface _LTRasterDlgImgEvents_D_Event
+    {
+        event _LTRasterDlgImgEvents_D_DlgHelpEventHandler DlgHelp;
+    }
+
+    /// <summary>
+    /// Connects DlgHelp handlers to the component: each handler added gets its own sink helper,
+    /// advised on the component's connection point for _LTRasterDlgImgEvents_D; removing the
+    /// handler unadvises that sink. The runtime creates the provider with the COM object.
+    /// </summary>
+    internal sealed class _LTRasterDlgImgEvents_D_EventProvider : _LTRasterDlgImgEvents_D_Event, System.IDisposable
+    {
+        private System.Runtime.InteropServices.ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
+        private System.Runtime.InteropServices.ComTypes.IConnectionPoint m_ConnectionPoint;
+        private System.Collections.ArrayList m_aEventSinkHelpers;
+
+        public _LTRasterDlgImgEvents_D_EventProvider(object pointContainer)
+        {
+            m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)pointContainer;
+        }
+
+        public event _LTRasterDlgImgEvents_D_DlgHelpEventHandler DlgHelp
+        {
+            add
+            {
+                lock (this)
+                {
+                    if (m_ConnectionPoint == null)
+                    {
+                        System.Guid iid = typeof(_LTRasterDlgImgEvents_D).GUID;
+                        m_ConnectionPointContainer.FindConnectionPoint(ref iid, out m_ConnectionPoint);
+                        m_aEventSinkHelpers = new System.Collections.ArrayList();
+                    }
+                    _LTRasterDlgImgEvents_D_SinkHelper sink = new _LTRasterDlgImgEvents_D_SinkHelper();
+                    int cookie;
+                    m_ConnectionPoint.Advise(sink, out cookie);
+                    sink.m_dwCookie = cookie;
+                    sink.m_DlgHelpDelegate = value;
+                    m_aEventSinkHelpers.Add(sink);
+                }
+            }
+            remove
+            {
+                lock (this)
+                {
+                    if (m_aEventSinkHelpers == null)
+                        return;
+                    for (int i = 0; i < m_aEventSinkHelpers.Count; i++)
+                    {
+                        _LTRasterDlgImgEvents_D_SinkHelper sink = (_LTRasterDlgImgEvents_D_SinkHelper)m_aEventSinkHelpers[i];
+                        if (sink.m_DlgHelpDelegate != null && sink.m_DlgHelpDelegate.Equals(value))
+                        {
+                            m_aEventSinkHelpers.RemoveAt(i);
+                            m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                            break;
+                        }
+                    }
+                }
+            }
+        }
+
+        /// <summary>
+        /// Unadvises every sink still connected and lets go of the connection point.
+        /// </summary>
+        public void Dispose()
+        {
+            lock (this)
+            {
+                if (m_ConnectionPoint == null)
+                    return;
+                foreach (_LTRasterDlgImgEvents_D_SinkHelper sink in m_aEventSinkHelpers)
+                    m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                Marshal.ReleaseComObject(m_ConnectionPoint);
+                m_ConnectionPoint = null;
+                m_aEventSinkHelpers = null;
+            }
+        }
     }
 }

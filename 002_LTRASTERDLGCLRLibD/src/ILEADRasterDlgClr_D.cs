@@ -153,6 +153,293 @@ namespace LTRASTERDLGCLRLib_D
     [MethodImpl(MethodImplOptions.InternalCall)]
     [return: MarshalAs(UnmanagedType.I2)]
     short ShowCustomizePaletteDlg([In][MarshalAs(UnmanagedType.I4)] int hWnd);
+    /// <summary>
+    /// Scalar properties, appended after the methods. Their DispIds (201 on) are this wrapper's
+    /// own, chosen clear of the ones above; an early-bound call goes by vtable slot, not by
+    /// DispId. The stand-in dialog object (stubs/ole32) answers every slot alike.
+    /// </summary>
+    [DispId(201)]
+    int Bitmap
+    {
+      [DispId(201)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(201)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(202)]
+    int UIFlags
+    {
+      [DispId(202)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(202)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(203)]
+    int DialogStatus
+    {
+      [DispId(203)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+    }
+    [DispId(204)]
+    int RedToRed
+    {
+      [DispId(204)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(204)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(205)]
+    int RedToGreen
+    {
+      [DispId(205)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(205)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(206)]
+    int RedToBlue
+    {
+      [DispId(206)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(206)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(207)]
+    int GreenToRed
+    {
+      [DispId(207)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(207)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(208)]
+    int GreenToGreen
+    {
+      [DispId(208)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(208)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(209)]
+    int GreenToBlue
+    {
+      [DispId(209)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(209)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(210)]
+    int BlueToRed
+    {
+      [DispId(210)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(210)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(211)]
+    int BlueToGreen
+    {
+      [DispId(211)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(211)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(212)]
+    int BlueToBlue
+    {
+      [DispId(212)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(212)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(213)]
+    int Change
+    {
+      [DispId(213)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(213)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(214)]
+    int RedFactor
+    {
+      [DispId(214)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(214)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(215)]
+    int GreenFactor
+    {
+      [DispId(215)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(215)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(216)]
+    int BlueFactor
+    {
+      [DispId(216)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(216)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(217)]
+    int RedGrayFactor
+    {
+      [DispId(217)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(217)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(218)]
+    int GreenGrayFactor
+    {
+      [DispId(218)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(218)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(219)]
+    int BlueGrayFactor
+    {
+      [DispId(219)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(219)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(220)]
+    int GammaRedValue
+    {
+      [DispId(220)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(220)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(221)]
+    int GammaGreenValue
+    {
+      [DispId(221)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(221)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(222)]
+    int GammaBlueValue
+    {
+      [DispId(222)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(222)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(223)]
+    int Levels
+    {
+      [DispId(223)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(223)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(224)]
+    int Angle
+    {
+      [DispId(224)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(224)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(225)]
+    int Threshold
+    {
+      [DispId(225)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(225)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
+    [DispId(226)]
+    LTRASTERDLGKRNLib_D.ChannelConstants Channel
+    {
+      [DispId(226)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      get;
+      [DispId(226)]
+      [MethodImpl(MethodImplOptions.InternalCall)]
+      [param: In]
+      set;
+    }
 
   }
 }

@@ -230,6 +230,324 @@ namespace LTRASTERDLGCLRLib_D
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(92)]
 		public virtual extern short ShowCustomizePaletteDlg([In] int hWnd);
+		
+		/// <summary>
+		/// The same properties, with the same DispIds, as at the end of ILEADRasterDlgClr_D.
+		/// </summary>
+		[DispId(201)]
+		public virtual extern int Bitmap
+		{
+			[DispId(201)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(201)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(202)]
+		public virtual extern int UIFlags
+		{
+			[DispId(202)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(202)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(203)]
+		public virtual extern int DialogStatus
+		{
+			[DispId(203)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+		}
+		
+		[DispId(204)]
+		public virtual extern int RedToRed
+		{
+			[DispId(204)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(204)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(205)]
+		public virtual extern int RedToGreen
+		{
+			[DispId(205)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(205)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(206)]
+		public virtual extern int RedToBlue
+		{
+			[DispId(206)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(206)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(207)]
+		public virtual extern int GreenToRed
+		{
+			[DispId(207)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(207)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(208)]
+		public virtual extern int GreenToGreen
+		{
+			[DispId(208)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(208)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(209)]
+		public virtual extern int GreenToBlue
+		{
+			[DispId(209)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(209)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(210)]
+		public virtual extern int BlueToRed
+		{
+			[DispId(210)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(210)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(211)]
+		public virtual extern int BlueToGreen
+		{
+			[DispId(211)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(211)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(212)]
+		public virtual extern int BlueToBlue
+		{
+			[DispId(212)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(212)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(213)]
+		public virtual extern int Change
+		{
+			[DispId(213)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(213)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(214)]
+		public virtual extern int RedFactor
+		{
+			[DispId(214)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(214)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(215)]
+		public virtual extern int GreenFactor
+		{
+			[DispId(215)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(215)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(216)]
+		public virtual extern int BlueFactor
+		{
+			[DispId(216)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(216)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(217)]
+		public virtual extern int RedGrayFactor
+		{
+			[DispId(217)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(217)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(218)]
+		public virtual extern int GreenGrayFactor
+		{
+			[DispId(218)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(218)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(219)]
+		public virtual extern int BlueGrayFactor
+		{
+			[DispId(219)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(219)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(220)]
+		public virtual extern int GammaRedValue
+		{
+			[DispId(220)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(220)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(221)]
+		public virtual extern int GammaGreenValue
+		{
+			[DispId(221)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(221)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(222)]
+		public virtual extern int GammaBlueValue
+		{
+			[DispId(222)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(222)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(223)]
+		public virtual extern int Levels
+		{
+			[DispId(223)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(223)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(224)]
+		public virtual extern int Angle
+		{
+			[DispId(224)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(224)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(225)]
+		public virtual extern int Threshold
+		{
+			[DispId(225)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(225)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		[DispId(226)]
+		public virtual extern LTRASTERDLGKRNLib_D.ChannelConstants Channel
+		{
+			[DispId(226)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			get;
+			[DispId(226)]
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
+		
+		/// <summary>
+		/// The runtime hands add and remove to _LTRasterDlgClrEvents_D_EventProvider (see the
+		/// ComEventInterface attribute of _LTRasterDlgClrEvents_D_Event).
+		/// </summary>
+		[method: MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+		public virtual extern event _LTRasterDlgClrEvents_D_DlgHelpEventHandler DlgHelp;
 	}
 }
 namespace LTRASTERDLGCLRLib_D {
@@ -261,6 +579,28 @@ namespace LTRASTERDLGCLRLib_D {
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [PreserveSig()]
         void DlgHelp([In()] int DlgFrom, [In()] int CtlID);
+    }
+    
+    /// <summary>
+    /// The coclass interface: the type callers declare a dialog object with. It adds nothing to
+    /// the default interface and the events; "new" on it creates LEADRasterDlgClr_DClass.
+    /// </summary>
+    [ComImport()]
+    [Guid("00140BA5-B1BA-11CE-ABC6-F5B2E79D9E3F")]
+    [CoClass(typeof(LEADRasterDlgClr_DClass))]
+    public interface LEADRasterDlgClr_D : ILEADRasterDlgClr_D, _LTRasterDlgClrEvents_D_Event {
+    }
+    
+    /// <summary>
+    /// The events of _LTRasterDlgClrEvents_D as .NET events; the runtime routes them through
+    /// _LTRasterDlgClrEvents_D_EventProvider.
+    /// </summary>
+    [ComEventInterface(typeof(_LTRasterDlgClrEvents_D), typeof(_LTRasterDlgClrEvents_D_EventProvider))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
+    public interface _LTRasterDlgClrEvents_D_Event {
+        
+        event _LTRasterDlgClrEvents_D_DlgHelpEventHandler DlgHelp;
     }
 }
 

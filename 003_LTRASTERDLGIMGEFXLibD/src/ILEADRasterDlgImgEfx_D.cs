@@ -130,5 +130,142 @@ namespace LTRASTERDLGIMGEFXLib_D
 		/// </summary>
 		[DispId(121)]
 		short ShowPolarDlg([In] int hWnd);
+		/// <summary>
+		/// Scalar properties, appended after the methods. Their DispIds (201 on) are this wrapper's
+		/// own, chosen clear of the ones above; an early-bound call goes by vtable slot, not by
+		/// DispId. The stand-in dialog object (stubs/ole32) answers every slot alike.
+		/// </summary>
+		[DispId(201)]
+		int Bitmap
+		{
+			[DispId(201)]
+			get;
+			[DispId(201)]
+			[param: In]
+			set;
+		}
+		[DispId(202)]
+		int UIFlags
+		{
+			[DispId(202)]
+			get;
+			[DispId(202)]
+			[param: In]
+			set;
+		}
+		[DispId(203)]
+		int DialogStatus
+		{
+			[DispId(203)]
+			get;
+		}
+		[DispId(204)]
+		int Range
+		{
+			[DispId(204)]
+			get;
+			[DispId(204)]
+			[param: In]
+			set;
+		}
+		[DispId(205)]
+		LTRASTERDLGKRNLib_D.ChannelConstants Channel
+		{
+			[DispId(205)]
+			get;
+			[DispId(205)]
+			[param: In]
+			set;
+		}
+		[DispId(206)]
+		int Threshold
+		{
+			[DispId(206)]
+			get;
+			[DispId(206)]
+			[param: In]
+			set;
+		}
+		[DispId(207)]
+		int Dimension
+		{
+			[DispId(207)]
+			get;
+			[DispId(207)]
+			[param: In]
+			set;
+		}
+		[DispId(208)]
+		LTRASTERDLGKRNLib_D.AntiAliasConstants AntiAliasFilter
+		{
+			[DispId(208)]
+			get;
+			[DispId(208)]
+			[param: In]
+			set;
+		}
+		[DispId(209)]
+		int Radius
+		{
+			[DispId(209)]
+			get;
+			[DispId(209)]
+			[param: In]
+			set;
+		}
+		[DispId(210)]
+		int Angle
+		{
+			[DispId(210)]
+			get;
+			[DispId(210)]
+			[param: In]
+			set;
+		}
+		[DispId(211)]
+		bool EnableUniDirectional
+		{
+			[DispId(211)]
+			get;
+			[DispId(211)]
+			[param: In]
+			set;
+		}
+		[DispId(212)]
+		int Sharpness
+		{
+			[DispId(212)]
+			get;
+			[DispId(212)]
+			[param: In]
+			set;
+		}
+		[DispId(213)]
+		int Amount
+		{
+			[DispId(213)]
+			get;
+			[DispId(213)]
+			[param: In]
+			set;
+		}
+		[DispId(214)]
+		int ImageEffectFlags
+		{
+			[DispId(214)]
+			get;
+			[DispId(214)]
+			[param: In]
+			set;
+		}
+		[DispId(215)]
+		LTRASTERDLGKRNLib_D.EdgeDetectorConstants EdgeDetectionFilterType
+		{
+			[DispId(215)]
+			get;
+			[DispId(215)]
+			[param: In]
+			set;
+		}
 	}
 }

@@ -32,6 +32,25 @@ namespace LTRASTERDLGIMGEFXLib_D
     }
 
     /// <summary>
+    /// The coclass interface: the type callers declare a dialog object with. It adds nothing to
+    /// the default interface and the events; "new" on it creates LEADRasterDlgImgEfx_DClass.
+    /// </summary>
+    [ComImport, Guid("00140BD1-B1BA-11CE-ABC6-F5B2E79D9E3F"), CoClass(typeof(LEADRasterDlgImgEfx_DClass))]
+    public interface LEADRasterDlgImgEfx_D : ILEADRasterDlgImgEfx_D, _LTRasterDlgImgEfxEvents_D_Event
+    {
+    }
+
+    /// <summary>
+    /// The events of _LTRasterDlgImgEfxEvents_D as .NET events; the runtime routes them through
+    /// _LTRasterDlgImgEfxEvents_D_EventProvider.
+    /// </summary>
+    [ComEventInterface(typeof(_LTRasterDlgImgEfxEvents_D), typeof(_LTRasterDlgImgEfxEvents_D_EventProvider)), TypeLibType((short) 0x10), ComVisible(false)]
+    public interface _LTRasterDlgImgEfxEvents_D_Event
+    {
+        event _LTRasterDlgImgEfxEvents_D_DlgHelpEventHandler DlgHelp;
+    }
+
+    /// <summary>
     /// Not exposed to COM; handlers must keep the DlgHelp parameter list unchanged.
     /// </summary>
     [ComVisible(false)]

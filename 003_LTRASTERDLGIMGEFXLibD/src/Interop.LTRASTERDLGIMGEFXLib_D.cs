@@ -193,5 +193,175 @@ namespace LTRASTERDLGIMGEFXLib_D
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x79)]
         public virtual extern short ShowPolarDlg([In] int hWnd);
+        /// <summary>
+        /// The same properties, with the same DispIds, as at the end of ILEADRasterDlgImgEfx_D.
+        /// </summary>
+        [DispId(0xc9)]
+        public virtual extern int Bitmap
+        {
+            [DispId(0xc9)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xc9)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xca)]
+        public virtual extern int UIFlags
+        {
+            [DispId(0xca)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xca)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xcb)]
+        public virtual extern int DialogStatus
+        {
+            [DispId(0xcb)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+        }
+        [DispId(0xcc)]
+        public virtual extern int Range
+        {
+            [DispId(0xcc)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xcc)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xcd)]
+        public virtual extern LTRASTERDLGKRNLib_D.ChannelConstants Channel
+        {
+            [DispId(0xcd)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xcd)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xce)]
+        public virtual extern int Threshold
+        {
+            [DispId(0xce)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xce)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xcf)]
+        public virtual extern int Dimension
+        {
+            [DispId(0xcf)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xcf)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd0)]
+        public virtual extern LTRASTERDLGKRNLib_D.AntiAliasConstants AntiAliasFilter
+        {
+            [DispId(0xd0)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd0)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd1)]
+        public virtual extern int Radius
+        {
+            [DispId(0xd1)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd1)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd2)]
+        public virtual extern int Angle
+        {
+            [DispId(0xd2)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd2)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd3)]
+        public virtual extern bool EnableUniDirectional
+        {
+            [DispId(0xd3)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd3)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd4)]
+        public virtual extern int Sharpness
+        {
+            [DispId(0xd4)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd4)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd5)]
+        public virtual extern int Amount
+        {
+            [DispId(0xd5)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd5)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd6)]
+        public virtual extern int ImageEffectFlags
+        {
+            [DispId(0xd6)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd6)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        [DispId(0xd7)]
+        public virtual extern LTRASTERDLGKRNLib_D.EdgeDetectorConstants EdgeDetectionFilterType
+        {
+            [DispId(0xd7)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [DispId(0xd7)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+        /// <summary>
+        /// The runtime hands add and remove to _LTRasterDlgImgEfxEvents_D_EventProvider (see the
+        /// ComEventInterface attribute of _LTRasterDlgImgEfxEvents_D_Event).
+        /// </summary>
+        [method: MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+        public virtual extern event _LTRasterDlgImgEfxEvents_D_DlgHelpEventHandler DlgHelp;
     }
 }
