@@ -255,7 +255,7 @@ Public Class CThumbnail
             End If
 
             strPicture = vbNullString
-            strPicture = clsMedia.Item(lngIndex - 1)
+            strPicture = clsMedia(lngIndex - 1)
             If strPicture <> vbNullString Then
                 'get picture date
                 strDate = Format(FileSystem.FileDateTime(strPicture), "Short Date")

@@ -790,6 +790,15 @@ Partial Public Class PhotoShieldDataSet
             End Set
         End Property
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Function IsPersonNameNull() As Boolean
+            Return Me.IsNull(Me.tablePeopleByPhoto.PersonNameColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Sub SetPersonNameNull()
+            Me(Me.tablePeopleByPhoto.PersonNameColumn) = Global.System.Convert.DBNull
+        End Sub
     End Class
     
 End Class
