@@ -1,0 +1,6 @@
+#!/usr/bin/env bash
+# Builds PhotoShield and starts it with its stand-ins (see README).
+set -e
+cd "$(dirname "$0")"
+dotnet build 004_PhotoShield/src/PhotoShield.vbproj -nologo -v q
+exec stubs/env.sh mono 004_PhotoShield/src/bin/Debug/net48/PhotoShield.exe "$@"

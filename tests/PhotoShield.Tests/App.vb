@@ -1,0 +1,84 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs PhotoShield in the test process as its start command runs it: the program's own Main
+''' (the VB application framework, with its splash screen) on an STA thread. One copy serves all
+''' tests, since the program runs as a single instance.
+''' </summary>
+Public Module App
+    Private mMain As PhotoShield.frmMain
+
+    ''' <summary>The running program's main window, started on first use.</summary>
+    Public Function Main() As PhotoShield.frmMain
+        SyncLock GetType(App)
+            If mMain Is Nothing Then
+                Seed()
+                Dim entry As MethodInfo = GetType(PhotoShield.frmMain).Assembly.EntryPoint
+                Dim ui As New Thread(Sub() entry.Invoke(Nothing, New Object() {New String() {}}))
+                ui.SetApartmentState(ApartmentState.STA)
+                ui.IsBackground = True
+                ui.Start()
+                ' The first starts ask whether to run the Setup Wizard: a user answers No.
+                Answer("No", 60)
+                mMain = WaitFor(Function() FindForm(Function(f) TypeOf f Is PhotoShield.frmMain AndAlso f.Visible), 60)
+            End If
+            Return mMain
+        End SyncLock
+    End Function
+
+    ''' <summary>A new catalogue beside the program with one entry in each list.</summary>
+    Private Sub Seed()
+        IO.File.Delete(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PhotoShield.mdb"))
+        Dim conn As New OleDb.OleDbConnection(PhotoShield.My.MySettings.Default.PhotoShieldConnectionString)
+        conn.Open()
+        For Each list As String In {"Event", "Person", "Place", "Keyword"}
+            Dim cmd As New OleDb.OleDbCommand("INSERT INTO " & list & " (" & list & "Name) VALUES (?)", conn)
+            cmd.Parameters.AddWithValue("Name", "Test " & list)
+            cmd.ExecuteNonQuery()
+        Next
+        conn.Close()
+    End Sub
+
+    ''' <summary>Runs f on the program's UI thread.</summary>
+    Public Function OnUi(Of T)(f As Func(Of PhotoShield.frmMain, T)) As T
+        Dim m As PhotoShield.frmMain = Main()
+        Return CType(m.Invoke(Function() f(m)), T)
+    End Function
+
+    ''' <summary>
+    ''' Waits up to seconds for a message box and clicks its button with that caption; returns the
+    ''' box's text, or Nothing when none came.
+    ''' </summary>
+    Public Function Answer(button As String, Optional seconds As Integer = 10) As String
+        Dim box As Form = WaitFor(Function() FindForm(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible), seconds)
+        If box Is Nothing Then Return Nothing
+        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+        box.Invoke(Sub()
+                       For Each c As Control In box.Controls
+                           If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = button Then CType(c, Button).PerformClick()
+                       Next
+                   End Sub)
+        Return text
+    End Function
+
+    Private Function FindForm(test As Func(Of Form, Boolean)) As Form
+        For Each f As Form In Application.OpenForms
+            If test(f) Then Return f
+        Next
+        Return Nothing
+    End Function
+
+    Private Function WaitFor(Of T As Class)(probe As Func(Of T), seconds As Integer) As T
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do
+            Dim found As T = Nothing
+            Try
+                found = probe()
+            Catch ex As InvalidOperationException ' the list of forms changed while it was read
+            End Try
+            If found IsNot Nothing OrElse Now > until Then Return found
+            Thread.Sleep(100)
+        Loop
+    End Function
+End Module

@@ -1,0 +1,22 @@
+''' <summary>The start (issue: build and start): main window, evaluation state, lists from the catalogue.</summary>
+Public Class StartTests
+    <Fact>
+    Public Sub StartsOnTheStartScreenAsEvaluationWithItsListsFromTheCatalogue()
+        Dim shown = App.OnUi(Function(f) New Object() {f.Text, f.Panel1.Visible, f.btnUpgrade.Visible, f.lblEval.Visible,
+                                                     f.lblHelpSerialNumber.Text, Listed(f.lstEvents), Listed(f.lstPeople), Listed(f.lstPlaces), Listed(f.lstKeywords)})
+        Assert.Equal("PhotoShield - Start", shown(0))
+        Assert.True(CBool(shown(1)))
+        Assert.True(CBool(shown(2)))
+        Assert.True(CBool(shown(3)))
+        Assert.Equal("[Evaluation Version]", shown(4))
+        Assert.Equal({"Test Event", "Test Person", "Test Place", "Test Keyword"}, {shown(5), shown(6), shown(7), shown(8)})
+    End Sub
+
+    Private Shared Function Listed(list As ListBox) As String
+        Dim items As New List(Of String)
+        For Each item As Object In list.Items
+            items.Add(list.GetItemText(item))
+        Next
+        Return Join(items.ToArray(), ",")
+    End Function
+End Class
