@@ -19,9 +19,9 @@ Public Module App
                 ui.SetApartmentState(ApartmentState.STA)
                 ui.IsBackground = True
                 ui.Start()
-                ' The first starts ask whether to run the Setup Wizard: a user answers No.
-                Answer("No", 60)
                 mMain = WaitFor(Function() FindForm(Function(f) TypeOf f Is PhotoShield.frmMain AndAlso f.Visible), 60)
+                ' The first starts then ask whether to run the Setup Wizard: a user answers No.
+                Answer("No", 5)
             End If
             Return mMain
         End SyncLock
@@ -45,6 +45,15 @@ Public Module App
         Dim m As PhotoShield.frmMain = Main()
         Return CType(m.Invoke(Function() f(m)), T)
     End Function
+
+    ''' <summary>
+    ''' Clicks a tool strip item as a mouse does: its Click and its strip's ItemClicked (Mono's
+    ''' PerformClick raises only the first).
+    ''' </summary>
+    Public Sub Click(item As ToolStripItem)
+        item.PerformClick()
+        GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item.Owner, New Object() {New ToolStripItemClickedEventArgs(item)})
+    End Sub
 
     ''' <summary>
     ''' Waits up to seconds for a message box and clicks its button with that caption; returns the

@@ -12,6 +12,23 @@ Public Class StartTests
         Assert.Equal({"Test Event", "Test Person", "Test Place", "Test Keyword"}, {shown(5), shown(6), shown(7), shown(8)})
     End Sub
 
+    <Fact>
+    Public Sub TheNineToolbarButtonsBringTheirScreensForward()
+        Dim screens = App.OnUi(Function(f)
+                                   Dim panels As Panel() = {f.Panel1, f.Panel2, f.Panel3, f.Panel4, f.Panel5, f.Panel6, f.Panel7, f.Panel8, f.Panel9}
+                                   Dim seen As New List(Of String)
+                                   For i As Integer = 8 To 0 Step -1
+                                       App.Click(f.ToolStrip1.Items(i))
+                                       seen.Insert(0, f.Text & If(panels(i).Parent.Controls.GetChildIndex(panels(i)) = 0, "", " (hidden)"))
+                                   Next
+                                   seen.Add(f.lblHelpVersion.Text)
+                                   Return seen
+                               End Function)
+        Assert.Equal({"PhotoShield - Start", "PhotoShield - Download", "PhotoShield - Burn", "PhotoShield - Thumbnail", "PhotoShield - Catalog",
+                      "PhotoShield - Print/Edit", "PhotoShield - Share", "PhotoShield - Config", "PhotoShield - Help"}, screens.GetRange(0, 9))
+        Assert.Matches("^\d+\.\d+\.\d+\.\d+$", screens(9))
+    End Sub
+
     Private Shared Function Listed(list As ListBox) As String
         Dim items As New List(Of String)
         For Each item As Object In list.Items
