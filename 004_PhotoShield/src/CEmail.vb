@@ -199,9 +199,7 @@ Public Class CEmail
         ' The temporary copies are deleted whether or not sending worked.
         DeleteEmailFiles()
 
-        ' Returns True whatever SendStatus was; the user learns of errors only through the message
-        ' box.
-        SendEmail = True
+        SendEmail = (SendStatus = SUCCESS_SUCCESS)
 
     End Function
 

@@ -29,7 +29,7 @@ Public Class CGraphics
 
         Dim destPara(2) As PointF
 
-        OldBitmap = New Bitmap(InputImage)
+        OldBitmap = New Bitmap(IO.Path.GetFullPath(InputImage))
 
         ' A factor of 0 would make a zero-size bitmap, so it becomes 0.05.
         If QualityFactor = 0 Then QualityFactor = 0.05
@@ -64,7 +64,7 @@ Public Class CGraphics
                     srch = NewWidth * w / h
                     sy = (NewHeight - srch) / 2
                 Else
-                    srcw = NewHeight * w / h
+                    srcw = NewHeight * h / w
                     sx = (NewWidth - srcw) / 2
                 End If
             Else
@@ -131,6 +131,39 @@ Public Class CGraphics
         NewImageG.Dispose()
         OldBitmap.Dispose()
 
+    End Function
+
+    ''' <summary>
+    ''' Draws text at x, y in inches on a printer page or its preview. Mono measures and places text
+    ''' in the device's own unit whatever the page unit, so text is drawn in that unit: points on
+    ''' the printer, pixels in the preview. The page unit is set back as it was.
+    ''' </summary>
+    Public Sub DrawPrinterText(ByRef graphicsPrinter As System.Drawing.Graphics, ByVal s As String, ByVal f As Font, ByVal b As Brush, ByVal x As Single, ByVal y As Single, ByVal bPreview As Boolean)
+        Dim unit As GraphicsUnit = graphicsPrinter.PageUnit
+        Dim k As Single = PrinterTextUnit(graphicsPrinter, bPreview)
+        graphicsPrinter.DrawString(s, f, b, x * k, y * k)
+        graphicsPrinter.PageUnit = unit
+    End Sub
+
+    ''' <summary>
+    ''' The size of text in inches, measured as DrawPrinterText draws it.
+    ''' </summary>
+    Public Function MeasurePrinterText(ByRef graphicsPrinter As System.Drawing.Graphics, ByVal s As String, ByVal f As Font, ByVal bPreview As Boolean) As SizeF
+        Dim unit As GraphicsUnit = graphicsPrinter.PageUnit
+        Dim k As Single = PrinterTextUnit(graphicsPrinter, bPreview)
+        Dim sz As SizeF = graphicsPrinter.MeasureString(s, f)
+        graphicsPrinter.PageUnit = unit
+        Return New SizeF(sz.Width / k, sz.Height / k)
+    End Function
+
+    ' Sets the page unit to the device's own and returns how many of it make an inch.
+    Private Function PrinterTextUnit(ByRef graphicsPrinter As System.Drawing.Graphics, ByVal bPreview As Boolean) As Single
+        If bPreview Then
+            graphicsPrinter.PageUnit = GraphicsUnit.Pixel
+            Return graphicsPrinter.DpiX
+        End If
+        graphicsPrinter.PageUnit = GraphicsUnit.Point
+        Return 72
     End Function
 
     ''' <summary>
@@ -209,7 +242,8 @@ Public Class CGraphics
     End Function
 
     Public Sub StretchToFile(ByVal strSrcFile As String, ByVal strDestFileName As String, ByVal lngNewW As Integer, ByVal lngNewH As Integer)
-        Dim OldBitmap As Bitmap = New Bitmap(strSrcFile)
+        ' GDI+ opens a path as written; the full path has the file system's own separators.
+        Dim OldBitmap As Bitmap = New Bitmap(IO.Path.GetFullPath(strSrcFile))
         Dim NewBitmap As Bitmap
         Dim NewImageG As Graphics
         Dim OldHeight As Integer
@@ -247,7 +281,7 @@ Public Class CGraphics
         NewImageG.DrawImage(OldBitmap, Scr1, 0, 0, OldWidth, OldHeight, GraphicsUnit.Pixel)
 
         ' Always saves as JPEG, whatever the file extension.
-        NewBitmap.Save(strDestFileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+        NewBitmap.Save(IO.Path.GetFullPath(strDestFileName), System.Drawing.Imaging.ImageFormat.Jpeg)
 
         NewBitmap.Dispose()
         NewImageG.Dispose()
@@ -259,7 +293,7 @@ Public Class CGraphics
     ''' The bitmap is disposed as soon as its size is read, so the file is not kept open.
     ''' </summary>
     Public Sub GetPictureSize(ByVal strFileName As String, ByRef lngWidth As Integer, ByRef lngHeight As Integer)
-        Dim bmImage As Bitmap = New Bitmap(strFileName)
+        Dim bmImage As Bitmap = New Bitmap(IO.Path.GetFullPath(strFileName))
         lngHeight = bmImage.Height
         lngWidth = bmImage.Width
         bmImage.Dispose()

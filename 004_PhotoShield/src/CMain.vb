@@ -876,6 +876,8 @@ Public Class CMain
 
         EnableForm(False, fMain.Panel4)
 
+        ' The quality chosen on the screen now: UpdateConfig stores it only when the program closes.
+        m_Quality = Choose(fMain.cmbThumbQuality.SelectedIndex + 1, 0, 0.05, 0.15, 0.25)
         bSuccess = clsThumbnail.DoPrint(strFolder, m_Mask, m_Quality, fMain)
 
         ' Subfolders run only after the main folder succeeds, and the loop stops at the first
@@ -1356,7 +1358,7 @@ Public Class CMain
             My.Settings.MarginLeft = CSng(Val(fMain.txtMarginLeft.Text))
             My.Settings.MarginRight = CSng(Val(fMain.txtMarginRight.Text))
 
-            My.Settings.Sort = CBool(fMain.cmbThumbSort.SelectedIndex)
+            My.Settings.Sort = fMain.cmbThumbSort.SelectedIndex
             My.Settings.LabelAlignIndex = fMain.cmbThumbAlign.SelectedIndex
             My.Settings.HeaderString = fMain.txtThumbHeader.Text
             My.Settings.FooterString = fMain.txtThumbFooter.Text
@@ -1958,7 +1960,7 @@ exit_sub:
         'i = 232  8 86 exifFocalLen35
         arrComments(232, 0) = "Foc len 35" : arrComments(232, 1) = CType(2, String)
         'i = 233  8 87 exifSceneCapture
-        arrComments(233, 0) = "Scene type" : arrComments(233, 1) = CType(2, String)
+        arrComments(233, 0) = "Scene capture" : arrComments(233, 1) = CType(2, String)
         'i = 234  8 88 exifGainControl
         arrComments(234, 0) = "Gain" : arrComments(234, 1) = CType(2, String)
         'i = 235  8 89 exifContrast

@@ -9,8 +9,7 @@ Public Class CMedia
     Private m_lngFileCnt As Integer
     Private m_bWIA As Boolean = False
     ''' <summary>
-    ''' Keeps the latest file date seen, not the earliest. No method resets it, so it carries over
-    ''' between calls.
+    ''' Keeps the latest file date seen, not the earliest. SetSourceFolder starts it afresh.
     ''' </summary>
     Private m_dtOldestFileDate As Date
     Private m_strWIASource As String
@@ -34,6 +33,7 @@ Public Class CMedia
         ' The list always keeps one element. An empty first entry means no files, which the other
         ' methods test with Len(m_strFiles(0)) = 0.
         ReDim m_strFiles(0)
+        m_dtOldestFileDate = Nothing
         ' A leading "*" selects WIA. CopyFolder matches the whole string against "*" plus a device
         ' name.
         If Left(strSourceFolder, 1) <> "*" Then

@@ -187,10 +187,8 @@ Public Class CThumbnail
         strSep = "|"
         strEndDate = ""
 
-        Dim hDC As IntPtr
-        ' The device context must be released before anything else is drawn on e.Graphics.
-        hDC = e.Graphics.GetHdc()
-        Dim printerInfo As New CPrinterInfo(hDC)
+        Dim printerInfo As New CPrinterInfo(PrintDoc.PrinterSettings.PrinterName)
+        Dim bPreview As Boolean = PrintDoc.PrintController.IsPreview
 
         ' Drawing positions below are page positions minus these non-printable offsets.
         Dim printableLeftPageOrigin As Single = printerInfo.NonPrintableLeftMargin
@@ -200,7 +198,6 @@ Public Class CThumbnail
         Dim pageHeight As Single = printerInfo.PhysicalPageHeight
         Dim pageWidth As Single = printerInfo.PhysicalPageWidth
 
-        e.Graphics.ReleaseHdc(hDC)
         ' Every coordinate from here on is in inches, the same unit as the margin text boxes.
         e.Graphics.PageUnit = GraphicsUnit.Inch
         e.PageSettings.Margins = m_margins
@@ -208,17 +205,17 @@ Public Class CThumbnail
 
         If m_lngCurrentPage = 1 Then
 
-            p_fSize = e.Graphics.MeasureString("W", m_fontLabel)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, "W", m_fontLabel, bPreview)
             m_sngLabelFontHeight = p_fSize.Height
 
             m_xSep = 0.125 'one eighth of an inch separation between cols
             ' The row gap leaves room for one caption line plus 0.075 inch.
             m_ySep = m_sngLabelFontHeight + 0.075 'vercetical separation between rows
 
-            p_fSize = e.Graphics.MeasureString("W", m_fontHeader)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, "W", m_fontHeader, bPreview)
             m_sngHeaderFontHeight = p_fSize.Height
 
-            p_fSize = e.Graphics.MeasureString("W", m_fontFooter)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, "W", m_fontFooter, bPreview)
             m_sngFooterFontHeight = p_fSize.Height
 
             ' Example: an 8.5 inch page, 3 across and 0.5 inch side margins gives (8.5 - 0.25 - 1)
@@ -272,7 +269,7 @@ Public Class CThumbnail
                 If bEval And ((lngIndex Mod 10) = 0) Then
                     ' In evaluation mode, every tenth image (indices 10, 20, ...) is printed as
                     ' this text instead of the picture.
-                    e.Graphics.DrawString("Eval Version", m_fontLabel, System.Drawing.Brushes.Black, CSng(sngLeft + 0.05), CSng(sngTop + 0.05))
+                    clsGraphics.DrawPrinterText(e.Graphics, "Eval Version", m_fontLabel, System.Drawing.Brushes.Black, CSng(sngLeft + 0.05), CSng(sngTop + 0.05), bPreview)
                 Else
                     strTemp = strPicture
                     ' If a sibling file named like the picture with "__PS.JPEG" exists, that file
@@ -292,7 +289,7 @@ Public Class CThumbnail
                     strCaption = GetOnlyFilename(strPicture)
                 End If
 
-                p_fSize = e.Graphics.MeasureString(strCaption, m_fontLabel)
+                p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strCaption, m_fontLabel, bPreview)
                 Select Case m_lngAlign
                     Case 0 'left
                         sngCaptionLeft = sngLeft
@@ -304,7 +301,7 @@ Public Class CThumbnail
                 End Select
 
                 ' The caption goes directly below the picture, inside the row gap.
-                e.Graphics.DrawString(strCaption, m_fontLabel, m_brushLabel, sngCaptionLeft, sngTop + m_picHeight)
+                clsGraphics.DrawPrinterText(e.Graphics, strCaption, m_fontLabel, m_brushLabel, sngCaptionLeft, sngTop + m_picHeight, bPreview)
 
             End If
             lngRow = lngRow + 1
@@ -338,21 +335,21 @@ Public Class CThumbnail
         ' The header is split on "|". The first field is left-aligned, the second centred between
         ' the margins, the third right-aligned. Empty fields are skipped.
         If Len(strResult) Then
-            e.Graphics.DrawString(strResult, m_fontHeader, m_brushHeader, CSng(m_sngMarginLeft) - printableLeftPageOrigin, YHeader)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, CSng(m_sngMarginLeft) - printableLeftPageOrigin, YHeader, bPreview)
         End If
 
         ' Center-aligned Header
         strResult = FieldRetrieve(strFormat, strSep, 2)
         If Len(strResult) Then
-            p_fSize = e.Graphics.MeasureString(strResult, m_fontHeader)
-            e.Graphics.DrawString(strResult, m_fontHeader, m_brushHeader, ((pageWidth - CSng(m_sngMarginRight) - CSng(m_sngMarginLeft) - p_fSize.Width) / 2) + CSng(m_sngMarginLeft) - printableLeftPageOrigin, YHeader)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontHeader, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, ((pageWidth - CSng(m_sngMarginRight) - CSng(m_sngMarginLeft) - p_fSize.Width) / 2) + CSng(m_sngMarginLeft) - printableLeftPageOrigin, YHeader, bPreview)
         End If
 
         ' Right-aligned Header
         strResult = FieldRetrieve(strFormat, strSep, 3)
         If Len(strResult) Then
-            p_fSize = e.Graphics.MeasureString(strResult, m_fontHeader)
-            e.Graphics.DrawString(strResult, m_fontHeader, m_brushHeader, pageWidth - CSng(m_sngMarginRight) - printableLeftPageOrigin - p_fSize.Width, YHeader)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontHeader, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, pageWidth - CSng(m_sngMarginRight) - printableLeftPageOrigin - p_fSize.Width, YHeader, bPreview)
         End If
 
         '***********
@@ -380,21 +377,21 @@ Public Class CThumbnail
         ' Left-aligned Footer
         strResult = FieldRetrieve(strFormat, strSep, 1)
         If Len(strResult) Then
-            e.Graphics.DrawString(strResult, m_fontFooter, m_brushFooter, CSng(m_sngMarginLeft) - printableLeftPageOrigin, YFooter)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, CSng(m_sngMarginLeft) - printableLeftPageOrigin, YFooter, bPreview)
         End If
 
         ' Center-aligned Footer
         strResult = FieldRetrieve(strFormat, strSep, 2)
         If Len(strResult) Then
-            p_fSize = e.Graphics.MeasureString(strResult, m_fontFooter)
-            e.Graphics.DrawString(strResult, m_fontFooter, m_brushFooter, ((pageWidth - CSng(m_sngMarginRight) - CSng(m_sngMarginLeft) - p_fSize.Width) / 2) + CSng(m_sngMarginLeft) - printableLeftPageOrigin, YFooter)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontFooter, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, ((pageWidth - CSng(m_sngMarginRight) - CSng(m_sngMarginLeft) - p_fSize.Width) / 2) + CSng(m_sngMarginLeft) - printableLeftPageOrigin, YFooter, bPreview)
         End If
 
         ' Right-aligned Footer
         strResult = FieldRetrieve(strFormat, strSep, 3)
         If Len(strResult) Then
-            p_fSize = e.Graphics.MeasureString(strResult, m_fontFooter)
-            e.Graphics.DrawString(strResult, m_fontFooter, m_brushFooter, pageWidth - CSng(m_sngMarginRight) - printableLeftPageOrigin - p_fSize.Width, YFooter)
+            p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontFooter, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, pageWidth - CSng(m_sngMarginRight) - printableLeftPageOrigin - p_fSize.Width, YFooter, bPreview)
         End If
 
         ' Setting Cancel stops the print job after this page.

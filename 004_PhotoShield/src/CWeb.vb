@@ -110,21 +110,23 @@ Public Class CWeb
             strTemp = GetOnlyFilename(strFiles(lngIndex))
             ' Example: "beach.jpg" gives "beach_thumb.jpg" and "beach_full.jpg".
             strThumbFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_thumb.jpg"
-            If lngFullIndex = 5 Then
-                strPictureFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_full." & FieldRetrieve(strTemp, ".", 1)
-            Else
+            If lngFullIndex = 6 Then
+                strPictureFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_full." & FieldRetrieve(strTemp, ".", 2)
+            ElseIf lngFullIndex Then
                 strPictureFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_full.jpg"
+            Else
+                ' None: no full-size picture, the thumbnail links to itself.
+                strPictureFiles(lngIndex) = strThumbFiles(lngIndex)
             End If
 
             strTemp = strFiles(lngIndex)
             If Len(Dir(GetOnlyFoldername(strTemp) & FieldRetrieve(GetOnlyFilename(strTemp), ".", 1) & "__PS.JPEG")) Then
                 strTemp = GetOnlyFoldername(strTemp) & FieldRetrieve(GetOnlyFilename(strTemp), ".", 1) & "__PS.JPEG"
             End If
-            ' Any nonzero lngFullIndex copies the original file as it is, not the "__PS.JPEG"
-            ' variant.
-            If lngFullIndex Then
+            ' Actual Size copies the original file as it is, not the "__PS.JPEG" variant.
+            If lngFullIndex = 6 Then
                 FileCopy(strFiles(lngIndex), strPath & "\" & strPictureFiles(lngIndex))
-            Else
+            ElseIf lngFullIndex Then
                 Call clsGraphics.StretchToFile(strTemp, strPath & "\" & strPictureFiles(lngIndex), lngFullWidth, lngFullHeight)
             End If
             Call clsGraphics.StretchToFile(strTemp, strPath & "\" & strThumbFiles(lngIndex), lngThumbWidth, lngThumbHeight)
@@ -194,9 +196,7 @@ Public Class CWeb
         strTableTemplate = strTableTemplate & strBottom
 
         intFN = FreeFile()
-        ' The extension comes from the second "."-separated field of the template path, for
-        ' example "html" for template.html.
-        FileOpen(intFN, strPath & "\index." & FieldRetrieve(strThemeFile, ".", 2), OpenMode.Output, OpenAccess.Write)
+        FileOpen(intFN, strPath & "\index.html", OpenMode.Output, OpenAccess.Write)
         Print(intFN, strTableTemplate)
         FileClose(intFN)
 

@@ -90,13 +90,15 @@ Public Class PreviewPanel
     End Sub
 
     ''' <summary>
-    ''' Every child of the panel is cast to Thumb, so the panel must hold only Thumb controls.
+    ''' Every child of the panel is cast to Thumb, so the panel must hold only Thumb controls. The
+    ''' new selected count is raised as a click raises it.
     ''' </summary>
     Private Sub SelectThumbs(ByVal b As Boolean)
         Dim c As Control
         For Each c In FlowLayoutPanel1.Controls
             CType(c, Thumb).Selected() = b
         Next
+        HandleThumbClicks()
     End Sub
 
     ''' <summary>
@@ -739,7 +741,7 @@ Public Class PreviewPanel
         arrComments(230, 0) = "White bal"
         arrComments(231, 0) = "Dig zoom"
         arrComments(232, 0) = "Foc len 35"
-        arrComments(233, 0) = "Scene type"
+        arrComments(233, 0) = "Scene capture"
         arrComments(234, 0) = "Gain"
         arrComments(235, 0) = "Contrast"
         arrComments(236, 0) = "Saturation"

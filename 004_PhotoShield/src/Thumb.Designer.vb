@@ -8,6 +8,9 @@ Partial Class Thumb
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing AndAlso m_bmpThumb IsNot Nothing Then
+            m_bmpThumb.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
@@ -19,16 +22,18 @@ Partial Class Thumb
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
         Me.SuspendLayout()
         '
         'Thumb
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.DoubleBuffered = True
         Me.Name = "Thumb"
-        Me.Size = New System.Drawing.Size(100, 100)
+        Me.Size = New System.Drawing.Size(110, 110)
         Me.ResumeLayout(False)
 
     End Sub
-
 End Class

@@ -589,6 +589,7 @@ Partial Class frmEditor
         Me.AxLEAD1.Location = New System.Drawing.Point(4, 4)
         Me.AxLEAD1.Name = "AxLEAD1"
         Me.AxLEAD1.OcxState = CType(resources.GetObject("AxLEAD1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxLEAD1.Size = New System.Drawing.Size(704, 465)
         Me.AxLEAD1.TabIndex = 8
         '
         'AxLEAD2

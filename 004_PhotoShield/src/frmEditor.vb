@@ -27,6 +27,8 @@ Public Class frmEditor
     ''' </summary>
     Private m_lngPhotosChanged As Integer
     Private arrPhotosChanged() As String
+    Private lngBrightness As Integer    'Adjust form slider values
+    Private lngContrast As Integer
 
 
     'Raster dialogs:
@@ -281,22 +283,27 @@ Public Class frmEditor
         m_lngPhotosChanged += 1
     End Sub
     ''' <summary>
-    ''' Each call starts from the untouched copy in AxLEAD2, so repeated slider moves do not pile
-    ''' up. Example: a value of 5 applies Intensity(50). Repaint is held off until the change is
-    ''' applied, and DoEvents lets the editor repaint while the Adjust form is modal.
+    ''' Each call starts from the untouched copy in AxLEAD2 and applies both sliders' values, so
+    ''' repeated slider moves do not pile up. Example: a value of 5 applies Intensity(50). Repaint
+    ''' is held off until the change is applied, and DoEvents lets the editor repaint while the
+    ''' Adjust form is modal.
     ''' </summary>
     Public Sub AdjustBrightness(ByVal value As Integer)
         'Called from the Adjust form
+        lngBrightness = value
         Me.AxLEAD1.AutoRepaint = False
         Me.AxLEAD1.Bitmap = Me.AxLEAD2.Bitmap
         AxLEAD1.Intensity(value * 10)
+        AxLEAD1.Contrast(lngContrast * 10)
         Me.AxLEAD1.AutoRepaint = True
         Application.DoEvents()
     End Sub
     Public Sub AdjustContrast(ByVal value As Integer)
         'Called from the Adjust form
+        lngContrast = value
         Me.AxLEAD1.AutoRepaint = False
         Me.AxLEAD1.Bitmap = Me.AxLEAD2.Bitmap
+        AxLEAD1.Intensity(lngBrightness * 10)
         AxLEAD1.Contrast(value * 10)
         Me.AxLEAD1.AutoRepaint = True
         Application.DoEvents()
@@ -326,6 +333,8 @@ Public Class frmEditor
             ' The copy is needed both as the base for AdjustBrightness/AdjustContrast and to undo
             ' a cancelled Adjust.
             Me.AxLEAD2.Bitmap = Me.AxLEAD1.Bitmap
+            lngBrightness = 0
+            lngContrast = 0
             Dim frmAdj As New frmAdjust(Me)
             frmAdj.ShowDialog(Me)
             If frmAdj.OK Then
@@ -369,7 +378,7 @@ Public Class frmEditor
 
             If bCrop Then
                 'Try to Crop:
-                If (Me.AxLEAD1.RubberBandVisible) Then
+                If Me.AxLEAD1.RubberBandVisible And RgnWidth <> 0 And RgnHeight <> 0 Then
                     'crop requested...
                     bCrop = False
                     Me.AxLEAD1.AutoRepaint = False

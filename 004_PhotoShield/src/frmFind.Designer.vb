@@ -349,6 +349,7 @@ Partial Class frmFind
 		'btnFind
 		'
 		Me.btnFind.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+		Me.btnFind.DialogResult = System.Windows.Forms.DialogResult.OK
 		Me.HelpProvider1.SetHelpKeyword(Me.btnFind, "Special.htm")
 		Me.HelpProvider1.SetHelpNavigator(Me.btnFind, System.Windows.Forms.HelpNavigator.Topic)
 		Me.HelpProvider1.SetHelpString(Me.btnFind, "")

@@ -87,8 +87,9 @@ Partial Public Class frmMain
         Me.Size = My.Settings.MainSize
         Dim xxxpoint As Point = My.Settings.MainLocation
         ' -1 in either coordinate means no location has been saved, so the default position is
-        ' kept.
+        ' kept. A saved one is not centered over when the form is shown.
         If Not (xxxpoint.X = -1) And Not (My.Settings.MainLocation.Y = -1) Then
+            Me.StartPosition = FormStartPosition.Manual
             Me.Location = My.Settings.MainLocation
         End If
         SplitContainer1.SplitterDistance = My.Settings.CatalogSplitter
@@ -314,14 +315,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim l_sngKB As Integer
-        Dim l_sngKBsofar As Integer
+        Dim l_sngKB As Single
+        Dim l_sngKBsofar As Single
 
         ' In auto-start mode the progress bar is not updated.
         If Not gAutoStart Then
             'Calculate the count & percentage complete
-            l_sngKB = CInt(AxMCDBurner2.ImageSize * 0.001953125)
-            l_sngKBsofar = CInt(AxMCDBurner2.BlocksWritten * 0.001953125)
+            l_sngKB = AxMCDBurner2.ImageSize * 0.001953125
+            l_sngKBsofar = AxMCDBurner2.BlocksWritten * 0.001953125
             StatusStrip1.Items("ProgressText").Text = "Burning... " & Format(l_sngKBsofar, "#,##0.0") & "/" & Format(l_sngKB, "#,##0.0") & " MB"
             ' Percent is the share of written over total, e.g. 3 of 12 shows 25.
             DirectCast(StatusStrip1.Items("Progress"), ToolStripProgressBar).Value = CInt(l_sngKBsofar * 100 / l_sngKB)

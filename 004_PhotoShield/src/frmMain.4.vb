@@ -70,12 +70,13 @@ Partial Public Class frmMain
 
         If dlg.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
             ' Copy new properties back into the settings.....
+            ' The source is a folder, or "*" and the name of the TWAIN (WIA) device.
             If dlg.RadioTWAIN.Checked Then
-                ' When TWAIN is chosen, the saved download folder is left as it was.
                 optTWAIN.Checked = True
             Else
-                My.Settings.DownloadFolder = dlg.TextBoxSource.Text
+                optRemovable.Checked = True
             End If
+            My.Settings.DownloadFolder = dlg.TextBoxSource.Text
 
             My.Settings.BasePhotoFolder = dlg.TextBoxBase.Text
             My.Settings.Burner = dlg.ComboBoxBurners.SelectedIndex
@@ -371,7 +372,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ConfigSetting_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkNotify.CheckedChanged, cmbImageMask.SelectedIndexChanged, cmbThumbnailSize.SelectedIndexChanged, chkAutoThumbnail.CheckedChanged, chkAutoPrint.CheckedChanged, chkAutoDownload.CheckedChanged, chkAutoBurn.CheckedChanged
+    Private Sub ConfigSetting_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkNotify.CheckedChanged, chkShowExif.CheckedChanged, chkShowPrintDialog.CheckedChanged, cmbImageMask.SelectedIndexChanged, cmbThumbnailSize.SelectedIndexChanged, chkAutoThumbnail.CheckedChanged, chkAutoPrint.CheckedChanged, chkAutoDownload.CheckedChanged, chkAutoBurn.CheckedChanged
         If gInitComplete Then clsMain.UpdateConfig(False)
     End Sub
 
@@ -390,7 +391,7 @@ Partial Public Class frmMain
         ' initial values. Handlers test gInitComplete so they skip clsMain during that time.
         gInitComplete = False
         WriteLog(LogType.lDebug, "modMain.Main")
-        APP_PATH = GetOnlyFoldername(System.Reflection.Assembly.GetExecutingAssembly.Location)
+        APP_PATH = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
 
         WriteLog(LogType.lInfo, "modMain.Main - Before frmMain")
         ' The LEADTOOLS dialog kernel is created before InitializeComponent, ahead of the form's

@@ -56,9 +56,8 @@ Public Class frmSlideShow
                 TogglePresentationMode()
 
             Case 10
-                ' Hide does not raise FormClosing, so speed and effect are saved only when the
-                ' form is really closed.
-                Me.Hide()
+                ' Closing raises FormClosing, which saves the speed and effect.
+                Me.Close()
         End Select
     End Sub
 
@@ -99,7 +98,7 @@ Public Class frmSlideShow
 
         StatusStrip1.Items.Item(0).Text = arrFiles(iCnt)
 
-        strFile = FieldRetrieve(arrFiles(iCnt), ".", 1) & "__PS.JPEG"
+        strFile = GetOnlyFoldername(arrFiles(iCnt)) & FieldRetrieve(GetOnlyFilename(arrFiles(iCnt)), ".", 1) & "__PS.JPEG"
 
         ' If the protected copy exists, it is shown in place of the original.
         If Len(Dir(strFile)) > 0 Then

@@ -188,7 +188,7 @@ Namespace AxLEADLib
         ''' </summary>
         Public Sub Load(ByVal fileName As String, ByVal bitsPerPixel As Short, ByVal page As Integer, ByVal pages As Integer)
             Dim picture As LeadPicture
-            Using img As Image = Image.FromFile(fileName)
+            Using img As Image = Image.FromFile(NativePath(fileName))
                 If page > 1 Then img.SelectActiveFrame(FrameDimension.Page, page - 1)
                 Dim bits As Short = CShort(Image.GetPixelFormatSize(img.PixelFormat))
                 If bitsPerPixel <> 0 Then bits = bitsPerPixel
@@ -216,7 +216,7 @@ Namespace AxLEADLib
             Dim jpegQuality As Long = 100 - CLng((q - 2) * 99 / 253)
             Using params As New EncoderParameters(1)
                 params.Param(0) = New EncoderParameter(Encoder.Quality, jpegQuality)
-                p.Image.Save(fileName, codec, params)
+                p.Image.Save(NativePath(fileName), codec, params)
             End Using
             WriteJfifResolution(fileName, BitmapXRes, BitmapYRes)
         End Sub
@@ -242,6 +242,14 @@ Namespace AxLEADLib
                 stream.Write(head, 13, 5)
             End Using
         End Sub
+
+        ''' <summary>
+        ''' The program joins paths with "\". Mono's file functions take that (MONO_IOMAP), but
+        ''' System.Drawing hands the name to the native library, which needs the "/" form.
+        ''' </summary>
+        Private Shared Function NativePath(ByVal fileName As String) As String
+            Return fileName.Replace("\"c, Path.DirectorySeparatorChar)
+        End Function
 
         Private Function Picture() As LeadPicture
             Return LeadBitmaps.Item(m_Handle)
@@ -305,7 +313,7 @@ Namespace AxLEADLib
         ''' the program asks for one tag at a time.
         ''' </summary>
         Private Function CommentsOf(ByVal fileName As String) As Dictionary(Of Integer, PropertyItem)
-            Dim fullName As String = Path.GetFullPath(fileName)
+            Dim fullName As String = Path.GetFullPath(NativePath(fileName))
             Dim stamp As Date = File.GetLastWriteTimeUtc(fullName)
             If m_CommentItems IsNot Nothing AndAlso fullName = m_CommentFile AndAlso stamp = m_CommentStamp Then
                 Return m_CommentItems

@@ -13,6 +13,7 @@ Imports System.Collections
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Runtime.InteropServices
+Imports System.Windows.Forms
 
 Namespace WIA
 
@@ -34,15 +35,57 @@ Namespace WIA
     Public Class CommonDialog
 
         ''' <summary>
-        ''' There is one device at most, so no dialog is shown: the camera is chosen. With no
-        ''' camera, raises WIA_S_NO_DEVICE_AVAILABLE (&amp;H80210015).
+        ''' With no camera, raises WIA_S_NO_DEVICE_AVAILABLE (&amp;H80210015). The one camera is
+        ''' chosen without a dialog unless AlwaysSelectDevice is set; then the user chooses it in
+        ''' SelectDeviceDialog, and a cancel raises WIA_CANCELLED (&amp;H80210064) when CancelError
+        ''' is set, or returns Nothing.
         ''' </summary>
         Public Function ShowSelectDevice(Optional ByVal DeviceType As WiaDeviceType = WiaDeviceType.UnspecifiedDeviceType, Optional ByVal AlwaysSelectDevice As Boolean = False, Optional ByVal CancelError As Boolean = False) As Device
             If Not Camera.Connected() OrElse DeviceType = WiaDeviceType.ScannerDeviceType OrElse DeviceType = WiaDeviceType.VideoDeviceType Then
                 Throw New COMException("No WIA device of the selected type is available.", Camera.WIA_S_NO_DEVICE_AVAILABLE)
             End If
+            If AlwaysSelectDevice Then
+                Using dlg As New SelectDeviceDialog
+                    If dlg.ShowDialog() <> DialogResult.OK Then
+                        If CancelError Then Throw New COMException("The user cancelled the dialog.", Camera.WIA_CANCELLED)
+                        Return Nothing
+                    End If
+                End Using
+            End If
             Return New Device
         End Function
+
+    End Class
+
+    ''' <summary>
+    ''' The device selection dialog: the connected camera, OK and Cancel.
+    ''' </summary>
+    Public Class SelectDeviceDialog
+        Inherits Form
+
+        Public Sub New()
+            Text = "Select Device"
+            FormBorderStyle = FormBorderStyle.FixedDialog
+            StartPosition = FormStartPosition.CenterScreen
+            MinimizeBox = False
+            MaximizeBox = False
+            ClientSize = New Drawing.Size(320, 150)
+            Dim list As New ListBox
+            list.SetBounds(10, 10, 300, 90)
+            list.Items.Add(Camera.NAME)
+            list.SelectedIndex = 0
+            Dim ok As New Button
+            ok.SetBounds(150, 112, 75, 26)
+            ok.Text = "OK"
+            ok.DialogResult = DialogResult.OK
+            Dim cancel As New Button
+            cancel.SetBounds(235, 112, 75, 26)
+            cancel.Text = "Cancel"
+            cancel.DialogResult = DialogResult.Cancel
+            Controls.AddRange(New Control() {list, ok, cancel})
+            AcceptButton = ok
+            CancelButton = cancel
+        End Sub
 
     End Class
 
@@ -226,6 +269,7 @@ Namespace WIA
 
         Public Const NAME As String = "Digital Camera"
         Public Const WIA_S_NO_DEVICE_AVAILABLE As Integer = &H80210015
+        Public Const WIA_CANCELLED As Integer = &H80210064
         Public Const WIA_ERROR_OFFLINE As Integer = &H80210005
         Public Const WIA_ERROR_ITEM_DELETED As Integer = &H80210007
         Public Const WIA_ERROR_PROPERTY_DOES_NOT_EXIST As Integer = &H80070490

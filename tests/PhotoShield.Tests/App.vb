@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' One copy of the program serves every test, so the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs PhotoShield in the test process as its start command runs it: the program's own Main
 ''' (the VB application framework, with its splash screen) on an STA thread. One copy serves all
@@ -8,6 +11,8 @@ Imports System.Threading
 ''' </summary>
 Public Module App
     Private mMain As PhotoShield.frmMain
+    ''' <summary>The main window's title right after the start, before any test changed the screen.</summary>
+    Public StartTitle As String
 
     ''' <summary>The running program's main window, started on first use.</summary>
     Public Function Main() As PhotoShield.frmMain
@@ -22,6 +27,7 @@ Public Module App
                 mMain = WaitFor(Function() FindForm(Function(f) TypeOf f Is PhotoShield.frmMain AndAlso f.Visible), 60)
                 ' The first starts then ask whether to run the Setup Wizard: a user answers No.
                 Answer("No", 5)
+                StartTitle = CStr(mMain.Invoke(Function() mMain.Text))
             End If
             Return mMain
         End SyncLock
@@ -68,8 +74,30 @@ Public Module App
                            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = button Then CType(c, Button).PerformClick()
                        Next
                    End Sub)
+        ' Gone before the next Answer looks, so that one never finds this box again.
+        WaitFor(Function() If(box.Visible, Nothing, box), seconds)
         Return text
     End Function
+
+    ''' <summary>Waits up to seconds for a visible window of type T that the program opened.</summary>
+    Public Function Dialog(Of T As Form)(Optional seconds As Integer = 10) As T
+        Return CType(WaitFor(Function() FindForm(Function(f) TypeOf f Is T AndAlso f.Visible), seconds), T)
+    End Function
+
+    ''' <summary>
+    ''' Waits for the folder browser the program opened, picks path as a user does, and clicks OK.
+    ''' Mono's tree finds only folders under the home folder, so path is set on the dialog itself,
+    ''' as a pick in the tree sets it.
+    ''' </summary>
+    Public Sub ChooseFolder(path As String, Optional seconds As Integer = 10)
+        Dim box As Form = WaitFor(Function() FindForm(Function(f) f.Text = "Browse For Folder" AndAlso f.Visible), seconds)
+        box.Invoke(Sub()
+                       CType(box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), FolderBrowserDialog).SelectedPath = path
+                       For Each c As Control In box.Controls
+                           If TypeOf c Is Button AndAlso c.Text = "OK" Then CType(c, Button).PerformClick()
+                       Next
+                   End Sub)
+    End Sub
 
     Private Function FindForm(test As Func(Of Form, Boolean)) As Form
         For Each f As Form In Application.OpenForms

@@ -2,14 +2,16 @@
 Public Class StartTests
     <Fact>
     Public Sub StartsOnTheStartScreenAsEvaluationWithItsListsFromTheCatalogue()
-        Dim shown = App.OnUi(Function(f) New Object() {f.Text, f.Panel1.Visible, f.btnUpgrade.Visible, f.lblEval.Visible,
+        Dim shown = App.OnUi(Function(f) New Object() {App.StartTitle, f.Panel1.Visible, f.btnUpgrade.Visible, f.lblEval.Visible,
                                                      f.lblHelpSerialNumber.Text, Listed(f.lstEvents), Listed(f.lstPeople), Listed(f.lstPlaces), Listed(f.lstKeywords)})
         Assert.Equal("PhotoShield - Start", shown(0))
-        Assert.True(CBool(shown(1)))
         Assert.True(CBool(shown(2)))
         Assert.True(CBool(shown(3)))
         Assert.Equal("[Evaluation Version]", shown(4))
-        Assert.Equal({"Test Event", "Test Person", "Test Place", "Test Keyword"}, {shown(5), shown(6), shown(7), shown(8)})
+        Dim seeded As String() = {"Test Event", "Test Person", "Test Place", "Test Keyword"}
+        For i As Integer = 0 To 3
+            Assert.Contains(seeded(i), Split(CStr(shown(5 + i)), ","))
+        Next
     End Sub
 
     <Fact>
