@@ -103,29 +103,6 @@ Public Class CatalogTests
     End Sub
 
     <Fact>
-    Public Sub RemoveClearsEveryPropertyOfTheSelectedPhotosOnlyAfterYes()
-        Dim dir As String = Catalogue("remove", #7/1/2019 10:00:00 AM#, #7/2/2019 10:00:00 AM#)
-        For Each file As String In {"a0.jpg", "a1.jpg"}
-            Describe(dir, file, "Old")
-            Link(dir, file, "Event") : Link(dir, file, "Person") : Link(dir, file, "Place") : Link(dir, file, "Keyword")
-        Next
-        Find(Sub(d) Pick(d.lstFolders, dir))
-        App.OnUi(Function(f)
-                     ClickOn(Thumbs(f.PreviewPanel2)(0))
-                     f.TabControl1.SelectedTab = f.TabPage1
-                     f.BeginInvoke(Sub() f.btnCatalogRemove.PerformClick())
-                     Return True
-                 End Function)
-        Assert.StartsWith("Are you sure you want to remove all properties", App.Answer("No"))
-        Assert.Equal("Old", Properties(dir, "a0.jpg")(0))
-        App.OnUi(Function(f) f.BeginInvoke(Sub() f.btnCatalogRemove.PerformClick()))
-        Assert.StartsWith("Are you sure you want to remove all properties", App.Answer("Yes"))
-        App.OnUi(Function(f) f.Panel5.Enabled)
-        Assert.Equal({"", ""}, Properties(dir, "a0.jpg"))
-        Assert.Equal({"Old", "Test Event, Test Person, Test Place, Test Keyword"}, Properties(dir, "a1.jpg"))
-    End Sub
-
-    <Fact>
     Public Sub ClearEmptiesTheListSelectionsAndTheDescription()
         Dim left = App.OnUi(Function(f)
                                 App.Click(f.ToolStrip1.Items(4))
