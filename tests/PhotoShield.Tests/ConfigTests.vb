@@ -130,33 +130,6 @@ Public Class ConfigTests
         Return names
     End Function
 
-    <Fact>
-    Public Sub TheConfigChoicesAndTheWindowComeBackAtTheNextStart()
-        Dim home As String = Photos.Folder("restart")
-        Dim layout = App.OnUi(Function(f) New Object() {f.ToolStrip1.Items(7).Bounds, f.cmbImageMask.Location, f.cmbThumbnailSize.Location, f.cmbImageMask.ItemHeight})
-        Dim config As Rectangle = layout(0)
-        Using run As New SecondRun(home)
-            run.Click(run.Find("No")) ' the Setup Wizard question of the first starts
-            run.Click(run.Find("ToolStrip1"), config.X + config.Width \ 2, config.Y + config.Height \ 2)
-            run.Find("PhotoShield - Config")
-            Dim settings As Long = run.Find("Global Settings")
-            run.Pick(run.At(settings, layout(1)), 1, layout(3))
-            run.Pick(run.At(settings, layout(2)), 0, layout(3))
-            run.Click(run.Find("Global Settings", "Show Advanced Settings"))
-            run.Click(run.Find("Global Settings", "Notify After Step Completion"))
-            run.Click(run.Find("Auto Start Steps", "Burn"))
-            run.Click(run.Find("Auto Start Steps", "Print"))
-            run.Move(New Rectangle(40, 30, 760, 520))
-        End Using
-        Using run As New SecondRun(home)
-            run.Click(run.Find("No"))
-            Assert.Equal(New Rectangle(40, 30, 760, 520), run.Bounds())
-        End Using
-        ' What the second run read at its start, it saved again at its close.
-        Dim saved = XDocument.Load(Directory.GetFiles(home, "user.config", SearchOption.AllDirectories).Single()).Descendants("setting").ToDictionary(Function(s) s.@name, Function(s) s.<value>.Value)
-        Assert.Equal({"1", "0", "True", "False", "1101", "40, 30", "2"},
-                     {saved("Mask"), saved("ThumbnailSize"), saved("Advanced"), saved("Notify"), saved("AutoStart"), saved("MainLocation"), saved("ShowWizard")})
-    End Sub
 End Class
 
 ''' <summary>

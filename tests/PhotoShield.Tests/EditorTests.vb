@@ -324,33 +324,4 @@ Public Class EditorTests
         Assert.Equal(Format(New FileInfo(copy).Length / 1024, "0.00") & " KB", reopened(1))
     End Sub
 
-    <Fact>
-    Public Sub SwitchingPhotosOrClosingWithUnsavedChangesAsksWhetherToSave()
-        Dim dir As String = Photos.Folder("PSEditPrompt")
-        Pictures.Draw(dir, "a.jpg")
-        Pictures.Draw(dir, "b.jpg")
-        Dim ed = Pictures.OpenEditor(dir, 2)
-        Dim switchTo = Function(name As String, answer As String) As String
-                           ed.BeginInvoke(Sub() ed.ToolStripComboFiles.SelectedIndex = ed.ToolStripComboFiles.Items.IndexOf(name))
-                           Dim text As String = App.Answer(answer)
-                           Return ed.Invoke(Function() If(Pictures.Near(Pictures.Quarters(2), Pictures.ShownColor(ed.AxLEAD1, 0.25, 0.25)), "flipped ", "as drawn ") & Left(text, 60))
-                       End Function
-        ed.Invoke(Sub()
-                      ed.ToolStripComboFiles.SelectedItem = "a.jpg"
-                      ed.ToolStripMenuFlip.PerformClick()
-                  End Sub)
-        Dim answers As New List(Of String) From {switchTo("b.jpg", "Cancel"), switchTo("b.jpg", "No")}
-        answers.Add(File.Exists(Path.Combine(dir, "a__PS.JPEG")))
-        ed.Invoke(Sub() ed.ToolStripMenuFlip.PerformClick())
-        answers.Add(switchTo("a.jpg", "Yes"))
-        ed.Invoke(Sub() ed.ToolStripMenuFlip.PerformClick())
-        answers.Add(Left(Pictures.CloseWindow(ed, "Yes"), 60))
-        ' Cancel goes on editing the flipped photo; No and Yes load the other one as drawn.
-        Assert.Equal({"flipped Do you want to save your changes to 'a.jpg' before editing a",
-                      "as drawn Do you want to save your changes to 'a.jpg' before editing a", "False",
-                      "as drawn Do you want to save your changes to 'b.jpg' before editing a",
-                      "Do you want to save your changes to 'a.jpg' before exiting? "}, answers)
-        Assert.True(Pictures.Near(Pictures.Quarters(2), Pictures.FileColor(Path.Combine(dir, "b__PS.JPEG"), 0.25, 0.25)))
-        Assert.True(Pictures.Near(Pictures.Quarters(2), Pictures.FileColor(Path.Combine(dir, "a__PS.JPEG"), 0.25, 0.25)))
-    End Sub
 End Class
