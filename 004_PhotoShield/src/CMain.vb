@@ -1342,7 +1342,7 @@ Public Class CMain
             My.Settings.Burner = fMain.cmbBurnerDevice.SelectedIndex
             My.Settings.BurnLabel = fMain.txtMediaLabel.Text
             My.Settings.AppendDiskNumber = fMain.chkAppend.Checked
-            My.Settings.DiskNumber = CInt(fMain.txtAppendDiskNo.Text)
+            My.Settings.DiskNumber = CInt(Val(fMain.txtAppendDiskNo.Text))
 
             ' Thumbnail
             If fMain.txtThumbnailFolder.Text <> "(Photos from the last find)" Then
