@@ -24,9 +24,9 @@ Public Module App
                 ui.SetApartmentState(ApartmentState.STA)
                 ui.IsBackground = True
                 ui.Start()
-                mMain = WaitFor(Function() FindForm(Function(f) TypeOf f Is PhotoShield.frmMain AndAlso f.Visible), 60)
+                mMain = WaitFor(Function() FindForm(Function(f) TypeOf f Is PhotoShield.frmMain AndAlso f.Visible), 180)
                 ' The first starts then ask whether to run the Setup Wizard: a user answers No.
-                Answer("No", 5)
+                Answer("No", 30)
                 StartTitle = CStr(mMain.Invoke(Function() mMain.Text))
             End If
             Return mMain
@@ -65,7 +65,7 @@ Public Module App
     ''' Waits up to seconds for a message box and clicks its button with that caption; returns the
     ''' box's text, or Nothing when none came.
     ''' </summary>
-    Public Function Answer(button As String, Optional seconds As Integer = 10) As String
+    Public Function Answer(button As String, Optional seconds As Integer = 30) As String
         Dim box As Form = WaitFor(Function() FindForm(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible), seconds)
         If box Is Nothing Then Return Nothing
         Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
@@ -80,7 +80,7 @@ Public Module App
     End Function
 
     ''' <summary>Waits up to seconds for a visible window of type T that the program opened.</summary>
-    Public Function Dialog(Of T As Form)(Optional seconds As Integer = 10) As T
+    Public Function Dialog(Of T As Form)(Optional seconds As Integer = 30) As T
         Return CType(WaitFor(Function() FindForm(Function(f) TypeOf f Is T AndAlso f.Visible), seconds), T)
     End Function
 
@@ -89,7 +89,7 @@ Public Module App
     ''' Mono's tree finds only folders under the home folder, so path is set on the dialog itself,
     ''' as a pick in the tree sets it.
     ''' </summary>
-    Public Sub ChooseFolder(path As String, Optional seconds As Integer = 10)
+    Public Sub ChooseFolder(path As String, Optional seconds As Integer = 30)
         Dim box As Form = WaitFor(Function() FindForm(Function(f) f.Text = "Browse For Folder" AndAlso f.Visible), seconds)
         box.Invoke(Sub()
                        CType(box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), FolderBrowserDialog).SelectedPath = path

@@ -146,6 +146,8 @@ Public Class BurnTests
         App.OnUi(Function(f) f.BeginInvoke(Sub() f.btnFinalizeMedia.PerformClick()))
         Assert.StartsWith("Are you sure you want to Finalize this media?", App.Answer("Yes"))
         Assert.Equal("The Burn completed successfully.", App.Answer("OK", 30))
+        ' The program leaves its burner set to close the disc; the other tests burn as after a new start.
+        App.OnUi(Function(f) f.BeginInvoke(Sub() f.AxMCDBurner2.FinalizeDisc = False))
         Assert.Equal({".sessions", "a0.jpg"}, Photos.Names(disc))
         Assert.Equal("No media available, or the media is not writable.", App.OnUi(Function(f)
                                                                                       f.btnMediaInfo.PerformClick()

@@ -10,7 +10,8 @@ Imports PhotoShield.PhotoShieldDataSetTableAdapters
 Public Class CatalogTests
     <Fact>
     Public Sub PrintScreenShowsTheFolderAsThumbnailsThatClicksAndSelectAllSelect()
-        Dim dir As String = Photos.Make("preview", #1/2/2018#, #1/3/2018#, #1/4/2018#)
+        Dim dir As String = Photos.Make("thumbs", #1/2/2018#, #1/3/2018#, #1/4/2018#)
+        Loaded(Function(f) f.PreviewPanel1) ' a load still running keeps the screen on the folder it shows
         App.OnUi(Function(f)
                      f.txtPrintFolder.Text = dir
                      App.Click(f.ToolStrip1.Items(5))
@@ -100,6 +101,32 @@ Public Class CatalogTests
                  End Function)
         Assert.Equal({"", ""}, Properties(dir, "a0.jpg"))
         Assert.Equal({"Sunset", "Test Event, Test Person, Test Place, Test Keyword"}, Properties(dir, "a1.jpg"))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveClearsEveryPropertyOfTheSelectedPhotosOnlyAfterYes()
+        Dim dir As String = Catalogue("remove", #7/1/2019 10:00:00 AM#, #7/2/2019 10:00:00 AM#)
+        For Each file As String In {"a0.jpg", "a1.jpg"}
+            Describe(dir, file, "Old")
+            Link(dir, file, "Event") : Link(dir, file, "Person") : Link(dir, file, "Place") : Link(dir, file, "Keyword")
+        Next
+        Find(Sub(d) Pick(d.lstFolders, dir))
+        App.OnUi(Function(f)
+                     ClickOn(Thumbs(f.PreviewPanel2)(0))
+                     f.TabControl1.SelectedTab = f.TabPage1
+                     f.BeginInvoke(Sub() f.btnCatalogRemove.PerformClick())
+                     Return True
+                 End Function)
+        Assert.StartsWith("Are you sure you want to remove all properties", App.Answer("No"))
+        Assert.Equal("Old", Properties(dir, "a0.jpg")(0))
+        App.OnUi(Function(f) f.BeginInvoke(Sub() f.btnCatalogRemove.PerformClick()))
+        Assert.StartsWith("Are you sure you want to remove all properties", App.Answer("Yes"))
+        For i As Integer = 1 To 100 ' the removal runs on once the box has closed
+            If Properties(dir, "a0.jpg")(0) = "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal({"", ""}, Properties(dir, "a0.jpg"))
+        Assert.Equal({"Old", "Test Event, Test Person, Test Place, Test Keyword"}, Properties(dir, "a1.jpg"))
     End Sub
 
     <Fact>

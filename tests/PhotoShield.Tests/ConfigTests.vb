@@ -5,8 +5,9 @@ Imports System.Runtime.InteropServices
 Imports System.Xml.Linq
 
 ''' <summary>
-''' The Config screen and its settings kept across a restart, and the Help logo's debug logging
-''' (issue: upgrade, auto start, config): J29, J33.
+''' Auto Start with the steps chosen on the Config screen, the Config screen and its settings kept
+''' across a restart, and the Help logo's debug logging (issue: upgrade, auto start, config): J4,
+''' J29, J33.
 ''' </summary>
 Public Class ConfigTests
     <Fact>
@@ -61,20 +62,50 @@ Public Class ConfigTests
     End Sub
 
     <Fact>
+    Public Sub AutoStartDownloadsThenBurnsAndPrintsTheThumbnailsAndThePhotos()
+        Dim camera As String = Photos.Make("autocamera", #3/4/2022 10:00:00 AM#, #3/5/2022 11:00:00 AM#)
+        Dim base As String = Photos.Folder("autobase")
+        Dim disc As String = BlankDisc()
+        Dim since As Date = Now
+        Dim checklist As String = AutoStart(camera, base)
+        Dim done As String = App.Answer("OK", 120)
+        Dim pdfs As String() = Printed(since, 2)
+        Untick()
+        Assert.Equal("Before the Auto Start begins, please make sure you have completed these tasks:" & vbCrLf & vbCrLf &
+                     "    1. Connect your camera or media to your computer." & vbCrLf &
+                     "    2. Insert the appropriate media in your burner device." & vbCrLf &
+                     "    3. Check your printer for paper." & vbCrLf & vbCrLf &
+                     "Are you ready to begin the Auto Start feature?", checklist)
+        Assert.Equal("All of the Auto Start steps have completed successfully.", done)
+        Assert.Equal({"a0.jpg", "a1.jpg"}, Photos.Names(base & "\Auto"))
+        Assert.Equal({"a0.jpg", "a1.jpg"}, Directory.GetFiles(disc, "*.jpg", SearchOption.AllDirectories).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n))
+        Assert.Equal(2, pdfs.Length) ' the proof sheet and the photos
+    End Sub
+
+    <Fact>
     Public Sub AutoStartStopsAtTheFirstStepThatFailsAndNamesItsScreen()
         Dim base As String = Photos.Folder("autobase2")
-        Dim disc As String = Environment.GetEnvironmentVariable("PHOTOSHIELD_DISC")
-        Dim burned As String() = Directory.GetFileSystemEntries(disc)
+        Dim disc As String = BlankDisc()
         Dim since As Date = Now
         AutoStart(Photos.Folder("autocamera2"), base)
-        Assert.StartsWith("The folder that you selected does not contain any images to download", App.Answer("OK"))
-        Assert.Equal("An error occurred in the 'Download' screen, or you canceled the processing. The remaining steps will not be completed.", App.Answer("OK"))
+        Dim messages As String() = {App.Answer("OK"), App.Answer("OK")}
         Threading.Thread.Sleep(5000)
         Untick()
+        Assert.StartsWith("The folder that you selected does not contain any images to download", messages(0))
+        Assert.Equal("An error occurred in the 'Download' screen, or you canceled the processing. The remaining steps will not be completed.", messages(1))
         Assert.Empty(Printed(since, 0))
-        Assert.Equal(burned, Directory.GetFileSystemEntries(disc))
+        Assert.Empty(Directory.GetFileSystemEntries(disc))
         Assert.Empty(Directory.GetFileSystemEntries(base))
     End Sub
+
+    ''' <summary>Empties the disc in the burner and gives its folder.</summary>
+    Private Shared Function BlankDisc() As String
+        Dim disc As String = Environment.GetEnvironmentVariable("PHOTOSHIELD_DISC")
+        For Each entry As String In Directory.GetFileSystemEntries(disc)
+            If Directory.Exists(entry) Then Directory.Delete(entry, True) Else File.Delete(entry)
+        Next
+        Return disc
+    End Function
 
     ''' <summary>
     ''' Sets the Download screen to copy camera into base\Auto, picks the burner, ticks the Auto
@@ -103,10 +134,12 @@ Public Class ConfigTests
         Return App.Answer("Yes")
     End Function
 
-    ''' <summary>Waits for a burn still running, then unticks the steps and sets Notify back on.</summary>
+    ''' <summary>
+    ''' Waits for a burn and a preview still running, then unticks the steps and sets Notify back on.
+    ''' </summary>
     Private Shared Sub Untick()
         For i As Integer = 1 To 60
-            If App.OnUi(Function(f) f.ToolStrip1.Enabled) Then Exit For
+            If App.OnUi(Function(f) f.ToolStrip1.Enabled AndAlso Not f.PreviewPanel1.Busy) Then Exit For
             Threading.Thread.Sleep(500)
         Next
         App.OnUi(Function(f)
@@ -130,6 +163,35 @@ Public Class ConfigTests
         Return names
     End Function
 
+    <Fact>
+    Public Sub TheConfigChoicesAndTheWindowComeBackAtTheNextStart()
+        Dim home As String = Photos.Folder("restart")
+        Dim layout = App.OnUi(Function(f) New Object() {f.ToolStrip1.Items(7).Bounds, f.ToolStrip1.Items(2).Bounds, f.cmbImageMask.Location, f.cmbThumbnailSize.Location, f.cmbImageMask.ItemHeight})
+        Dim config As Rectangle = layout(0), burn As Rectangle = layout(1)
+        Using run As New SecondRun(home)
+            run.Click(run.Find("ToolStrip1"), config.X + config.Width \ 2, config.Y + config.Height \ 2)
+            run.Find("PhotoShield - Config")
+            Dim settings As Long = run.Find("Global Settings")
+            run.Pick(run.At(settings, layout(2)), 1, layout(4))
+            run.Pick(run.At(settings, layout(3)), 0, layout(4))
+            run.Click(run.Find("Global Settings", "Show Advanced Settings"))
+            run.Click(run.Find("Global Settings", "Notify After Step Completion"))
+            run.Click(run.Find("Auto Start Steps", "Burn"))
+            run.Click(run.Find("Auto Start Steps", "Print"))
+            ' The close saves the settings also when the Disk Number box holds no number.
+            run.Click(run.Find("ToolStrip1"), burn.X + burn.Width \ 2, burn.Y + burn.Height \ 2)
+            run.Find("PhotoShield - Burn")
+            run.Keys(run.Find("1"), &HFF57, &HFF08, AscW("x")) ' End, BackSpace, x
+            run.Move(New Rectangle(40, 30, 760, 520))
+        End Using
+        Using run As New SecondRun(home)
+            Assert.Equal(New Rectangle(40, 30, 760, 520), run.Bounds())
+        End Using
+        ' What the second run read at its start, it saved again at its close.
+        Dim saved = XDocument.Load(Directory.GetFiles(home, "user.config", SearchOption.AllDirectories).Single()).Descendants("setting").ToDictionary(Function(s) s.@name, Function(s) s.<value>.Value)
+        Assert.Equal({"1", "0", "True", "False", "1101", "0", "40, 30", "2"},
+                     {saved("Mask"), saved("ThumbnailSize"), saved("Advanced"), saved("Notify"), saved("AutoStart"), saved("DiskNumber"), saved("MainLocation"), saved("ShowWizard")})
+    End Sub
 End Class
 
 ''' <summary>
@@ -151,17 +213,26 @@ Friend Class SecondRun
     Private Declare Function XSendEvent Lib "libX11" (d As IntPtr, w As Long, propagate As Integer, mask As Long, ev As Long()) As Integer
     Private Declare Function XMoveResizeWindow Lib "libX11" (d As IntPtr, w As Long, x As Integer, y As Integer, width As Integer, height As Integer) As Integer
     Private Declare Function XFlush Lib "libX11" (d As IntPtr) As Integer
+    Private Declare Function XKeysymToKeycode Lib "libX11" (d As IntPtr, keysym As Long) As Byte
 
     Private ReadOnly d As IntPtr = XOpenDisplay(IntPtr.Zero)
     Private ReadOnly others As List(Of Long) = Inside(XDefaultRootWindow(d))
     Private ReadOnly run As Process
 
+    ''' <summary>Starts the program, answers No to its Setup Wizard question and waits for its main window.</summary>
     Public Sub New(home As String)
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PhotoShield.exe") & """") With {.UseShellExecute = False}
         For Each name As String In {"HOME", "XDG_DATA_HOME", "TMPDIR"}
             start.EnvironmentVariables(name) = home
         Next
         run = Process.Start(start)
+        Try
+            Click(Find("No"))
+            Bounds()
+        Catch
+            Dispose()
+            Throw
+        End Try
     End Sub
 
     ''' <summary>The windows inside w, bottom first.</summary>
@@ -230,14 +301,27 @@ Friend Class SecondRun
 
     ''' <summary>Moves the pointer to x, y in window w and clicks the left button there.</summary>
     Public Sub Click(w As Long, Optional x As Integer = 5, Optional y As Integer = 5)
-        For Each type As Integer In {6, 4, 5} ' MotionNotify, ButtonPress, ButtonRelease
-            Dim ev(23) As Long
-            ev(0) = type : ev(2) = 1 : ev(3) = d.ToInt64() : ev(4) = w : ev(5) = XDefaultRootWindow(d) : ev(8) = x Or (CLng(y) << 32) : ev(11) = 1
-            If type <> 6 Then ev(10) = (1L << 32) Or If(type = 5, 256, 0)
-            XSendEvent(d, w, 1, If(type = 6, 64, If(type = 4, 4, 8)), ev)
-            XFlush(d)
-            Threading.Thread.Sleep(300)
+        Send(w, 6, 64, 0, x Or (CLng(y) << 32)) ' MotionNotify
+        Send(w, 4, 4, 1L << 32, x Or (CLng(y) << 32)) ' ButtonPress, button 1
+        Send(w, 5, 8, (1L << 32) Or 256, x Or (CLng(y) << 32)) ' ButtonRelease
+    End Sub
+
+    ''' <summary>Clicks window w and presses the keys (X key symbols) there.</summary>
+    Public Sub Keys(w As Long, ParamArray keysyms As Long())
+        Click(w)
+        For Each key As Long In keysyms
+            Send(w, 2, 1, CLng(XKeysymToKeycode(d, key)) << 32) ' KeyPress
+            Send(w, 3, 2, CLng(XKeysymToKeycode(d, key)) << 32) ' KeyRelease
         Next
+    End Sub
+
+    ''' <summary>Sends an X pointer or key event (XButtonEvent/XKeyEvent) of type to window w.</summary>
+    Private Sub Send(w As Long, type As Integer, mask As Long, buttonOrKey As Long, Optional xy As Long = 0)
+        Dim ev(23) As Long
+        ev(0) = type : ev(2) = 1 : ev(3) = d.ToInt64() : ev(4) = w : ev(5) = XDefaultRootWindow(d) : ev(8) = xy : ev(10) = buttonOrKey : ev(11) = 1
+        XSendEvent(d, w, 1, mask, ev)
+        XFlush(d)
+        Threading.Thread.Sleep(200)
     End Sub
 
     ''' <summary>Opens the drop-down list of combo and clicks its item index.</summary>
@@ -270,11 +354,14 @@ Friend Class SecondRun
 
     ''' <summary>Closes the main window as a window manager does, and waits for the program to end.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim ev(23) As Long
-        ev(0) = 33 : ev(4) = Main() : ev(5) = XInternAtom(d, "WM_PROTOCOLS", 0) : ev(6) = 32 : ev(7) = XInternAtom(d, "WM_DELETE_WINDOW", 0)
-        XSendEvent(d, ev(4), 0, 0, ev)
-        XFlush(d)
-        If Not run.WaitForExit(30000) Then run.Kill()
-        XCloseDisplay(d)
+        Try
+            Dim ev(23) As Long
+            ev(0) = 33 : ev(4) = Mine().FirstOrDefault(Function(w) Caption(w) Like "PhotoShield - *") : ev(5) = XInternAtom(d, "WM_PROTOCOLS", 0) : ev(6) = 32 : ev(7) = XInternAtom(d, "WM_DELETE_WINDOW", 0)
+            If ev(4) <> 0 Then XSendEvent(d, ev(4), 0, 0, ev)
+            XFlush(d)
+        Finally
+            If Not run.WaitForExit(30000) Then run.Kill()
+            XCloseDisplay(d)
+        End Try
     End Sub
 End Class

@@ -45,15 +45,18 @@ Public Class DownloadTests
         Dim base As String = Photos.Folder("base2")
         App.OnUi(Function(f) f.BeginInvoke(Sub() f.chkCleanup.Checked = True))
         Assert.StartsWith("Selecting this option will delete", App.Answer("Yes"))
-        Download(camera, base, Sub(f)
-                                   f.optBaseOther.Checked = True
-                                   f.txtBaseOther.Text = "Trip"
-                                   f.chkAppendDesc.Checked = False
-                               End Sub)
-        Assert.StartsWith("You have selected the Cleanup feature", App.Answer("Yes", 30))
-        Assert.StartsWith("Are you sure you want to delete all of the images?", App.Answer("Yes"))
-        Assert.Equal("The Download completed successfully.", App.Answer("OK"))
-        App.OnUi(Function(f) f.BeginInvoke(Sub() f.chkCleanup.Checked = False))
+        Try
+            Download(camera, base, Sub(f)
+                                       f.optBaseOther.Checked = True
+                                       f.txtBaseOther.Text = "Trip"
+                                       f.chkAppendDesc.Checked = False
+                                   End Sub)
+            Assert.StartsWith("You have selected the Cleanup feature", App.Answer("Yes", 30))
+            Assert.StartsWith("Are you sure you want to delete all of the images?", App.Answer("Yes"))
+            Assert.Equal("The Download completed successfully.", App.Answer("OK"))
+        Finally
+            App.OnUi(Function(f) f.BeginInvoke(Sub() f.chkCleanup.Checked = False))
+        End Try
         Assert.Equal({"a0.jpg"}, Photos.Names(base & "\Trip"))
         Assert.Empty(Photos.Names(camera))
     End Sub

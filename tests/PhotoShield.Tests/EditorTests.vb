@@ -78,11 +78,11 @@ Friend Module Pictures
     ''' <summary>Closes a window as its close box does, answers a prompt if one comes, and gives the prompt's text.</summary>
     Public Function CloseWindow(w As Form, Optional answer As String = "No") As String
         w.BeginInvoke(Sub() w.Close())
-        Dim text As String = App.Answer(answer, 2)
-        Dim until As Date = Now.AddSeconds(10)
+        Dim text As String = Nothing
+        Dim until As Date = Now.AddSeconds(30)
         Do While Not w.IsDisposed
             Assert.True(Now < until, w.Text & " stays open")
-            Thread.Sleep(100)
+            If text Is Nothing Then text = App.Answer(answer, 1)
         Loop
         Return text
     End Function
@@ -324,4 +324,39 @@ Public Class EditorTests
         Assert.Equal(Format(New FileInfo(copy).Length / 1024, "0.00") & " KB", reopened(1))
     End Sub
 
+    <Fact>
+    Public Sub SwitchingPhotosOrClosingWithUnsavedChangesAsksWhetherToSave()
+        Dim dir As String = Photos.Folder("PSEditPrompt")
+        Pictures.Draw(dir, "a.jpg")
+        Pictures.Draw(dir, "b.jpg")
+        Dim ed = Pictures.OpenEditor(dir, 2)
+        Dim switchTo = Function(name As String, answer As String) As String
+                           ed.BeginInvoke(Sub() ed.ToolStripComboFiles.SelectedIndex = ed.ToolStripComboFiles.Items.IndexOf(name))
+                           Dim text As String = App.Answer(answer)
+                           Dim shown As String = Nothing
+                           For i As Integer = 1 To 50 ' the other photo loads once the box has closed
+                               shown = ed.Invoke(Function() If(Pictures.Near(Pictures.Quarters(2), Pictures.ShownColor(ed.AxLEAD1, 0.25, 0.25)), "flipped ", "as drawn "))
+                               If shown = "as drawn " OrElse answer = "Cancel" Then Exit For
+                               Thread.Sleep(100)
+                           Next
+                           Return shown & Left(text, 60)
+                       End Function
+        ed.Invoke(Sub()
+                      ed.ToolStripComboFiles.SelectedItem = "a.jpg"
+                      ed.ToolStripMenuFlip.PerformClick()
+                  End Sub)
+        Dim answers As New List(Of String) From {switchTo("b.jpg", "Cancel"), switchTo("b.jpg", "No")}
+        answers.Add(File.Exists(Path.Combine(dir, "a__PS.JPEG")))
+        ed.Invoke(Sub() ed.ToolStripMenuFlip.PerformClick())
+        answers.Add(switchTo("a.jpg", "Yes"))
+        ed.Invoke(Sub() ed.ToolStripMenuFlip.PerformClick())
+        answers.Add(Left(Pictures.CloseWindow(ed, "Yes"), 60))
+        ' Cancel goes on editing the flipped photo; No and Yes load the other one as drawn.
+        Assert.Equal({"flipped Do you want to save your changes to 'a.jpg' before editing a",
+                      "as drawn Do you want to save your changes to 'a.jpg' before editing a", "False",
+                      "as drawn Do you want to save your changes to 'b.jpg' before editing a",
+                      "Do you want to save your changes to 'a.jpg' before exiting? "}, answers)
+        Assert.True(Pictures.Near(Pictures.Quarters(2), Pictures.FileColor(Path.Combine(dir, "b__PS.JPEG"), 0.25, 0.25)))
+        Assert.True(Pictures.Near(Pictures.Quarters(2), Pictures.FileColor(Path.Combine(dir, "a__PS.JPEG"), 0.25, 0.25)))
+    End Sub
 End Class

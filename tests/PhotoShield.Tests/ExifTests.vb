@@ -68,4 +68,28 @@ Public Class ExifTests
         Assert.False(tip.Contains("PS-10"), tip)
     End Sub
 
+    <Fact>
+    Public Sub TheChooserListsEachNamedFieldOnceTickedAsSetAndCancelKeepsTheSetting()
+        Dim before As String() = App.OnUi(Function(f) PhotoShield.My.Settings.ExifProperties.Cast(Of String).ToArray())
+        Dim chooser = TickShowExif()
+        Dim listed As Object() = chooser.Invoke(Function()
+                                                    Dim r = New Object() {chooser.lstExif.Items.Cast(Of String).ToArray(), chooser.lstExif.CheckedItems.Cast(Of String).ToArray()}
+                                                    For i As Integer = 0 To chooser.lstExif.Items.Count - 1
+                                                        chooser.lstExif.SetItemChecked(i, True)
+                                                    Next
+                                                    chooser.btnCancel.PerformClick()
+                                                    Return r
+                                                End Function)
+        Do While Not chooser.IsDisposed
+            Thread.Sleep(100)
+        Loop
+        Dim after As String() = App.OnUi(Function(f) PhotoShield.My.Settings.ExifProperties.Cast(Of String).ToArray())
+        Untick(before)
+        Dim names As String() = listed(0)
+        Assert.Equal(names.Distinct(), names)
+        Assert.Equal({"Artist", "Copyright", "Date time"}, names.Take(3))
+        Assert.Contains("Scene capture", names)
+        Assert.Equal({"Date time", "Make", "Model"}, CType(listed(1), String()).Take(3))
+        Assert.Equal(before, after)
+    End Sub
 End Class

@@ -107,17 +107,8 @@ Public Class ShareTests
                 bmp.Save(Path.Combine(dir, Path.GetFileNameWithoutExtension(photo) & "__PS.JPEG"), Imaging.ImageFormat.Jpeg)
             End Using
         Next
-        App.OnUi(Function(f)
-                     f.txtShareFolder.Text = dir
-                     App.Click(f.ToolStrip1.Items(6))
-                     Return True
-                 End Function)
-        For i As Integer = 1 To 100
-            If App.OnUi(Function(f) Not f.PreviewPanel3.Busy AndAlso f.PreviewPanel3.ThumbCount = 2) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
+        Pictures.ShowFolder(6, dir, 2)
         Return App.OnUi(Function(f)
-                            f.btnSelectAllShare.PerformClick()
                             Dim files As String() = Nothing
                             f.PreviewPanel3.SelectedImages(files)
                             Return Path.GetFileNameWithoutExtension(files(0).Replace("\", "/"))

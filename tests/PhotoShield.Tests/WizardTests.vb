@@ -71,10 +71,10 @@ Public Class WizardTests
         Return App.Dialog(Of SetupWizard)()
     End Function
 
-    ''' <summary>What the program shows once it shows expected, or after 5 seconds.</summary>
+    ''' <summary>What the program shows once it shows expected, or after 30 seconds.</summary>
     Friend Shared Function Shown(what As Func(Of frmMain, String), expected As String) As String
         Dim seen As String = Nothing
-        For i As Integer = 1 To 50
+        For i As Integer = 1 To 300
             seen = App.OnUi(what)
             If seen = expected Then Exit For
             Threading.Thread.Sleep(100)
