@@ -320,7 +320,7 @@ Public Class CatalogTests
     End Sub
 
     ''' <summary>The thumbnails of a preview panel once it has loaded them all.</summary>
-    Private Shared Function Loaded(panel As Func(Of frmMain, PreviewPanel)) As Thumb()
+    Friend Shared Function Loaded(panel As Func(Of frmMain, PreviewPanel)) As Thumb()
         For i As Integer = 1 To 300
             If Not App.OnUi(Function(f) panel(f).BackgroundWorker1.IsBusy OrElse panel(f).BackgroundWorker2.IsBusy) Then Exit For
             Threading.Thread.Sleep(100)

@@ -281,7 +281,7 @@ Public Class PrintTests
     ''' </summary>
     Private Shared Function PrintScreen(folder As String, size As Integer, more As Action(Of PhotoShield.frmMain)) As String
         ' A load still running keeps the screen on the folder it shows.
-        Wait(Function() App.OnUi(Function(f) Not f.PreviewPanel1.BackgroundWorker1.IsBusy AndAlso Not f.PreviewPanel1.BackgroundWorker2.IsBusy))
+        CatalogTests.Loaded(Function(f) f.PreviewPanel1)
         App.OnUi(Function(f)
                      App.Click(f.ToolStrip1.Items(7))
                      f.chkShowPrintDialog.Checked = False
