@@ -130,6 +130,7 @@ Public Class CameraTests
                      w.BeginInvoke(Sub() w.ButtonBrowseSource.PerformClick())
                  End Sub)
         Choose(True)
+        WizardTests.Shown(Function(f) w.TextBoxSource.Text, "*Digital Camera")
         w.Invoke(Sub() w.BeginInvoke(Sub() w.ButtonBrowseBase.PerformClick()))
         App.ChooseFolder(base)
         WizardTests.Shown(Function(f) w.TextBoxBase.Text, base)
