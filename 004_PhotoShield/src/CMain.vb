@@ -2217,9 +2217,9 @@ exit_sub:
             If Find.chkSelectDate.Checked Then
                 If i > 0 Then strWHERE &= " AND "
                 ' Both bounds are cut to midnight by .Date and written as # literals through the
-                ' current culture's ToString. A FileDate later in the day on the end date is
-                ' therefore above the upper bound.
-                strWHERE &= " Photo.FileDate >= #" & Find.dtpStart.Value.Date.ToString & "# AND Photo.FileDate <= #" & Find.dtpEnd.Value.Date.ToString & "#"
+                ' current culture's ToString. The upper bound is the midnight after the end date,
+                ' so photos taken during the end date are found.
+                strWHERE &= " Photo.FileDate >= #" & Find.dtpStart.Value.Date.ToString & "# AND Photo.FileDate < #" & Find.dtpEnd.Value.Date.AddDays(1).ToString & "#"
                 If strWHEREReport.Length > 0 Then
                     ' Date and description are prepended to the report, so they appear ahead of
                     ' the list criteria in the title.

@@ -480,7 +480,7 @@ Public Class PreviewPanel
 
         Dim fdaFolder As New PhotoShieldDataSetTableAdapters.FolderTableAdapter
         fdaFolder.ClearBeforeFill = True
-        FolderTable = fdaFolder.GetDataByFolderName(strFolder)
+        FolderTable = fdaFolder.GetDataByFolderName(CCatalog.FolderName(strFolder))
 
         For Each FolderRow In FolderTable
             intFolderID = FolderRow.FolderID

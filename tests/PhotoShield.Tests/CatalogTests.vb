@@ -80,7 +80,7 @@ Public Class CatalogTests
                                                               Pick(d.lstFolders, dir, other)
                                                               d.chkSelectDate.Checked = True
                                                               d.dtpStart.Value = #3/1/2019#
-                                                              d.dtpEnd.Value = #4/30/2019#
+                                                              d.dtpEnd.Value = #4/1/2019#
                                                           End Sub).Skip(1))
     End Sub
 
@@ -194,18 +194,8 @@ Public Class CatalogTests
         Dim root As String = Photos.Folder("sync")
         Photos.Make("sync/one", #10/1/2019 10:00:00 AM#, #10/2/2019 10:00:00 AM#)
         Photos.Make("sync/two", #10/3/2019 10:00:00 AM#)
-        For pass As Integer = 1 To 2
-            App.OnUi(Function(f)
-                         App.Click(f.ToolStrip1.Items(4))
-                         f.TabControl1.SelectedTab = f.TabPage2
-                         f.StatusStrip1.Items("ProgressText").Text = ""
-                         f.BeginInvoke(Sub() f.btnCatalogSynch.PerformClick())
-                         Return True
-                     End Function)
-            Assert.StartsWith("Please select the root folder", App.Answer("OK"))
-            App.ChooseFolder(root)
-            Finished("Catalog...")
-        Next
+        Sync(root)
+        Sync(root)
         Dim rows As New List(Of String)
         Dim folders As New PhotoShieldDataSet.FolderDataTable
         Dim adapter As New PhotoTableAdapter
@@ -222,6 +212,28 @@ Public Class CatalogTests
         rows.Sort()
         Assert.Equal({"/one/a0.jpg 2019-10-01", "/one/a1.jpg 2019-10-02", "/two/a0.jpg 2019-10-03"}, rows)
         Assert.Equal("[Evaluation Version]", App.OnUi(Function(f) f.lblHelpSerialNumber.Text))
+    End Sub
+
+    <Fact>
+    Public Sub SyncAfterDownloadCataloguesNoFolderOrPhotoASecondTime()
+        Dim camera As String = Photos.Make("syncdl", #11/1/2019 10:00:00 AM#, #11/2/2019 10:00:00 AM#)
+        Dim base As String = Photos.Folder("syncdlbase")
+        DownloadTests.Download(camera, base, Sub(f)
+                                                 f.optBaseLatest.Checked = True
+                                                 f.chkAppendDesc.Checked = False
+                                             End Sub)
+        Assert.Equal("The Download completed successfully.", App.Answer("OK", 30))
+        Sync(base)
+        Dim folders As New PhotoShieldDataSet.FolderDataTable
+        Call New FolderTableAdapter().Fill(folders)
+        Dim ours As New List(Of PhotoShieldDataSet.FolderRow)
+        For Each folder As PhotoShieldDataSet.FolderRow In folders
+            If folder.FolderName.StartsWith(base) Then ours.Add(folder)
+        Next
+        Assert.Equal(1, ours.Count)
+        For Each file As String In {"a0.jpg", "a1.jpg"}
+            Assert.Equal(1, New PhotoTableAdapter().GetDataByFolderAndPhoto(ours(0).FolderID, file).Rows.Count)
+        Next
     End Sub
 
     <Fact>
@@ -349,6 +361,20 @@ Public Class CatalogTests
             Return Math.Round(c.R / 10) * 10 & "," & Math.Round(c.G / 10) * 10 & "," & Math.Round(c.B / 10) * 10
         End Using
     End Function
+
+    ''' <summary>Runs Catalog Sync on the root folder as a user does, and waits for its end.</summary>
+    Private Shared Sub Sync(root As String)
+        App.OnUi(Function(f)
+                     App.Click(f.ToolStrip1.Items(4))
+                     f.TabControl1.SelectedTab = f.TabPage2
+                     f.StatusStrip1.Items("ProgressText").Text = ""
+                     f.BeginInvoke(Sub() f.btnCatalogSynch.PerformClick())
+                     Return True
+                 End Function)
+        Assert.StartsWith("Please select the root folder", App.Answer("OK"))
+        App.ChooseFolder(root)
+        Finished("Catalog...")
+    End Sub
 
     ''' <summary>Waits until the task that shows text in the status bar has ended.</summary>
     Private Shared Sub Finished(text As String)
