@@ -102,10 +102,11 @@ Public Class CGraphics
 
 
         ' sx, sy, srcw and srch are in original pixels; the whole scaled bitmap is the
-        ' destination.
+        ' destination. The whole picture is drawn, placed so that the source rectangle covers the
+        ' destination, because Mono's GDI+ draws a source rectangle as if it started at 0,0.
         Scr1 = New Rectangle(0, 0, QualityFactor * NewWidth, QualityFactor * NewHeight)
 
-        NewImageG.DrawImage(OldBitmap, Scr1, sx, sy, srcw, srch, GraphicsUnit.Pixel)
+        NewImageG.DrawImage(OldBitmap, New RectangleF(-sx * Scr1.Width / srcw, -sy * Scr1.Height / srch, NewWidth * Scr1.Width / srcw, NewHeight * Scr1.Height / srch))
 
         If bRotate = True Then
 

@@ -59,6 +59,35 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub PrintSelectedCropsPhotosOfAnotherShapeToFillTheirCellsAboutTheirCentres()
+        Dim folder As String = Photos.Folder("shapes")
+        For Each shape As Size In {New Size(300, 800), New Size(800, 300)}
+            Using bmp As New Bitmap(shape.Width, shape.Height), g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(If(shape.Width < shape.Height, Color.Red, Color.Blue))
+                g.FillRectangle(Brushes.Lime, shape.Width \ 2 - 40, shape.Height \ 2 - 40, 80, 80)
+                bmp.Save(Path.Combine(folder, shape.Width & "x" & shape.Height & ".jpg"), Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        ' Each photo is cropped to its cell about its centre, the wide one turned: its middle (lime)
+        ' at the middle of the cell and its background (red, blue) in every corner.
+        For Each size As Integer In {5, 0}
+            PrintScreen(folder, size, Sub(f) f.chkPrintDates.Checked = False)
+            Dim pdf As String = Printed(Sub(f) f.btnPrint.PerformClick(), "The Print completed successfully.")(0)
+            Dim seen As New List(Of String)
+            If size = 5 Then ' 8x10: one 8 x 10 in cell a page, centred on A4
+                seen.Add(Cell(Picture(pdf, 1), 0.135, 0.845, 8, 10))
+                seen.Add(Cell(Picture(pdf, 2), 0.135, 0.845, 8, 10))
+            Else ' Wallet: 2 x 3 in cells, three across, centred
+                Dim page As Bitmap = Picture(pdf, 1)
+                seen.Add(Cell(page, 1.135, 1.345, 2, 3))
+                seen.Add(Cell(page, 3.135, 1.345, 2, 3))
+            End If
+            seen.Sort()
+            Assert.Equal({"1 0 0 0 0", "1 2 2 2 2"}, seen)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub TheConfigScreenListsTheInstalledPrintersAndTheChoicesAreKept()
         Dim installed As New List(Of String)
         For Each printer As String In Printing.PrinterSettings.InstalledPrinters
@@ -381,6 +410,15 @@ Public Class PrintTests
         IO.File.Delete(png)
     End Function
 
+    ''' <summary>
+    ''' The palette indexes at the middle and near the four corners of the photo in the cell x, y,
+    ''' w, h (inches, inside the 0.1 in border).
+    ''' </summary>
+    Private Shared Function Cell(page As Bitmap, x As Double, y As Double, w As Double, h As Double) As String
+        Dim at = Function(px As Double, py As Double) Which(Pixel(page, px, py)).ToString()
+        Return Join({at(x + w / 2, y + h / 2), at(x + 0.3, y + 0.3), at(x + w - 0.3, y + 0.3), at(x + 0.3, y + h - 0.3), at(x + w - 0.3, y + h - 0.3)})
+    End Function
+
     ''' <summary>The colour at x, y inches on a page.</summary>
     Private Shared Function Pixel(page As Bitmap, x As Double, y As Double) As Color
         Return page.GetPixel(CInt(x * page.HorizontalResolution), CInt(y * page.VerticalResolution))
@@ -396,7 +434,7 @@ Public Class PrintTests
     End Function
 
     Private Shared Function Run(cmd As String, args As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo(cmd, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New ProcessStartInfo(cmd, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
             Dim out As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
             Return out
