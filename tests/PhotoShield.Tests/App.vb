@@ -13,12 +13,23 @@ Public Module App
     Private mMain As PhotoShield.frmMain
     ''' <summary>The main window's title right after the start, before any test changed the screen.</summary>
     Public StartTitle As String
+    ''' <summary>
+    ''' What the program handed to the desktop's opener, a line each: the tests put an xdg-open
+    ''' ahead on the PATH that only writes it here, so no test opens a page or reaches a host.
+    ''' </summary>
+    Public ReadOnly Opened As String = IO.Path.Combine(IO.Path.GetTempPath(), "PhotoShieldTests-opener", "opened.txt")
 
     ''' <summary>The running program's main window, started on first use.</summary>
     Public Function Main() As PhotoShield.frmMain
         SyncLock GetType(App)
             If mMain Is Nothing Then
                 Seed()
+                Dim opener As String = IO.Path.GetDirectoryName(Opened)
+                IO.Directory.CreateDirectory(opener)
+                IO.File.Delete(Opened)
+                IO.File.WriteAllText(IO.Path.Combine(opener, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & Opened & """" & vbLf)
+                Diagnostics.Process.Start("chmod", "+x """ & IO.Path.Combine(opener, "xdg-open") & """").WaitForExit()
+                Environment.SetEnvironmentVariable("PATH", opener & ":" & Environment.GetEnvironmentVariable("PATH"))
                 Dim entry As MethodInfo = GetType(PhotoShield.frmMain).Assembly.EntryPoint
                 Dim ui As New Thread(Sub() entry.Invoke(Nothing, New Object() {New String() {}}))
                 ui.SetApartmentState(ApartmentState.STA)
@@ -31,6 +42,11 @@ Public Module App
             End If
             Return mMain
         End SyncLock
+    End Function
+
+    ''' <summary>Waits up to 10 s for the program to hand what (a document or URL) to the desktop's opener.</summary>
+    Public Function Opens(what As String) As Boolean
+        Return SpinWait.SpinUntil(Function() IO.File.Exists(Opened) AndAlso Array.IndexOf(IO.File.ReadAllLines(Opened), what) >= 0, 10000)
     End Function
 
     ''' <summary>A new catalogue beside the program with one entry in each list.</summary>

@@ -58,9 +58,21 @@ Public Class CameraTests
         Dim dest As String = base & "\2021-08-03"
         Assert.Equal({"a0.jpg", "a1.jpg"}, Photos.Names(dest))
         Assert.Equal(2, Photos.Names(camera).Length)
-        Dim folder = New FolderTableAdapter().GetDataByFolderName(dest)
+        Dim folder = New FolderTableAdapter().GetDataByFolderName(CCatalog.FolderName(dest))
         Assert.Equal(1, folder.Rows.Count)
         For Each name As String In {"a0.jpg", "a1.jpg"}
+            Assert.Equal(1, New PhotoTableAdapter().GetDataByFolderAndPhoto(folder(0).FolderID, name).Rows.Count)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PicturesNamedInUpperAndLowerCaseAreAllCatalogued()
+        Dim camera As String = Photos.Make("wiacase", #8/9/2021#, #8/9/2021#)
+        File.Move(Path.Combine(camera, "a1.jpg"), Path.Combine(camera, "DSC_0001.JPG"))
+        Dim base As String = Photos.Folder("wiabasecase")
+        Assert.Equal("The Download completed successfully.", Download(camera, base, Sub(f) f.optBaseOther.Checked = True))
+        Dim folder = New FolderTableAdapter().GetDataByFolderName(CCatalog.FolderName(base & "\Holiday"))
+        For Each name As String In {"a0.jpg", "DSC_0001.JPG"}
             Assert.Equal(1, New PhotoTableAdapter().GetDataByFolderAndPhoto(folder(0).FolderID, name).Rows.Count)
         Next
     End Sub
@@ -94,7 +106,7 @@ Public Class CameraTests
         End Try
         Dim dest As String = base & "\Holiday"
         Assert.Equal({"a0.jpg", "b0.png"}, Photos.Names(dest))
-        Dim folder = New FolderTableAdapter().GetDataByFolderName(dest)
+        Dim folder = New FolderTableAdapter().GetDataByFolderName(CCatalog.FolderName(dest))
         Assert.Equal(1, New PhotoTableAdapter().GetDataByFolderAndPhoto(folder(0).FolderID, "a0.jpg").Rows.Count)
         Assert.Equal(0, New PhotoTableAdapter().GetDataByFolderAndPhoto(folder(0).FolderID, "b0.png").Rows.Count)
     End Sub

@@ -217,7 +217,7 @@ Friend Class SecondRun
 
     Private ReadOnly d As IntPtr = XOpenDisplay(IntPtr.Zero)
     Private ReadOnly others As List(Of Long) = Inside(XDefaultRootWindow(d))
-    Private ReadOnly run As Process
+    Private ReadOnly run As Diagnostics.Process
 
     ''' <summary>Starts the program, answers No to its Setup Wizard question and waits for its main window.</summary>
     Public Sub New(home As String)
@@ -225,7 +225,7 @@ Friend Class SecondRun
         For Each name As String In {"HOME", "XDG_DATA_HOME", "TMPDIR"}
             start.EnvironmentVariables(name) = home
         Next
-        run = Process.Start(start)
+        run = Diagnostics.Process.Start(start)
         Try
             Click(Find("No"))
             Bounds()

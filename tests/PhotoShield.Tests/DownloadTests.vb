@@ -17,7 +17,7 @@ Public Class DownloadTests
         Dim dest As String = base & "\2021-05-06 Party"
         Assert.Equal({"a0.jpg", "a1.jpg"}, Photos.Names(dest))
         Assert.Equal(2, Photos.Names(camera).Length)
-        Dim folders = New FolderTableAdapter().GetDataByFolderName(dest)
+        Dim folders = New FolderTableAdapter().GetDataByFolderName(PhotoShield.CCatalog.FolderName(dest))
         Assert.Equal(1, folders.Rows.Count)
         Dim photo = New PhotoTableAdapter().GetDataByFolderAndPhoto(folders(0).FolderID, "a1.jpg")
         Assert.Equal(#5/6/2021 11:30:00 AM#, photo(0).FileDate)
@@ -37,6 +37,34 @@ Public Class DownloadTests
             Assert.Equal("The Download completed successfully.", App.Answer("OK", 30))
         Next
         Assert.Equal({"a0.jpg", "a1.jpg"}, Photos.Names(base & "\2017-02-03"))
+    End Sub
+
+    <Fact>
+    Public Sub PhotosNamedInUpperCaseAreCopiedCataloguedAndPreviewed()
+        Dim camera As String = Photos.Make("cameraupper", #6/1/2022 10:00:00 AM#, #6/2/2022 10:00:00 AM#)
+        For i As Integer = 0 To 1
+            File.Move(Path.Combine(camera, "a" & i & ".jpg"), Path.Combine(camera, "DSC_000" & i & ".JPG"))
+        Next
+        Dim base As String = Photos.Folder("baseupper")
+        Download(camera, base, Sub(f)
+                                   f.optBaseLatest.Checked = True
+                                   f.chkAppendDesc.Checked = False
+                               End Sub)
+        Assert.Equal("The Download completed successfully.", App.Answer("OK", 30))
+        Dim dest As String = base & "\2022-06-02"
+        Assert.Equal({"DSC_0000.JPG", "DSC_0001.JPG"}, Photos.Names(dest))
+        Dim folder = New FolderTableAdapter().GetDataByFolderName(PhotoShield.CCatalog.FolderName(dest))
+        For Each name As String In {"DSC_0000.JPG", "DSC_0001.JPG"}
+            Assert.Equal(1, New PhotoTableAdapter().GetDataByFolderAndPhoto(folder(0).FolderID, name).Rows.Count)
+        Next
+        CatalogTests.Loaded(Function(f) f.PreviewPanel1) ' a load still running keeps the screen on the folder it shows
+        App.OnUi(Function(f)
+                     App.Click(f.ToolStrip1.Items(5))
+                     Return True
+                 End Function)
+        Dim shown = Array.ConvertAll(CatalogTests.Loaded(Function(f) f.PreviewPanel1), Function(t) t.FileName)
+        Array.Sort(shown)
+        Assert.Equal({dest & "\DSC_0000.JPG", dest & "\DSC_0001.JPG"}, shown)
     End Sub
 
     <Fact>
@@ -65,7 +93,7 @@ Public Class DownloadTests
     ''' Sets the Download screen to copy camera into base, named as naming sets it, and starts
     ''' Download; returns the new folder's name as the screen shows it beforehand.
     ''' </summary>
-    Private Shared Function Download(camera As String, base As String, naming As Action(Of PhotoShield.frmMain)) As String
+    Friend Shared Function Download(camera As String, base As String, naming As Action(Of PhotoShield.frmMain)) As String
         Return App.OnUi(Function(f)
                             App.Click(f.ToolStrip1.Items(1))
                             f.optRemovable.Checked = True
@@ -80,7 +108,7 @@ End Class
 
 ''' <summary>Small JPEGs made for the tests, each with its own file date.</summary>
 Friend Module Photos
-    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "PhotoShieldTests-" & Process.GetCurrentProcess().Id)
+    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "PhotoShieldTests-" & Diagnostics.Process.GetCurrentProcess().Id)
 
     ''' <summary>A new empty folder.</summary>
     Public Function Folder(name As String) As String

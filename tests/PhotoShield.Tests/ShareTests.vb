@@ -22,6 +22,8 @@ Public Class ShareTests
         Dim first As String = ShowOnShare("web")
         Dim album As String = Web(2, 3)
         Assert.Equal({first & "_full.jpg", first & "_thumb.jpg", "index.html"}, Photos.Names(album))
+        Assert.True(App.Opens(Path.Combine(album, "index.html")))
+        Assert.True(App.OnUi(Function(f) f.Visible))
         Assert.Equal(New Size(640, 320), SizeOf(Path.Combine(album, first & "_full.jpg")))
         Assert.Equal(New Size(120, 60), SizeOf(Path.Combine(album, first & "_thumb.jpg")))
         Assert.Equal({"<HTML>", "<HEAD>", "<TITLE>Photo Album</TITLE>", "</HEAD>", "<BODY>", "<TABLE BORDER=0 CELLPADDING=8>", "<TR>",
@@ -131,23 +133,23 @@ Public Class ShareTests
     End Function
 
     ''' <summary>
-    ''' Clicks Web with the size indexes given (4 across) and chooses a new empty folder; returns it.
-    ''' The click runs through BeginInvoke, which keeps the exception of the program's last step,
-    ''' opening index.html through the shell, which Mono cannot do.
+    ''' Clicks Web with the size indexes given (4 across) and chooses a new empty folder; returns it
+    ''' once the click, whose last step opens index.html, has ended without an error.
     ''' </summary>
     Private Shared Function Web(thumb As Integer, full As Integer) As String
         Dim album As String = Photos.Folder("album" & thumb & full)
-        App.OnUi(Function(f)
-                     f.optWeb.Checked = True
-                     f.cmbWebThumbSize.SelectedIndex = thumb
-                     f.cmbWebFullSize.SelectedIndex = full
-                     f.cmbWebAcross.SelectedIndex = 3
-                     Return f.BeginInvoke(Sub() f.btnWeb.PerformClick())
-                 End Function)
+        Dim click As IAsyncResult = App.OnUi(Function(f)
+                                                 f.optWeb.Checked = True
+                                                 f.cmbWebThumbSize.SelectedIndex = thumb
+                                                 f.cmbWebFullSize.SelectedIndex = full
+                                                 f.cmbWebAcross.SelectedIndex = 3
+                                                 Return f.BeginInvoke(Sub() f.btnWeb.PerformClick())
+                                             End Function)
         Assert.StartsWith("Please select an empty folder for the web site files.", App.Answer("OK"))
         App.ChooseFolder(album)
         Assert.StartsWith("The evaluation version of PhotoShield only allows you to use 1 picture for the Web.", App.Answer("OK", 30))
         Assert.Equal("The Web completed successfully.", App.Answer("OK", 30))
+        App.Main().EndInvoke(click)
         Return album
     End Function
 

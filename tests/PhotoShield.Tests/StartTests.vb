@@ -31,6 +31,17 @@ Public Class StartTests
         Assert.Matches("^\d+\.\d+\.\d+\.\d+$", screens(9))
     End Sub
 
+    <Fact>
+    Public Sub TheWebSiteButtonHandsTheSiteToTheDesktopsOpenerAndTheProgramGoesOn()
+        Dim click As IAsyncResult = App.OnUi(Function(f)
+                                                 App.Click(f.ToolStrip1.Items(8))
+                                                 Return f.BeginInvoke(Sub() f.btnWWW.PerformClick())
+                                             End Function)
+        App.Main().EndInvoke(click)
+        Assert.True(App.Opens("http://www.DorteTix.example"))
+        Assert.True(App.OnUi(Function(f) f.Visible))
+    End Sub
+
     Private Shared Function Listed(list As ListBox) As String
         Dim items As New List(Of String)
         For Each item As Object In list.Items
