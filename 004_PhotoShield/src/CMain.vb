@@ -200,6 +200,11 @@ Public Class CMain
         fMain.dgvPlaces.Columns("PlaceName").HeaderText = "Place Name"
         fMain.dgvPlaces.Columns("PlaceName").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
+        For Each tbl As DataTable In New DataTable() {ds._Event, ds.Person, ds.Keyword, ds.Place}
+            AddHandler tbl.RowChanged, AddressOf ListRowChanged
+            AddHandler tbl.RowDeleted, AddressOf ListRowChanged
+        Next
+
         ' Binding a list selects its first row, so selections are cleared only after all lists are
         ' bound.
         CatalogClear()
@@ -2404,6 +2409,32 @@ exit_sub:
 
         Next
 
+    End Sub
+
+    ''' <summary>
+    ''' Writes the entries added, renamed or deleted in the Manage Lists grids to the catalogue. A
+    ''' change the catalogue refuses is shown, as the grids show their errors, and taken back.
+    ''' </summary>
+    Private Sub UpdateLists()
+        Try
+            eTa.Update(ds._Event)
+            pTa.Update(ds.Person)
+            kTa.Update(ds.Keyword)
+            plTa.Update(ds.Place)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            ds.RejectChanges()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A list row that a grid has added, changed or deleted is written to the catalogue once the
+    ''' change is done.
+    ''' </summary>
+    Private Sub ListRowChanged(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)
+        If e.Action = DataRowAction.Add Or e.Action = DataRowAction.Change Or e.Action = DataRowAction.Delete Then
+            fMain.BeginInvoke(New MethodInvoker(AddressOf UpdateLists))
+        End If
     End Sub
 
     Public Sub CatalogClear()

@@ -337,6 +337,18 @@ Partial Public Class frmMain
         MsgBox(e.Exception.Message, MsgBoxStyle.Exclamation)
     End Sub
 
+    ''' <summary>
+    ''' A cell edited in one of the four list grids ends the edit of its row, so that the row is
+    ''' written to the catalogue. A row the list refuses shows why, as the grids' errors do.
+    ''' </summary>
+    Private Sub dgvManageLists_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvEvents.CellEndEdit, dgvPeople.CellEndEdit, dgvKeywords.CellEndEdit, dgvPlaces.CellEndEdit
+        Try
+            CType(CType(sender, DataGridView).DataSource, BindingSource).EndEdit()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
     Private Sub cmbAction_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAction.SelectedIndexChanged
         ' The button caption mirrors the chosen action.
         btnAction.Text = cmbAction.Text

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Linq
 Imports System.Reflection
 Imports PhotoShield
 Imports PhotoShield.PhotoShieldDataSetTableAdapters
@@ -251,6 +252,40 @@ Public Class CatalogTests
         Assert.Equal({"Test Event", "Test Person", "Test Place", "Test Keyword"}, grids)
     End Sub
 
+    <Fact>
+    Public Sub AnEntryRenamedInItsGridIsKeptInTheCatalogueAndFoundThroughTheFindDialog()
+        Dim dir As String = Catalogue("renamed", #8/1/2019 10:00:00 AM#)
+        Link(dir, "a0.jpg", "Place")
+        Try
+            Edit(Function(f) f.dgvPlaces, "Test Place", "Grid Place")
+            Assert.True(Stored("Grid Place", New PlaceTableAdapter(), New PhotoShieldDataSet.PlaceDataTable))
+            Assert.Equal({"Photos with Folders: " & dir & " - Places: Grid Place", "a0.jpg"}, Find(Sub(d)
+                                                                                              Pick(d.lstFolders, dir)
+                                                                                              Pick(d.lstPlaces, "Grid Place")
+                                                                                          End Sub))
+        Finally
+            Edit(Function(f) f.dgvPlaces, "Grid Place", "Test Place")
+        End Try
+        Assert.True(Stored("Test Place", New PlaceTableAdapter(), New PhotoShieldDataSet.PlaceDataTable))
+    End Sub
+
+    <Fact>
+    Public Sub AnEntryDeletedInItsGridLeavesTheCatalogue()
+        ' An entry that the catalogue holds and the list shows.
+        Dim conn As New OleDb.OleDbConnection(PhotoShield.My.MySettings.Default.PhotoShieldConnectionString)
+        conn.Open()
+        Call New OleDb.OleDbCommand("INSERT INTO Event (EventName) VALUES ('Spare Event')", conn).ExecuteNonQuery()
+        conn.Close()
+        Dim spare As New PhotoShieldDataSet.EventDataTable
+        Call New EventTableAdapter().Fill(spare)
+        App.OnUi(Function(f)
+                     CType(CType(f.dgvEvents.DataSource, BindingSource).DataSource, PhotoShieldDataSet)._Event.Merge(spare)
+                     Return True
+                 End Function)
+        Delete("Spare Event")
+        Assert.False(Stored("Spare Event", New EventTableAdapter(), New PhotoShieldDataSet.EventDataTable, False))
+    End Sub
+
     ''' <summary>A new folder of photos, catalogued as a download catalogues it.</summary>
     Private Shared Function Catalogue(name As String, ParamArray dates As Date()) As String
         App.Main() ' its start makes a new catalogue
@@ -360,6 +395,48 @@ Public Class CatalogTests
             Dim c As Drawing.Color = bmp.GetPixel(t.Width \ 2, t.Height \ 2)
             Return Math.Round(c.R / 10) * 10 & "," & Math.Round(c.G / 10) * 10 & "," & Math.Round(c.B / 10) * 10
         End Using
+    End Function
+
+    ''' <summary>Shows a list grid on the Manage Lists tab and gives the row whose name is name.</summary>
+    Private Shared Function GridRow(f As frmMain, grid As DataGridView, name As String) As DataGridViewRow
+        App.Click(f.ToolStrip1.Items(4))
+        f.TabControl1.SelectedTab = f.TabPage3
+        f.TabControl2.SelectedTab = CType(grid.Parent, TabPage)
+        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = name)
+    End Function
+
+    ''' <summary>Types a new name over an entry's name in its grid, as a user does, and leaves the cell.</summary>
+    Private Shared Sub Edit(grid As Func(Of frmMain, DataGridView), name As String, newName As String)
+        App.OnUi(Function(f)
+                     Dim g As DataGridView = grid(f)
+                     Dim row As DataGridViewRow = GridRow(f, g, name)
+                     g.CurrentCell = row.Cells(1)
+                     g.BeginEdit(True)
+                     g.EditingControl.Text = newName
+                     Return g.EndEdit()
+                 End Function)
+    End Sub
+
+    ''' <summary>Selects an event's row and presses Delete, as a user does.</summary>
+    Private Shared Sub Delete(name As String)
+        App.OnUi(Function(f) f.BeginInvoke(Sub()
+                                                Dim row As DataGridViewRow = GridRow(f, f.dgvEvents, name)
+                                                f.dgvEvents.CurrentCell = row.Cells(1)
+                                                row.Selected = True
+                                                GetType(DataGridView).GetMethod("ProcessDeleteKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.dgvEvents, {Keys.Delete})
+                                            End Sub))
+    End Sub
+
+    ''' <summary>
+    ''' Whether the catalogue's list holds name, once it does (or, with held False, once it does
+    ''' not) or after 10 s: the program writes a list once the grid's change is done.
+    ''' </summary>
+    Private Shared Function Stored(name As String, adapter As Object, table As DataTable, Optional held As Boolean = True) As Boolean
+        Threading.SpinWait.SpinUntil(Function()
+                                          adapter.Fill(table)
+                                          Return table.Select().Any(Function(r) CStr(r(1)) = name) = held
+                                      End Function, 10000)
+        Return table.Select().Any(Function(r) CStr(r(1)) = name)
     End Function
 
     ''' <summary>Runs Catalog Sync on the root folder as a user does, and waits for its end.</summary>
