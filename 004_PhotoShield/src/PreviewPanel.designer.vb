@@ -42,6 +42,7 @@ Partial Class PreviewPanel
         'BackgroundWorker1
         '
         Me.BackgroundWorker1.WorkerReportsProgress = True
+        Me.BackgroundWorker1.WorkerSupportsCancellation = True
         '
         'AxLEAD1
         '
@@ -53,6 +54,7 @@ Partial Class PreviewPanel
         'BackgroundWorker2
         '
         Me.BackgroundWorker2.WorkerReportsProgress = True
+        Me.BackgroundWorker2.WorkerSupportsCancellation = True
         '
         'PreviewPanel
         '

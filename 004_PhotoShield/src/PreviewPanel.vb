@@ -12,6 +12,7 @@ Public Class PreviewPanel
 
     Private currentThumb As Integer
     Private thmbCnt As Integer = 0
+    Private _next As System.ComponentModel.BackgroundWorker  'The load Init asked for, until it starts.
 
     Public Sub New()
 
@@ -27,8 +28,8 @@ Public Class PreviewPanel
     End Sub
 
     ''' <summary>
-    ''' Progress carries a percentage from either loader, Done fires when either loader finishes,
-    ''' and Clicked carries the current selected count.
+    ''' Progress carries a percentage from either loader, Done fires when a load finishes and no
+    ''' other was asked for meanwhile, and Clicked carries the current selected count.
     ''' </summary>
     Public Event Progress(ByVal i As Integer)
     Public Event Done()
@@ -53,11 +54,10 @@ Public Class PreviewPanel
             _showexif = ShowExif
             thmbCnt = 0
             _selectAll = SelectAll
-            ' Only one folder load runs at a time. If one is running, the new settings are stored
-            ' but no new load is started, and the function still returns True.
-            If Not BackgroundWorker1.IsBusy Then
-                BackgroundWorker1.RunWorkerAsync()
-            End If
+            ' Only one load runs at a time. A load still running is stopped, and this one starts
+            ' when it has ended.
+            _next = BackgroundWorker1
+            StartNext()
             Return True
         End If
     End Function
@@ -68,18 +68,34 @@ Public Class PreviewPanel
         ByVal ShowExif As Boolean, _
         Optional ByVal SelectAll As Boolean = False) As Boolean
 
-        ' There is no same-list check here: every call resets the count and returns True. A new
-        ' load starts only when the file worker is idle.
+        ' There is no same-list check here: every call resets the count and returns True. A load
+        ' still running is stopped, and this one starts when it has ended.
         _showdata = ShowData
         _showexif = ShowExif
         _files = Files
         thmbCnt = 0
         _selectAll = SelectAll
-        If Not BackgroundWorker2.IsBusy Then
-            BackgroundWorker2.RunWorkerAsync()
-        End If
+        _next = BackgroundWorker2
+        StartNext()
         Return True
     End Function
+
+    ''' <summary>
+    ''' Starts the load that Init asked for once neither worker runs; a running one is asked to stop,
+    ''' and its RunWorkerCompleted calls this again. With nothing asked for, Done is raised.
+    ''' </summary>
+    Private Sub StartNext()
+        If BackgroundWorker1.IsBusy Or BackgroundWorker2.IsBusy Then
+            BackgroundWorker1.CancelAsync()
+            BackgroundWorker2.CancelAsync()
+        ElseIf _next IsNot Nothing Then
+            Dim worker As System.ComponentModel.BackgroundWorker = _next
+            _next = Nothing
+            worker.RunWorkerAsync()
+        Else
+            RaiseEvent Done()
+        End If
+    End Sub
 
     Public Sub SelectAll()
         SelectThumbs(True)
@@ -273,7 +289,7 @@ Public Class PreviewPanel
 
                 Dim strfile As String = Dir(strFolder & strMask, FileAttribute.Normal)
 
-                Do Until strfile = Nothing
+                Do Until strfile = Nothing Or BackgroundWorker1.CancellationPending
                     If Not strfile.EndsWith("__PS.JPEG", StringComparison.OrdinalIgnoreCase) Then
                         thmbCnt += 1
                     End If
@@ -283,6 +299,8 @@ Public Class PreviewPanel
             Next
         End If
 
+        ' Init sets thmbCnt to 0 for the next load, so the percentages are taken from this copy.
+        Dim lngTotal As Integer = thmbCnt
         currentThumb = 0
 
         'Add thumbs
@@ -298,7 +316,7 @@ Public Class PreviewPanel
 
                 Dim strfile As String = Dir(strFolder & strMask, FileAttribute.Normal)
 
-                Do Until strfile = Nothing
+                Do Until strfile = Nothing Or BackgroundWorker1.CancellationPending
                     If Not strfile.EndsWith("__PS.JPEG", StringComparison.OrdinalIgnoreCase) Then
                         ToolTipString = "File name: " & strfile & vbNewLine
                         ToolTipString &= "Location: " & strFolder
@@ -334,7 +352,7 @@ Public Class PreviewPanel
                         ' The counting pass gives the denominator. For example, 3 of 12 thumbs
                         ' gives Int(3 / 12 * 100) = 25. The "/" is floating-point division and Int
                         ' truncates.
-                        BackgroundWorker1.ReportProgress(CInt(Int(currentThumb / thmbCnt * 100)))
+                        BackgroundWorker1.ReportProgress(CInt(Int(currentThumb / lngTotal * 100)))
                     End If
                     strfile = Dir()
                 Loop
@@ -358,7 +376,10 @@ Public Class PreviewPanel
         Me.ClearThumbs()
 
         'Compute number of thumbs
-        thmbCnt = _files.GetUpperBound(0) + 1
+        ' Init may put another list in _files, so this load keeps its own list and count.
+        Dim files As String() = _files
+        Dim lngTotal As Integer = files.GetUpperBound(0) + 1
+        thmbCnt = lngTotal
 
         currentThumb = 0
 
@@ -368,8 +389,9 @@ Public Class PreviewPanel
         Dim t As Thumb
         ' An empty array has upper bound -1, so thmbCnt is 0 and no thumb is added or progress
         ' reported.
-        For i As Integer = 0 To thmbCnt - 1
-            Dim strFile As String = _files(i)
+        For i As Integer = 0 To lngTotal - 1
+            If BackgroundWorker2.CancellationPending Then Exit For
+            Dim strFile As String = files(i)
             ToolTipString = "File name: " & GetOnlyFilename(strFile) & vbNewLine
             ToolTipString &= "Location: " & GetOnlyFoldername(strFile)
             If _showdata Then
@@ -395,7 +417,7 @@ Public Class PreviewPanel
 
 
             currentThumb += 1
-            BackgroundWorker2.ReportProgress(CInt(Int(currentThumb / thmbCnt * 100)))
+            BackgroundWorker2.ReportProgress(CInt(Int(currentThumb / lngTotal * 100)))
         Next
 
         thmbCnt = currentThumb
@@ -612,6 +634,8 @@ Public Class PreviewPanel
 
         'Load specified Image file
         Me.AxLEAD1.Load(strFileName, 0, 0, 1)
+        ' A file the control cannot load has no details of its own to show.
+        If Err.Number Then Return Nothing
 
         ' The leading blank line separates the image details from the catalog text before them.
         strBuffer &= vbNewLine & vbNewLine
@@ -811,7 +835,7 @@ Public Class PreviewPanel
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        RaiseEvent Done()
+        StartNext()
     End Sub
 
     Private Sub BackgroundWorker2_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker2.ProgressChanged
@@ -819,7 +843,7 @@ Public Class PreviewPanel
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
-        RaiseEvent Done()
+        StartNext()
     End Sub
 
 End Class

@@ -39,6 +39,42 @@ Public Class CatalogTests
     End Sub
 
     <Fact>
+    Public Sub APreviewAskedForWhileAnotherLoadsReplacesIt()
+        Dim big As String = Photos.Folder("big")
+        Using bmp As New Drawing.Bitmap(2400, 1800)
+            For i As Integer = 0 To 29
+                bmp.Save(Path.Combine(big, "b" & i & ".jpg"), Drawing.Imaging.ImageFormat.Jpeg)
+            Next
+        End Using
+        Dim bigList As String() = Array.ConvertAll(Enumerable.Range(0, 30).ToArray(), Function(i) big & "\b" & i & ".jpg")
+        Dim dir As String = Photos.Make("small", #1/5/2018#, #1/6/2018#)
+        ' The second is asked for once the first has shown its first thumbnail: another folder,
+        ' the found photos handed over, or a shorter list.
+        Dim loads(,) As Action(Of PreviewPanel) = {
+            {Sub(p) p.Init(big, "*.jpg", False, False), Sub(p) p.Init(dir, "*.jpg", False, False)},
+            {Sub(p) p.Init(big, "*.jpg", False, False), Sub(p) p.Init({dir & "\a0.jpg", dir & "\a1.jpg"}, False, False, True)},
+            {Sub(p) p.Init(bigList, False, False), Sub(p) p.Init({dir & "\a0.jpg", dir & "\a1.jpg"}, False, False)}}
+        For c As Integer = 0 To 2
+            Loaded(Function(f) f.PreviewPanel1)
+            App.OnUi(Function(f)
+                         loads(c, 0)(f.PreviewPanel1)
+                         Return True
+                     End Function)
+            Do Until App.OnUi(Function(f) Thumbs(f.PreviewPanel1).Any(Function(t) GetOnlyFilename(t.FileName).StartsWith("b")))
+                Threading.Thread.Sleep(10)
+            Loop
+            App.OnUi(Function(f)
+                         loads(c, 1)(f.PreviewPanel1)
+                         Return True
+                     End Function)
+            Dim shown As String() = Array.ConvertAll(Loaded(Function(f) f.PreviewPanel1), Function(t) GetOnlyFilename(t.FileName))
+            Array.Sort(shown)
+            Assert.Equal({"a0.jpg", "a1.jpg"}, shown)
+            Assert.Equal(2, App.OnUi(Function(f) f.PreviewPanel1.ThumbCount))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub FindShowsTheMatchingPhotosTheCriteriaAndTheirCatalogueData()
         Dim dir As String = Catalogue("find", #2/1/2019 10:00:00 AM#, #2/2/2019 10:00:00 AM#, #2/3/2019 10:00:00 AM#)
         Link(dir, "a0.jpg", "Event") : Link(dir, "a2.jpg", "Event") : Link(dir, "a2.jpg", "Keyword")
