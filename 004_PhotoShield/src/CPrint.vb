@@ -69,6 +69,7 @@ Public Class CPrint
             Dim PrintPreviewDialog1 As New PrintPreviewDialog()
             PrintPreviewDialog1.Document = PrintDoc
             PrintPreviewDialog1.ShowDialog()
+            PrintPreviewDialog1.Dispose()
         ElseIf My.Settings.ShowPrintDialog Then
             Dim PrintDialog1 As New PrintDialog()
             PrintDialog1.Document = PrintDoc

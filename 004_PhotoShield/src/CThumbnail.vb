@@ -20,6 +20,8 @@ Public Class CThumbnail
     Private clsMedia As CMedia
 
     Private m_lngCurrentPage As Integer = 1
+    Private m_lngFirstPage As Integer   'The pages of this job, all or those chosen in the print dialog.
+    Private m_lngLastPage As Integer
 
     Private m_lngImageCount As Integer
     Private m_lngPageCount As Integer
@@ -130,6 +132,7 @@ Public Class CThumbnail
                 Dim PrintPreviewDialog1 As New PrintPreviewDialog()
                 PrintPreviewDialog1.Document = PrintDoc
                 PrintPreviewDialog1.ShowDialog()
+                PrintPreviewDialog1.Dispose()
             Else
                 'otherwize, show the print dialog, if they actually printed, start it printing
                 If My.Settings.ShowPrintDialog Then
@@ -161,7 +164,7 @@ Public Class CThumbnail
 
     ''' <summary>
     ''' Called once per page. The page comes from m_lngCurrentPage, and layout sizes are measured on
-    ''' page 1 and reused on later pages.
+    ''' the job's first page and reused on later pages.
     ''' </summary>
     Private Sub PrintDoc_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
         Dim strSep As String
@@ -203,7 +206,7 @@ Public Class CThumbnail
         e.PageSettings.Margins = m_margins
 
 
-        If m_lngCurrentPage = 1 Then
+        If m_lngCurrentPage = m_lngFirstPage Then
 
             p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, "W", m_fontLabel, bPreview)
             m_sngLabelFontHeight = p_fSize.Height
@@ -403,7 +406,7 @@ Public Class CThumbnail
         End If
 
         ' Asking for more pages makes PrintPage run again with the advanced page number.
-        If m_lngCurrentPage < m_lngPageCount Then
+        If m_lngCurrentPage < m_lngLastPage Then
             'more pages follow, move on to the next one
             e.HasMorePages = True
             m_lngCurrentPage = m_lngCurrentPage + 1
@@ -415,10 +418,18 @@ Public Class CThumbnail
     End Sub
 
     ''' <summary>
-    ''' Runs before the first page of each job, so preview and print each get fonts and brushes
-    ''' before PrintPage uses them.
+    ''' Runs before the first page of each job, so preview and print each start again at their
+    ''' first page and get fonts and brushes before PrintPage uses them.
     ''' </summary>
     Private Sub PrintDoc_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDoc.BeginPrint
+        m_lngFirstPage = 1
+        m_lngLastPage = m_lngPageCount
+        If PrintDoc.PrinterSettings.PrintRange = PrintRange.SomePages Then
+            m_lngFirstPage = Min(PrintDoc.PrinterSettings.FromPage, m_lngPageCount)
+            m_lngLastPage = Min(PrintDoc.PrinterSettings.ToPage, m_lngPageCount)
+        End If
+        m_lngCurrentPage = m_lngFirstPage
+
         'Typically in the .NET print system, you setup your fonts now, dynamic headers and footers.
         m_fontLabel = New Font(My.Settings.LabelFontName, CSng(My.Settings.LabelFontSize), CType(My.Settings.LabelFontStyle, FontStyle))
         m_brushLabel = New SolidBrush(My.Settings.LabelFontColor)
@@ -428,6 +439,18 @@ Public Class CThumbnail
 
         m_fontFooter = New Font(My.Settings.FooterFontName, CSng(My.Settings.FooterFontSize), CType(My.Settings.FooterFontStyle, FontStyle))
         m_brushFooter = New SolidBrush(My.Settings.FooterFontColor)
+    End Sub
+
+    ''' <summary>
+    ''' The fonts and brushes of the job are released when it ends; the next job makes its own.
+    ''' </summary>
+    Private Sub PrintDoc_EndPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDoc.EndPrint
+        m_fontLabel.Dispose()
+        m_brushLabel.Dispose()
+        m_fontHeader.Dispose()
+        m_brushHeader.Dispose()
+        m_fontFooter.Dispose()
+        m_brushFooter.Dispose()
     End Sub
 
     ''' <summary>

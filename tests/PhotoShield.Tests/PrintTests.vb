@@ -204,6 +204,14 @@ Public Class PrintTests
         Dim dir As String = Environment.GetEnvironmentVariable("PHOTOSHIELD_PRINTS")
         Dim pdf As String = Printed(Sub(f) f.btnThumbnail.PerformClick(), "The Thumbnails completed successfully.", 1, True)(0)
         Assert.Equal(1, Pages(pdf))
+        ' Pages 2 to 2 of a sheet of two pages print that page alone.
+        Thumbnails(Coloured("range", 13), 1, 0, Sub(f)
+                                                    f.cmbThumbSort.SelectedIndex = 2
+                                                    f.chkShowPrintDialog.Checked = True
+                                                End Sub)
+        pdf = Printed(Sub(f) f.btnThumbnail.PerformClick(), "The Thumbnails completed successfully.", 1, True, 2)(0)
+        Assert.Equal(1, Pages(pdf))
+        Assert.True(Near(Pixel(Picture(pdf, 1), 1.67, 1.73), Palette(12)))
         Dim before As Integer = Directory.GetFiles(dir).Length
         PrintScreen(folder, 2, Sub(f) f.chkShowPrintDialog.Checked = True)
         App.OnUi(Function(f) f.BeginInvoke(Sub() f.btnPrint.PerformClick()))
@@ -286,11 +294,11 @@ Public Class PrintTests
     ''' answers the message that ends the job, and gives the PDFs that the printer queue wrote for
     ''' it, the first first.
     ''' </summary>
-    Private Shared Function Printed(click As Action(Of PhotoShield.frmMain), message As String, Optional count As Integer = 1, Optional dialog As Boolean = False) As String()
+    Private Shared Function Printed(click As Action(Of PhotoShield.frmMain), message As String, Optional count As Integer = 1, Optional dialog As Boolean = False, Optional page As Integer = 0) As String()
         Dim dir As String = Environment.GetEnvironmentVariable("PHOTOSHIELD_PRINTS")
         Dim before As New List(Of String)(Directory.GetFiles(dir))
         App.OnUi(Function(f) f.BeginInvoke(Sub() click(f)))
-        If dialog Then Assert.Equal("PDF", PrintDialog("OK"))
+        If dialog Then Assert.Equal("PDF", PrintDialog("OK", page))
         Assert.Equal(message, App.Answer("OK", 60))
         Dim pdfs As New List(Of String)
         Wait(Function()
@@ -348,8 +356,11 @@ Public Class PrintTests
                                 End Function), Bitmap())
     End Function
 
-    ''' <summary>Waits for the print dialog, clicks its button and gives the printer it showed.</summary>
-    Private Shared Function PrintDialog(button As String) As String
+    ''' <summary>
+    ''' Waits for the print dialog, chooses page to page where page is given, clicks its button and
+    ''' gives the printer it showed.
+    ''' </summary>
+    Private Shared Function PrintDialog(button As String, Optional page As Integer = 0) As String
         Dim box As Form = Nothing
         Wait(Function()
                  Try
@@ -368,6 +379,13 @@ Public Class PrintTests
                                        controls.AddRange(controls(i).Controls.Cast(Of Control)())
                                        If printer Is Nothing AndAlso TypeOf controls(i) Is ComboBox Then printer = controls(i).Text
                                    Next
+                                   If page > 0 Then
+                                       Dim pages As RadioButton = controls.OfType(Of RadioButton)().First(Function(r) r.Text = "Pa&ges")
+                                       pages.Checked = True
+                                       For Each range As TextBox In pages.Parent.Controls.OfType(Of TextBox)()
+                                           range.Text = CStr(page)
+                                       Next
+                                   End If
                                    controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
                                    Return printer
                                End Function))
