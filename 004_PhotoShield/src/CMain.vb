@@ -2221,10 +2221,10 @@ exit_sub:
 
             If Find.chkSelectDate.Checked Then
                 If i > 0 Then strWHERE &= " AND "
-                ' Both bounds are cut to midnight by .Date and written as # literals through the
-                ' current culture's ToString. The upper bound is the midnight after the end date,
+                ' Both bounds are cut to midnight by .Date and written as # literals by QuoteDate,
+                ' the same in every culture. The upper bound is the midnight after the end date,
                 ' so photos taken during the end date are found.
-                strWHERE &= " Photo.FileDate >= #" & Find.dtpStart.Value.Date.ToString & "# AND Photo.FileDate < #" & Find.dtpEnd.Value.Date.AddDays(1).ToString & "#"
+                strWHERE &= " Photo.FileDate >= " & QuoteDate(Find.dtpStart.Value.Date) & " AND Photo.FileDate < " & QuoteDate(Find.dtpEnd.Value.Date.AddDays(1))
                 If strWHEREReport.Length > 0 Then
                     ' Date and description are prepended to the report, so they appear ahead of
                     ' the list criteria in the title.
@@ -2257,6 +2257,7 @@ exit_sub:
             ' that case the title is still updated and the previous results stay in the panel.
             If i = 0 And strWHERE.Trim = "WHERE" Then
                 ' Skip the find
+                Find.Dispose()
                 Exit Sub
             End If
 
@@ -2278,6 +2279,8 @@ exit_sub:
             fMain.StatusStrip1.Items.Item("SelectedCount").Text = "Selected Count: 0 of " & fMain.PreviewPanel2.ThumbCount.ToString
 
         End If
+
+        Find.Dispose()
 
     End Sub
 

@@ -213,8 +213,9 @@ WriteErr:
     End Function
 
     Public Function QuoteDate(ByRef dtDate As Date) As String
-        ' MMMM writes the month name from the current culture. HH uses 24-hour time.
-        Return ("#" + dtDate.ToString("MMMM dd yyyy HH:mm:ss") + "#")
+        ' The month name and the separators are the invariant culture's, which Jet reads in every
+        ' locale. HH uses 24-hour time.
+        Return ("#" + dtDate.ToString("MMMM dd yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) + "#")
     End Function
 
     ''' <summary>

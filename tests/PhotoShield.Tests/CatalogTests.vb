@@ -113,12 +113,27 @@ Public Class CatalogTests
                                                                                            Pick(d.lstFolders, dir)
                                                                                            d.txtDescription.Text = "beach"
                                                                                        End Sub))
-        Assert.Equal({"a0.jpg", "a1.jpg", "a0.jpg"}, Find(Sub(d)
-                                                              Pick(d.lstFolders, dir, other)
-                                                              d.chkSelectDate.Checked = True
-                                                              d.dtpStart.Value = #3/1/2019#
-                                                              d.dtpEnd.Value = #4/1/2019#
-                                                          End Sub).Skip(1))
+        ' The dates give the same photos where the day is written before the month.
+        Dim usual As Globalization.CultureInfo = App.OnUi(Function(f) Threading.Thread.CurrentThread.CurrentCulture)
+        Try
+            For Each culture As Globalization.CultureInfo In {usual, New Globalization.CultureInfo("en-GB")}
+                App.OnUi(Function(f)
+                             Threading.Thread.CurrentThread.CurrentCulture = culture
+                             Return True
+                         End Function)
+                Assert.Equal({"a0.jpg", "a1.jpg", "a0.jpg"}, Find(Sub(d)
+                                                                      Pick(d.lstFolders, dir, other)
+                                                                      d.chkSelectDate.Checked = True
+                                                                      d.dtpStart.Value = #3/1/2019#
+                                                                      d.dtpEnd.Value = #4/1/2019#
+                                                                  End Sub).Skip(1))
+            Next
+        Finally
+            App.OnUi(Function(f)
+                         Threading.Thread.CurrentThread.CurrentCulture = usual
+                         Return True
+                     End Function)
+        End Try
     End Sub
 
     <Fact>
