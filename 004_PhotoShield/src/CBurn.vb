@@ -303,7 +303,8 @@ Public Class CBurn
 
     ''' <summary>
     ''' Burns a closing session that holds only the imported earlier contents, with FinalizeDisc
-    ''' set. Check failures show a message box; a failed Burn returns silently.
+    ''' set. Failures show a message box, and the medium is unlocked after a failure that follows
+    ''' the lock.
     ''' </summary>
     Public Sub FinalizeDisk(ByVal strLabel As String)
 
@@ -320,12 +321,20 @@ Public Class CBurn
             Exit Sub
         End If
 
-        m_MCDBurner.LockMedium()
+        If Not m_MCDBurner.LockMedium() Then
+            MsgBox("Error locking the media, please try again later.", MsgBoxStyle.Information)
+            Exit Sub
+        End If
         m_MCDBurner.FinalizeDisc = True
         m_MCDBurner.ClearAll()
 
+        ' Without the earlier contents the closing session would hide the files already burned.
         If m_MCDBurner.SessionsOnDisc Then
-            m_MCDBurner.ImportSession(0, "\")
+            If m_MCDBurner.ImportSession(0, "\") = 0 Then
+                m_MCDBurner.UnlockMedium()
+                MsgBox("Error importing sessions from the media, please try again later.", MsgBoxStyle.Information)
+                Exit Sub
+            End If
         End If
 
         m_MCDBurner.Prepare()
@@ -333,7 +342,10 @@ Public Class CBurn
         m_MCDBurner.JolietFileSystem = True
         m_MCDBurner.VolumeID = strLabel
 
-        If Not m_MCDBurner.Burn() Then Exit Sub
+        If Not m_MCDBurner.Burn() Then
+            MsgBox("Error burning!", MsgBoxStyle.Critical)
+            m_MCDBurner.UnlockMedium()
+        End If
 
     End Sub
 #End Region

@@ -545,6 +545,8 @@ Public Class CMain
                 End If
         End Select
 
+        fMain.StatusStrip1.Items.Item("Progress").Visible = False
+        fMain.StatusStrip1.Items.Item("ProgressText").Visible = False
         EnableForm(True, fMain.Panel3)
 
         Return False
