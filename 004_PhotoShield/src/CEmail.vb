@@ -107,7 +107,7 @@ Public Class CEmail
             ' Resized copies are saved as JPEG, so the extension is replaced; size 5 keeps the
             ' original name.
             If lngSize <> 5 Then
-                curFile = FieldRetrieve(curFile, ".", 1) + ".jpg"
+                curFile = IO.Path.ChangeExtension(curFile, ".jpg")
             End If
 
             arrEmailFiles(ix) = strPath & "\" & curFile
@@ -214,6 +214,8 @@ Public Class CEmail
             RaiseEvent EmailProgress(CInt(i / (UBound(arrEmailFiles, 1) + 1) * 100))
             System.Windows.Forms.Application.DoEvents()
         Next
+        ' The copies are gone, so a later run that stops early deletes only its own.
+        arrEmailFiles = Nothing
 
     End Sub
 

@@ -90,8 +90,18 @@ Public Class CGraphics
             srch = NewHeight
 
 
-            ' Letterbox: 4000x3000 into w=600, h=300 gives Outputw 400, shifted right by 100.
-            If NewWidth / NewHeight < w / h Then
+            ' Letterbox: 4000x3000 into w=600, h=300 gives Outputw 400, shifted right by 100. When
+            ' rotated, the picture's width lies along h, so 4000x3000 into w=600, h=300 gives
+            ' Outputw 225, shifted right by 187.5.
+            If bRotate = True Then
+                If NewWidth / NewHeight < h / w Then
+                    Outputh = w * NewWidth / NewHeight
+                    Outputy = Outputy + ((h - Outputh) / 2)
+                Else
+                    Outputw = h * NewHeight / NewWidth
+                    Outputx = Outputx + ((w - Outputw) / 2)
+                End If
+            ElseIf NewWidth / NewHeight < w / h Then
                 Outputw = h * NewWidth / NewHeight
                 Outputx = Outputx + ((w - Outputw) / 2)
             Else
@@ -205,6 +215,9 @@ Public Class CGraphics
             NewBitmap = New Bitmap(w, h)
         Else
             NewBitmap = New Bitmap(CInt(QualityFactor * NewWidth), CInt(QualityFactor * NewHeight))
+            ' The picture then fills the whole canvas, not a w x h corner of it.
+            w = NewBitmap.Width
+            h = NewBitmap.Height
         End If
 
         NewImageG = System.Drawing.Graphics.FromImage(NewBitmap)

@@ -1030,6 +1030,8 @@ Public Class CMain
         On Error Resume Next
 
         fMain.AxLEAD1.Load(strFileName, 0, 0, 1)
+        ' A file the control cannot load has no details of its own to show.
+        If Err.Number Then Exit Function
         GetPhotoInfo &= "Dimensions - " & fMain.AxLEAD1.BitmapWidth & " x " & fMain.AxLEAD1.BitmapHeight & vbCrLf
         GetPhotoInfo &= "Resolution - " & CInt(fMain.AxLEAD1.BitmapXRes) & " x " & CInt(fMain.AxLEAD1.BitmapYRes) & vbCrLf
         GetPhotoInfo &= "Color depth - " & CInt(fMain.AxLEAD1.BitmapBits) & vbCrLf
@@ -1596,6 +1598,8 @@ Public Class CMain
             End If
         End If
 
+        Return bRes
+
     End Function
 
     Public Function DoWeb() As Boolean
@@ -1668,7 +1672,7 @@ Public Class CMain
         ' Opens index.html whether DoWeb succeeded or not.
         Process.Start(strDir & "\index.html")
 
-        Return bDoMore
+        Return bRes
 
     End Function
 

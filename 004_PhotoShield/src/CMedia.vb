@@ -68,18 +68,16 @@ Public Class CMedia
             m_bWIA = True
             m_strWIASource = strSourceFolder
             oWIADevice = CreateObject("WIA.DeviceManager")
-            ' Every connected device is scanned here. Only CopyFolder filters by the device name.
+            ' Only the chosen device's items are listed, as CopyFolder copies only them.
             For Each oDeviceInfo In oWIADevice.DeviceInfos
                 strDeviceID = oDeviceInfo.Connect
-                If Not strDeviceID Is Nothing Then
+                If Not strDeviceID Is Nothing AndAlso m_strWIASource = "*" & strDeviceID.Properties("Name").Value Then
                     For Each item In strDeviceID.Items
                         ReDim Preserve m_strFiles(intFiles)
                         m_strFiles(intFiles) = item.Properties("Item Name").Value
                         If iSort = 1 Then
                             ReDim Preserve dtDate(intFiles)
-                            ' .Date drops the time of day, so items from the same day keep no
-                            ' fixed order among themselves.
-                            dtDate(intFiles) = item.Properties("Item Time Stamp").Value.Date
+                            dtDate(intFiles) = item.Properties("Item Time Stamp").Value
                         End If
                         If item.Properties("Item Time Stamp").Value.Date > m_dtOldestFileDate Then
                             m_dtOldestFileDate = item.Properties("Item Time Stamp").Value.Date

@@ -108,12 +108,13 @@ Public Class CWeb
             Application.DoEvents()
             If m_bCancelCurrentAction Then Exit For
             strTemp = GetOnlyFilename(strFiles(lngIndex))
-            ' Example: "beach.jpg" gives "beach_thumb.jpg" and "beach_full.jpg".
-            strThumbFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_thumb.jpg"
+            ' Example: "beach.jpg" gives "beach_thumb.jpg" and "beach_full.jpg"; only the last
+            ' extension is replaced, so "a.1.jpg" and "a.2.jpg" keep names of their own.
+            strThumbFiles(lngIndex) = IO.Path.GetFileNameWithoutExtension(strTemp) & "_thumb.jpg"
             If lngFullIndex = 6 Then
-                strPictureFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_full." & FieldRetrieve(strTemp, ".", 2)
+                strPictureFiles(lngIndex) = IO.Path.GetFileNameWithoutExtension(strTemp) & "_full" & IO.Path.GetExtension(strTemp)
             ElseIf lngFullIndex Then
-                strPictureFiles(lngIndex) = FieldRetrieve(strTemp, ".", 1) & "_full.jpg"
+                strPictureFiles(lngIndex) = IO.Path.GetFileNameWithoutExtension(strTemp) & "_full.jpg"
             Else
                 ' None: no full-size picture, the thumbnail links to itself.
                 strPictureFiles(lngIndex) = strThumbFiles(lngIndex)

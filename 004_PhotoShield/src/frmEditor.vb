@@ -382,6 +382,10 @@ Public Class frmEditor
                     'crop requested...
                     bCrop = False
                     Me.AxLEAD1.AutoRepaint = False
+                    ' A band dragged leftward or upward has a negative width or height; the clip
+                    ' then starts at its other edge.
+                    If RgnWidth < 0 Then RgnLeft += RgnWidth : RgnWidth = -RgnWidth
+                    If RgnHeight < 0 Then RgnTop += RgnHeight : RgnHeight = -RgnHeight
                     Me.AxLEAD1.SetDstClipRect(RgnLeft, RgnTop, RgnWidth, RgnHeight)
 
                     Dim ZoomX As Single

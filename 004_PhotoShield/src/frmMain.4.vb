@@ -99,8 +99,8 @@ Partial Public Class frmMain
                 btnSetupWizard.Visible = False
             End If
         End If
-        ' The dialog is closed on both OK and Cancel paths.
-        dlg.Close()
+        ' The dialog is disposed on both OK and Cancel paths.
+        dlg.Dispose()
 
     End Sub
 
@@ -381,6 +381,7 @@ Partial Public Class frmMain
             RegKey.SetValue("PrinterDevModeThumb", polDevMode.DevMode, Microsoft.Win32.RegistryValueKind.Binary)
             gDevModeThumb = polDevMode.DevMode
         End If
+        RegKey.Close()
 
     End Sub
 

@@ -12,6 +12,8 @@ Public Class frmSlideShow
     Private Sub frmSlideShow_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.SlideShowSpeed = ToolStripComboBoxSpeed.SelectedIndex
         My.Settings.SlideShowEffect = ToolStripComboBoxEffects.SelectedIndex
+        ' Closed in presentation mode, the cursor that mode hid is shown again.
+        If Not ToolStrip1.Visible Then Cursor.Show()
     End Sub
 
     Private Sub frmSlideShow_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
