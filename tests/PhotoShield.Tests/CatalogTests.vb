@@ -60,9 +60,10 @@ Public Class CatalogTests
                          loads(c, 0)(f.PreviewPanel1)
                          Return True
                      End Function)
-            Do Until App.OnUi(Function(f) Thumbs(f.PreviewPanel1).Any(Function(t) GetOnlyFilename(t.FileName).StartsWith("b")))
+            For i As Integer = 1 To 1000
+                If App.OnUi(Function(f) Thumbs(f.PreviewPanel1).Any(Function(t) GetOnlyFilename(t.FileName).StartsWith("b"))) Then Exit For
                 Threading.Thread.Sleep(10)
-            Loop
+            Next
             App.OnUi(Function(f)
                          loads(c, 1)(f.PreviewPanel1)
                          Return True
