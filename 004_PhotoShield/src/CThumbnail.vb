@@ -430,6 +430,16 @@ Public Class CThumbnail
         End If
         m_lngCurrentPage = m_lngFirstPage
 
+        ' The last job's fonts and brushes are released here, once its document is finished.
+        If m_fontLabel IsNot Nothing Then
+            m_fontLabel.Dispose()
+            m_brushLabel.Dispose()
+            m_fontHeader.Dispose()
+            m_brushHeader.Dispose()
+            m_fontFooter.Dispose()
+            m_brushFooter.Dispose()
+        End If
+
         'Typically in the .NET print system, you setup your fonts now, dynamic headers and footers.
         m_fontLabel = New Font(My.Settings.LabelFontName, CSng(My.Settings.LabelFontSize), CType(My.Settings.LabelFontStyle, FontStyle))
         m_brushLabel = New SolidBrush(My.Settings.LabelFontColor)
@@ -439,18 +449,6 @@ Public Class CThumbnail
 
         m_fontFooter = New Font(My.Settings.FooterFontName, CSng(My.Settings.FooterFontSize), CType(My.Settings.FooterFontStyle, FontStyle))
         m_brushFooter = New SolidBrush(My.Settings.FooterFontColor)
-    End Sub
-
-    ''' <summary>
-    ''' The fonts and brushes of the job are released when it ends; the next job makes its own.
-    ''' </summary>
-    Private Sub PrintDoc_EndPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDoc.EndPrint
-        m_fontLabel.Dispose()
-        m_brushLabel.Dispose()
-        m_fontHeader.Dispose()
-        m_brushHeader.Dispose()
-        m_fontFooter.Dispose()
-        m_brushFooter.Dispose()
     End Sub
 
     ''' <summary>
