@@ -90,22 +90,15 @@ Public Class CGraphics
             srch = NewHeight
 
 
-            ' Letterbox: 4000x3000 into w=600, h=300 gives Outputw 400, shifted right by 100. When
-            ' rotated, the picture's width lies along h, so 4000x3000 into w=600, h=300 gives
-            ' Outputw 225, shifted right by 187.5.
-            If bRotate = True Then
-                If NewWidth / NewHeight < h / w Then
-                    Outputh = w * NewWidth / NewHeight
-                    Outputy = Outputy + ((h - Outputh) / 2)
-                Else
-                    Outputw = h * NewHeight / NewWidth
-                    Outputx = Outputx + ((w - Outputw) / 2)
-                End If
-            ElseIf NewWidth / NewHeight < w / h Then
-                Outputw = h * NewWidth / NewHeight
+            ' Letterbox: 4000x3000 into w=600, h=300 gives Outputw 400, shifted right by 100. A turned
+            ' picture lies with its width along h, so its ratio on the page is the inverse: 4000x3000
+            ' turned into w=600, h=300 gives Outputw 225, shifted right by 187.5.
+            Dim sngRatio As Single = If(bRotate, NewHeight / NewWidth, NewWidth / NewHeight)
+            If sngRatio < w / h Then
+                Outputw = h * sngRatio
                 Outputx = Outputx + ((w - Outputw) / 2)
             Else
-                Outputh = w * NewHeight / NewWidth
+                Outputh = w / sngRatio
                 Outputy = Outputy + ((h - Outputh) / 2)
             End If
         End If

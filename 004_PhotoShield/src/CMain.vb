@@ -1614,7 +1614,6 @@ Public Class CMain
             Return False
         End If
 
-        Dim bDoMore As Boolean
         Dim strTempFolder As String
         Dim lngFileCnt As Integer
         Dim strFileName As String

@@ -108,8 +108,6 @@ Public Class CThumbnail
 
         clsGraphics = New CGraphics
         m_bCancelCurrentAction = False
-        ' PrintPage advances this counter, so each new job has to start it again at 1.
-        m_lngCurrentPage = 1
 
         ' Margins are in hundredths of an inch, in the order left, right, top, bottom. Example:
         ' 0.5 inch becomes 50.
