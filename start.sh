@@ -2,5 +2,5 @@
 # Builds PhotoShield and starts it with its stand-ins (see README).
 set -e
 cd "$(dirname "$0")"
-dotnet build 004_PhotoShield/src/PhotoShield.vbproj -nologo -v q
-exec stubs/env.sh mono 004_PhotoShield/src/bin/Debug/net48/PhotoShield.exe "$@"
+dotnet build PhotoShield/PhotoShield.vbproj -nologo -v q
+exec stubs/env.sh mono PhotoShield/bin/Debug/net48/PhotoShield.exe "$@"

@@ -12,7 +12,7 @@ export PHOTOSHIELD_OUTBOX=${PHOTOSHIELD_OUTBOX:-$tmp/PhotoShield/outbox}
 export PHOTOSHIELD_PRINTS=${PHOTOSHIELD_PRINTS:-$tmp/PhotoShield/prints}
 mkdir -p "$PHOTOSHIELD_DISC" "$PHOTOSHIELD_CAMERA" "$PHOTOSHIELD_OUTBOX" "$PHOTOSHIELD_PRINTS"
 # The native stand-ins (libole32.so, libSSPU.DLL.so) are built beside the program.
-export LD_LIBRARY_PATH="$here/../004_PhotoShield/src/bin/Debug/net48${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
+export LD_LIBRARY_PATH="$here/../PhotoShield/bin/Debug/net48${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
 
 # A MAPI mail client is installed: the value the program checks before it sends mail.
 mapi="/etc/mono/registry/LocalMachine/software/microsoft/windows messaging subsystem"
