@@ -33,7 +33,7 @@ namespace LTRASTERDLGIMGLib_D
         {
             // Copy-free null check: the field is public and may be cleared between events, so it
             // is tested on every call.
-            if ((m_DlgHelpDelegate != null))
+            if (m_DlgHelpDelegate != null)
             {
                 m_DlgHelpDelegate(DlgFrom, CtlID);
             }
