@@ -12,13 +12,12 @@ namespace LTRASTERDLGCLRLib_D
   {
     public _LTRasterDlgClrEvents_D_DlgHelpEventHandler m_DlgHelpDelegate;
     public int m_dwCookie;
-    public void DlgHelp(int a,int b)
+    public void DlgHelp(int DlgFrom,int CtlID)
     {
       // With no handler attached, the help event is silently dropped rather than throwing.
       if(m_DlgHelpDelegate != null)
       {
-     m_DlgHelpDelegate(a,b);
-     return;
+     m_DlgHelpDelegate(DlgFrom,CtlID);
       }
     }
     internal _LTRasterDlgClrEvents_D_SinkHelper()
