@@ -10,7 +10,7 @@ namespace LTRASTERDLGCLRLib_D
   /// </summary>
   [ComImport]
   [Guid("00140BA5-B1BA-11CE-ABC6-F5B2E79D9E3F")]
-  [TypeLibType((short)4160)]
+  [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
   public interface ILEADRasterDlgClr_D
   {
     /// <summary>
