@@ -13,12 +13,11 @@ namespace LTRASTERDLGIMGEFXLib_D
 		/// Called from the COM side when a dialog raises its help event; with no handler attached
 		/// the call is dropped silently.
 		/// </summary>
-		public void DlgHelp(int a, int b)
+		public void DlgHelp(int DlgFrom, int CtlID)
 		{
 			if (m_DlgHelpDelegate != null)
 			{
-				m_DlgHelpDelegate(a, b);
-				return;
+				m_DlgHelpDelegate(DlgFrom, CtlID);
 			}
 		}
 
