@@ -5,10 +5,10 @@ namespace LTRASTERDLGIMGEFXLib_D
 
 
 	/// <summary>
-	/// Dispatch IDs have to match the type library, so reordering members or renaming them here
-	/// changes nothing, but altering an ID changes which member gets called.
+	/// Member order and dispatch IDs have to match the type library: the interface is dual, so an
+	/// early-bound call goes by vtable slot and a late-bound one by DispId.
 	/// </summary>
-	[TypeLibType(4160), ComImport, Guid("00140BD1-B1BA-11CE-ABC6-F5B2E79D9E3F")]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable), ComImport, Guid("00140BD1-B1BA-11CE-ABC6-F5B2E79D9E3F")]
 	public interface ILEADRasterDlgImgEfx_D
 	{
 		/// <summary>

@@ -21,10 +21,10 @@ namespace LTRASTERDLGIMGEFXLib_D
     }
 
     /// <summary>
-    /// InterfaceType 2 marks a dispatch-only interface, so the event is delivered through IDispatch
-    /// by DispId rather than a vtable slot.
+    /// InterfaceIsIDispatch marks a dispatch-only interface, so the event is delivered through
+    /// IDispatch by DispId rather than a vtable slot.
     /// </summary>
-    [ComImport, Guid("00140BD2-B1BA-11CE-ABC6-F5B2E79D9E3F"), TypeLibType((short) 0x1000), InterfaceType((short) 2)]
+    [ComImport, Guid("00140BD2-B1BA-11CE-ABC6-F5B2E79D9E3F"), TypeLibType(TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _LTRasterDlgImgEfxEvents_D
     {
         [DispId(1), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
@@ -44,7 +44,7 @@ namespace LTRASTERDLGIMGEFXLib_D
     /// The events of _LTRasterDlgImgEfxEvents_D as .NET events; the runtime routes them through
     /// _LTRasterDlgImgEfxEvents_D_EventProvider.
     /// </summary>
-    [ComEventInterface(typeof(_LTRasterDlgImgEfxEvents_D), typeof(_LTRasterDlgImgEfxEvents_D_EventProvider)), TypeLibType((short) 0x10), ComVisible(false)]
+    [ComEventInterface(typeof(_LTRasterDlgImgEfxEvents_D), typeof(_LTRasterDlgImgEfxEvents_D_EventProvider)), TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
     public interface _LTRasterDlgImgEfxEvents_D_Event
     {
         event _LTRasterDlgImgEfxEvents_D_DlgHelpEventHandler DlgHelp;
