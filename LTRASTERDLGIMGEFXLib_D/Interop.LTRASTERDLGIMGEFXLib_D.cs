@@ -17,21 +17,21 @@ namespace LTRASTERDLGIMGEFXLib_D
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
-        [DispId(0x35)]
+        [DispId(53)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_ItemFileName(short iIndex);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
-        [DispId(0x35)]
+        [DispId(53)]
         public virtual extern void set_ItemFileName(short iIndex, [MarshalAs(UnmanagedType.BStr), In] string pVal);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
-        [DispId(0x36)]
+        [DispId(54)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string get_ItemDescription(short iIndex);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
-        [DispId(0x36)]
+        [DispId(54)]
         public virtual extern void set_ItemDescription(short iIndex, [MarshalAs(UnmanagedType.BStr), In] string pVal);
         /// <summary>
         /// The bitmap item is passed as a plain 32-bit int, not a managed object, so the caller is
@@ -39,11 +39,11 @@ namespace LTRASTERDLGIMGEFXLib_D
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
-        [DispId(0x38)]
+        [DispId(56)]
         public virtual extern int get_ItemBitmap([In] short iIndex);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [SpecialName]
-        [DispId(0x38)]
+        [DispId(56)]
         public virtual extern void set_ItemBitmap([In] short iIndex, [In] int pVal);
         /// <summary>
         /// Each Show method takes the parent window handle as a 32-bit int. A handle from IntPtr
@@ -51,308 +51,304 @@ namespace LTRASTERDLGIMGEFXLib_D
         /// bits. The short return value is handed back to the caller unchanged.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x49)]
+        [DispId(73)]
         public virtual extern short ShowMotionBlurDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x4a)]
+        [DispId(74)]
         public virtual extern short ShowRadialBlurDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x4b)]
+        [DispId(75)]
         public virtual extern short ShowZoomBlurDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x4c)]
+        [DispId(76)]
         public virtual extern short ShowGaussianBlurDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x4d)]
+        [DispId(77)]
         public virtual extern short ShowAverageDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x4e)]
+        [DispId(78)]
         public virtual extern short ShowMedianDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x4f)]
+        [DispId(79)]
         public virtual extern short ShowMaxFilterDlg([In] int hWnd);
-        /// <summary>
-        /// DispIds here mix decimal and hex: 80 is 0x50, 90 is 0x5a, 100 is 0x64 and 110 is 0x6e,
-        /// so the sequence from 0x49 up to 0x74 has no gaps.
-        /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(80)]
         public virtual extern short ShowMinFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x51)]
+        [DispId(81)]
         public virtual extern short ShowSharpenDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x52)]
+        [DispId(82)]
         public virtual extern short ShowAntiAliasDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x53)]
+        [DispId(83)]
         public virtual extern short ShowAddNoiseDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x54)]
+        [DispId(84)]
         public virtual extern short ShowOilifyDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x55)]
+        [DispId(85)]
         public virtual extern short ShowMosaicDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x56)]
+        [DispId(86)]
         public virtual extern short ShowSwirlDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x57)]
+        [DispId(87)]
         public virtual extern short ShowWindDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x58)]
+        [DispId(88)]
         public virtual extern short ShowShiftDifferenceFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x59)]
+        [DispId(89)]
         public virtual extern short ShowEmbossDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(90)]
         public virtual extern short ShowGradientFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x5b)]
+        [DispId(91)]
         public virtual extern short ShowLaplacianFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x5c)]
+        [DispId(92)]
         public virtual extern short ShowSobelFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x5d)]
+        [DispId(93)]
         public virtual extern short ShowPrewittFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x5e)]
+        [DispId(94)]
         public virtual extern short ShowLineSegmentFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x5f)]
+        [DispId(95)]
         public virtual extern short ShowErosionFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x60)]
+        [DispId(96)]
         public virtual extern short ShowDilationFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x61)]
+        [DispId(97)]
         public virtual extern short ShowUnsharpMaskDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x62)]
+        [DispId(98)]
         public virtual extern short ShowMultiplyDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x63)]
+        [DispId(99)]
         public virtual extern short ShowFreeHandWaveDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(100)]
         public virtual extern short ShowZoomWaveDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x65)]
+        [DispId(101)]
         public virtual extern short ShowRadialWaveDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x66)]
+        [DispId(102)]
         public virtual extern short ShowWaveDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x67)]
+        [DispId(103)]
         public virtual extern short ShowWaveShearDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x68)]
+        [DispId(104)]
         public virtual extern short ShowPunchDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x69)]
+        [DispId(105)]
         public virtual extern short ShowRippleDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x6a)]
+        [DispId(106)]
         public virtual extern short ShowBendingDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x6b)]
+        [DispId(107)]
         public virtual extern short ShowSpherizeDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x6c)]
+        [DispId(108)]
         public virtual extern short ShowCylindricalDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x6d)]
+        [DispId(109)]
         public virtual extern short ShowImpressionistDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(110)]
         public virtual extern short ShowPixelateDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x6f)]
+        [DispId(111)]
         public virtual extern short ShowEdgeDetectorDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x70)]
+        [DispId(112)]
         public virtual extern short ShowPicturizeDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x71)]
+        [DispId(113)]
         public virtual extern short ShowContourFilterDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x72)]
+        [DispId(114)]
         public virtual extern short ShowAddBitmapsDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x73)]
+        [DispId(115)]
         public virtual extern short ShowUnderlayDlg([In] int hWnd);
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x74)]
+        [DispId(116)]
         public virtual extern short ShowStitchDlg([In] int hWnd);
         /// <summary>
-        /// This DispId jumps from 0x74 to 0x79, so 0x75 to 0x78 are not used by this class; a new
+        /// This DispId jumps from 116 to 121, so 117 to 120 are not used by this class; a new
         /// member must not reuse an ID that the type library already assigns.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(0x79)]
+        [DispId(121)]
         public virtual extern short ShowPolarDlg([In] int hWnd);
         /// <summary>
         /// The same properties, with the same DispIds, as at the end of ILEADRasterDlgImgEfx_D.
         /// </summary>
-        [DispId(0xc9)]
+        [DispId(201)]
         public virtual extern int Bitmap
         {
-            [DispId(0xc9)]
+            [DispId(201)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xc9)]
+            [DispId(201)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xca)]
+        [DispId(202)]
         public virtual extern int UIFlags
         {
-            [DispId(0xca)]
+            [DispId(202)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xca)]
+            [DispId(202)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xcb)]
+        [DispId(203)]
         public virtual extern int DialogStatus
         {
-            [DispId(0xcb)]
+            [DispId(203)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
         }
-        [DispId(0xcc)]
+        [DispId(204)]
         public virtual extern int Range
         {
-            [DispId(0xcc)]
+            [DispId(204)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xcc)]
+            [DispId(204)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xcd)]
+        [DispId(205)]
         public virtual extern LTRASTERDLGKRNLib_D.ChannelConstants Channel
         {
-            [DispId(0xcd)]
+            [DispId(205)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xcd)]
+            [DispId(205)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xce)]
+        [DispId(206)]
         public virtual extern int Threshold
         {
-            [DispId(0xce)]
+            [DispId(206)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xce)]
+            [DispId(206)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xcf)]
+        [DispId(207)]
         public virtual extern int Dimension
         {
-            [DispId(0xcf)]
+            [DispId(207)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xcf)]
+            [DispId(207)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd0)]
+        [DispId(208)]
         public virtual extern LTRASTERDLGKRNLib_D.AntiAliasConstants AntiAliasFilter
         {
-            [DispId(0xd0)]
+            [DispId(208)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd0)]
+            [DispId(208)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd1)]
+        [DispId(209)]
         public virtual extern int Radius
         {
-            [DispId(0xd1)]
+            [DispId(209)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd1)]
+            [DispId(209)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd2)]
+        [DispId(210)]
         public virtual extern int Angle
         {
-            [DispId(0xd2)]
+            [DispId(210)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd2)]
+            [DispId(210)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd3)]
+        [DispId(211)]
         public virtual extern bool EnableUniDirectional
         {
-            [DispId(0xd3)]
+            [DispId(211)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd3)]
+            [DispId(211)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd4)]
+        [DispId(212)]
         public virtual extern int Sharpness
         {
-            [DispId(0xd4)]
+            [DispId(212)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd4)]
+            [DispId(212)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd5)]
+        [DispId(213)]
         public virtual extern int Amount
         {
-            [DispId(0xd5)]
+            [DispId(213)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd5)]
+            [DispId(213)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd6)]
+        [DispId(214)]
         public virtual extern int ImageEffectFlags
         {
-            [DispId(0xd6)]
+            [DispId(214)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd6)]
+            [DispId(214)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
         }
-        [DispId(0xd7)]
+        [DispId(215)]
         public virtual extern LTRASTERDLGKRNLib_D.EdgeDetectorConstants EdgeDetectionFilterType
         {
-            [DispId(0xd7)]
+            [DispId(215)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             get;
-            [DispId(0xd7)]
+            [DispId(215)]
             [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
             [param: In]
             set;
