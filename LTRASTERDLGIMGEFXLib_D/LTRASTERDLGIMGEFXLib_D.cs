@@ -351,4 +351,20 @@ namespace LTRASTERDLGIMGEFXLib_D
         ZOOMBLUR_SHOW_TOOL_SHOWEFFECT = 0x20,
         ZOOMBLUR_SHOW_TOOL_ZOOMLEVEL = 8
     }
+
+    public enum ZoomWaveDlgConstants
+    {
+        ZOOMWAVE_AUTOPROCESS = 1,
+        /// <summary>
+        /// Values are single-bit flags, so options combine with bitwise OR; 0x80 sits apart from
+        /// the zoom tool bits 8 through 0x40.
+        /// </summary>
+        ZOOMWAVE_SHOW_APPLY = 0x80,
+        ZOOMWAVE_SHOW_CONTEXTHELP = 2,
+        ZOOMWAVE_SHOW_PREVIEW = 4,
+        ZOOMWAVE_SHOW_TOOL_ONSCREEN = 0x10,
+        ZOOMWAVE_SHOW_TOOL_RESET = 0x40,
+        ZOOMWAVE_SHOW_TOOL_SHOWEFFECT = 0x20,
+        ZOOMWAVE_SHOW_TOOL_ZOOMLEVEL = 8
+    }
 }
