@@ -1,7 +1,7 @@
 /*
  * Stand-in for ole32.dll's COM object creation, as Mono calls it when a program creates a
- * [ComImport] class (here the LEADTOOLS raster dialog coclasses of 001-003). Built as
- * libole32.so and found by Mono through LD_LIBRARY_PATH.
+ * [ComImport] class (here the LEADTOOLS raster dialog coclasses of the three LTRASTERDLG*Lib_D
+ * libraries). Built as libole32.so and found by Mono through LD_LIBRARY_PATH.
  *
  * CoCreateInstance hands back a plain COM object for any class: QueryInterface gives the same
  * object (with AddRef) for any interface, AddRef and Release count, and every other vtable slot
