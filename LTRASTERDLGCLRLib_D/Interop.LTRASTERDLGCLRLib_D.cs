@@ -11,7 +11,7 @@ namespace LTRASTERDLGCLRLib_D
 	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[Guid("00140BA3-B1BA-11CE-ABC6-F5B2E79D9E3F")]
 	[ClassInterface(ClassInterfaceType.None)]
-	[ComSourceInterfaces("LTRASTERDLGCLRLib_D._LTRasterDlgClrEvents_D\x0\x0")]
+	[ComSourceInterfaces("LTRASTERDLGCLRLib_D._LTRasterDlgClrEvents_D\0\0")]
 	public class LEADRasterDlgClr_DClass : LEADRasterDlgClr_D, ILEADRasterDlgClr_D, _LTRasterDlgClrEvents_D_Event
 	{
 		
@@ -575,7 +575,7 @@ namespace LTRASTERDLGCLRLib_D {
         /// exception. The dialog raises DlgHelp with the source dialog and control IDs. Handlers
         /// run during the Show*Dlg call that raised them, so keep them short.
         /// </summary>
-        [DispId(0x00000001)]
+        [DispId(1)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [PreserveSig()]
         void DlgHelp([In()] int DlgFrom, [In()] int CtlID);
