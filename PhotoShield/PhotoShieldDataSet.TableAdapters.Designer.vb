@@ -2,9 +2,9 @@ Option Strict Off
 Option Explicit On
 
 ' The TableAdapters of PhotoShieldDataSet, in the shape the DataSet designer gives them, with only
-' the members the program calls (shared/analysis/DB.md section 2). They speak Jet SQL through
-' OleDb.*: System.Data.OleDb where the project's System.Data import supplies it, the OleDb
-' stand-in otherwise. Each connection string is My.Settings.PhotoShieldConnectionString.
+' the members the program calls. They speak Jet SQL through OleDb.*: System.Data.OleDb where the
+' project's System.Data import supplies it, the OleDb stand-in otherwise. Each connection string
+' is My.Settings.PhotoShieldConnectionString.
 
 Namespace PhotoShieldDataSetTableAdapters
     

@@ -1,5 +1,5 @@
 ' Stand-in for the Jet 4.0 SQL dialect: rewrites the Jet-only parts of the SQL that PhotoShield
-' sends into SQLite SQL with the same meaning (see shared/analysis/DB.md section 3):
+' sends into SQLite SQL with the same meaning:
 '   DISTINCTROW                   -> DISTINCT (the program's select lists hold the Photo key)
 '   [Folder.FolderName]           -> [Folder].[FolderName] (Jet reads a dotted bracket name so)
 '   'x' + y, x + 'y'              -> 'x' || y, x || 'y' (Jet's + joins strings)
