@@ -1,9 +1,9 @@
 Namespace My
     Partial Friend Class MyApplication
         'This class overrides triggers that happen with  My.Application, then you can hook up 
-        'an event handler for each part of the application index life cycle.
+        'an event handler for each part of the application life cycle.
 
-        'Fires up when I app already exists 
+        'Fires up when the app already runs 
         Private Sub MyApplication_StartupNextInstance(ByVal sender As System.Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupNextInstanceEventArgs) Handles Me.StartupNextInstance
             ' Runs in the copy already running; IsSingleInstance keeps the new launch from opening
             ' its own window.
