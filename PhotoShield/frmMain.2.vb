@@ -1,8 +1,3 @@
-Imports PhotoShield.clsConstants
-Imports PhotoShield.clsGetIniFile
-Imports AxMCDBURNERCONLib
-Imports PhotoShield.clsUtilities
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
