@@ -330,7 +330,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub AxMCDBurner1_OnWriteDone(ByVal sender As System.Object, ByVal e As AxMCDBURNERCONLib._DMCDBurnerEvents_OnWriteDoneEvent) Handles AxMCDBurner2.OnWriteDone
+    Private Sub AxMCDBurner2_OnWriteDone(ByVal sender As System.Object, ByVal e As AxMCDBURNERCONLib._DMCDBurnerEvents_OnWriteDoneEvent) Handles AxMCDBurner2.OnWriteDone
         ' Stop the timer first so no progress tick runs after the burn has finished.
         Timer1.Enabled = False
 
@@ -414,7 +414,7 @@ Partial Public Class frmMain
         If Len(sfolder) <> 0 Then
             txtBaseFolder.Text = sfolder
             ' The derived download folder is recalculated only when a new base folder was chosen.
-            UpdateAcutalDownloadFolder()
+            UpdateActualDownloadFolder()
         End If
     End Sub
 

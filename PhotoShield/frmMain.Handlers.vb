@@ -1,7 +1,7 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub picHelpDebugIcon_DoubleClick1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picHelpDebugIcon.DoubleClick
+    Private Sub picHelpDebugIcon_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picHelpDebugIcon.DoubleClick
         ' This affects only the current session and does not write My.Settings.
         If MsgBox("Do you want to enable the debug logging feature for this session?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             gLoggingLevel = LogType.lDebug
@@ -86,7 +86,7 @@ Partial Public Class frmMain
             txtBaseFolder.Text = My.Settings.BasePhotoFolder
 
             If Not dlg.NoBurnerDevices Then
-                UpdateAcutalDownloadFolder()
+                UpdateActualDownloadFolder()
                 PopulateBurners()
                 ' A stored Burner of -1 leaves the list with no selection.
                 If cmbBurnerDevice.Items.Count > 0 Then cmbBurnerDevice.SelectedIndex = My.Settings.Burner
@@ -152,7 +152,7 @@ Partial Public Class frmMain
         clsMain.DoSlideShow()
     End Sub
 
-    Private Sub UpdateAcutalDownloadFolder()
+    Private Sub UpdateActualDownloadFolder()
         'Update Next Download Folder label
         Dim sName As String
 
@@ -183,15 +183,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub optBaseFolder_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optBaseOther.CheckedChanged, optBaseToday.CheckedChanged, optBaseLatest.CheckedChanged
-        UpdateAcutalDownloadFolder()
+        UpdateActualDownloadFolder()
     End Sub
 
     Private Sub txtBaseOther_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBaseOther.TextChanged
-        UpdateAcutalDownloadFolder()
+        UpdateActualDownloadFolder()
     End Sub
 
     Private Sub txtBaseAppend_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBaseAppend.TextChanged
-        UpdateAcutalDownloadFolder()
+        UpdateActualDownloadFolder()
     End Sub
 
 
