@@ -85,10 +85,9 @@ Partial Public Class frmMain
         'Restore state of form
         Me.WindowState = CType(My.Settings.MainState, FormWindowState)
         Me.Size = My.Settings.MainSize
-        Dim xxxpoint As Point = My.Settings.MainLocation
         ' -1 in either coordinate means no location has been saved, so the default position is
         ' kept. A saved one is not centered over when the form is shown.
-        If Not (xxxpoint.X = -1) And Not (My.Settings.MainLocation.Y = -1) Then
+        If Not (My.Settings.MainLocation.X = -1) And Not (My.Settings.MainLocation.Y = -1) Then
             Me.StartPosition = FormStartPosition.Manual
             Me.Location = My.Settings.MainLocation
         End If
@@ -141,8 +140,7 @@ Partial Public Class frmMain
                 My.Settings.ShowWizard = -1
             End If
 
-            Dim ret As Integer = CInt(MsgBox("Would you like to run the Setup Wizard before starting PhotoShield? The Setup Wizard will help you quickly configure the basic features of PhotoShield.", MsgBoxStyle.Question Or MsgBoxStyle.YesNo))
-            If ret = MsgBoxResult.Yes Then
+            If MsgBox("Would you like to run the Setup Wizard before starting PhotoShield? The Setup Wizard will help you quickly configure the basic features of PhotoShield.", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' Answering Yes also stops the prompt on later launches.
                 My.Settings.ShowWizard = -1
                 ShowWizard()

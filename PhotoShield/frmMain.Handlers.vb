@@ -283,8 +283,8 @@ Partial Public Class frmMain
         ' The choice is saved only when the combo text exactly matches an installed printer. A
         ' typed name that matches no installed printer is ignored.
         For Each p As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
-            If cmbSelectPrinterThumb.Text = CStr(p) Then
-                My.Settings.PrinterNameThumbs = CStr(p)
+            If cmbSelectPrinterThumb.Text = p Then
+                My.Settings.PrinterNameThumbs = p
                 Exit For
             End If
         Next p
@@ -293,8 +293,8 @@ Partial Public Class frmMain
 
     Private Sub cmbSelectPrinter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSelectPrinter.SelectedIndexChanged
         For Each p As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
-            If cmbSelectPrinter.Text = CStr(p) Then
-                My.Settings.PrinterNamePrints = CStr(p)
+            If cmbSelectPrinter.Text = p Then
+                My.Settings.PrinterNamePrints = p
                 Exit For
             End If
         Next p
