@@ -385,9 +385,9 @@ Partial Public Class frmMain
             ' Only a zero error reads the device name; the first code clears the result silently,
             ' the second also tells the user, and any other code leaves the text box unchanged.
             Select Case Err.Number
-                Case -2145320860
+                Case &H80210064
                     sfolder = vbNullString
-                Case -2145320939
+                Case &H80210015
                     MsgBox("There are no TWAIN compatible devices connected to your computer. Please connect the device and try agian.", MsgBoxStyle.Information)
                     sfolder = vbNullString
                 Case 0
