@@ -4,11 +4,7 @@ Option Explicit On
 
 
 #Region "Imports Statements"
-Imports System
 Imports System.IO
-Imports AxLEADLib.AxLEAD
-Imports System.Drawing.Printing
-Imports System.ComponentModel
 #End Region
 
 Partial Public Class frmMain
