@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-
-
 Public Class frmEditor
 
     Private bDirty As Boolean   'photo being worked on has been modified
