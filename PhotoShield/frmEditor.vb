@@ -513,10 +513,8 @@ Public Class frmEditor
         If bIgnoreFileClick Then Exit Sub
         If bDirty Then
             Dim msgOption As MsgBoxResult
-            ' The style sum 1 + 2 + 32 equals MsgBoxStyle.YesNoCancel plus Question, so the box
-            ' really offers Yes, No and Cancel. Cancel is handled, Yes saves, and No falls through
-            ' to load the new image.
-            msgOption = MsgBox("Do you want to save your changes to '" & ToolStripComboFiles.Items.Item(lngFileIndex) & "' before editing a new image? Select Yes to save the image, No to not save the image, and Cancel to continue to edit the currect image.", MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question)
+            ' Cancel is handled, Yes saves, and No falls through to load the new image.
+            msgOption = MsgBox("Do you want to save your changes to '" & ToolStripComboFiles.Items.Item(lngFileIndex) & "' before editing a new image? Select Yes to save the image, No to not save the image, and Cancel to continue to edit the currect image.", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
             If msgOption = MsgBoxResult.Cancel Then
                 'ok, do nothing:
                 bIgnoreFileClick = True 'prevent endless loop
