@@ -567,7 +567,7 @@ Public Class frmEditor
         RasterImageEffectDlg.Channel = CType(0, LTRASTERDLGKRNLib_D.ChannelConstants)
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowAddNoiseDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -583,7 +583,7 @@ Public Class frmEditor
 
         ' Show the dialog.
         nResult = RasterImageEffectDlg.ShowAntiAliasDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -602,7 +602,7 @@ Public Class frmEditor
         RasterImageEffectDlg.Bitmap = Me.AxLEAD1.Bitmap
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowAverageDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -621,7 +621,7 @@ Public Class frmEditor
 
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowBalanceColorsDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -631,7 +631,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 13
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowBrightnessDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -646,7 +646,7 @@ Public Class frmEditor
         RasterColorDlg.BlueGrayFactor = 100
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowColoredGrayDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -655,7 +655,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 61
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowColorResDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -665,7 +665,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 13
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowContrastDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -676,7 +676,7 @@ Public Class frmEditor
         RasterImageEffectDlg.EdgeDetectionFilterType = CType(257, LTRASTERDLGKRNLib_D.EdgeDetectorConstants)
         RasterImageEffectDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterImageEffectDlg.ShowEdgeDetectorDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -692,7 +692,7 @@ Public Class frmEditor
         RasterColorDlg.GammaGreenValue = 150
         RasterColorDlg.GammaRedValue = 150
         nResult = RasterColorDlg.ShowGammaAdjustmentDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -702,7 +702,7 @@ Public Class frmEditor
         RasterImageEffectDlg.Radius = 1
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowGaussianBlurDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -718,7 +718,7 @@ Public Class frmEditor
         RasterColorDlg.GreenFactor = 625
         RasterColorDlg.BlueFactor = 125
         nResult = RasterColorDlg.ShowGrayScaleDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -728,7 +728,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 13
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowHistoContrastDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -738,7 +738,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 13
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowHueDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -752,7 +752,7 @@ Public Class frmEditor
         RasterImageEffectDlg.Dimension = 3
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowMedianDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -762,7 +762,7 @@ Public Class frmEditor
         RasterImageEffectDlg.Dimension = 3
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowMosaicDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -774,7 +774,7 @@ Public Class frmEditor
         RasterImageEffectDlg.EnableUniDirectional = False
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowMotionBlurDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -784,7 +784,7 @@ Public Class frmEditor
         RasterImageEffectDlg.Dimension = 3
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowOilifyDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -794,7 +794,7 @@ Public Class frmEditor
         RasterColorDlg.Levels = 2
         RasterColorDlg.UIFlags = 13
         nResult = RasterColorDlg.ShowPosterizeDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -803,7 +803,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 13
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowRemapHueDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -813,7 +813,7 @@ Public Class frmEditor
         RasterColorDlg.Channel = CType(0, LTRASTERDLGKRNLib_D.ChannelConstants)
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowRemapIntensityDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -834,7 +834,7 @@ Public Class frmEditor
         RasterColorDlg.UIFlags = 13
         RasterColorDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterColorDlg.ShowSaturationDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -844,7 +844,7 @@ Public Class frmEditor
         RasterImageEffectDlg.UIFlags = 13
         RasterImageEffectDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterImageEffectDlg.ShowSharpenDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -856,7 +856,7 @@ Public Class frmEditor
         RasterImgDlg.UIFlags = 31
         RasterImgDlg.Bitmap = AxLEAD1.Bitmap
         nResult = RasterImgDlg.ShowShearDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImgDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImgDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -866,7 +866,7 @@ Public Class frmEditor
         RasterColorDlg.Threshold = 0
         RasterColorDlg.UIFlags = 13
         nResult = RasterColorDlg.ShowSolarizeDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterColorDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterColorDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
@@ -880,7 +880,7 @@ Public Class frmEditor
         RasterImageEffectDlg.ImageEffectFlags = 1
         RasterImageEffectDlg.UIFlags = 13
         nResult = RasterImageEffectDlg.ShowUnsharpMaskDlg(Me.Handle.ToInt32)
-        If nResult = 0 And (CType(RasterImageEffectDlg.DialogStatus, Integer) = 100) Then 'OK
+        If nResult = 0 And (RasterImageEffectDlg.DialogStatus = 100) Then 'OK
             bDirty = True
         End If
     End Sub
