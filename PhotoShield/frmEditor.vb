@@ -51,18 +51,18 @@ Public Class frmEditor
     ''' ratio 1.5. The array is shared with the caller, not copied.
     ''' </summary>
     Public Sub Register(ByRef a() As String, ByVal w As Single, ByVal h As Single)
-        WriteLog(3, "frmEditor.Register - 1")
+        WriteLog(LogType.lDebug, "frmEditor.Register - 1")
         m_sngPicRatio = w / h
-        WriteLog(3, "frmEditor.Register - 2")
+        WriteLog(LogType.lDebug, "frmEditor.Register - 2")
         arrFiles = a
-        WriteLog(3, "frmEditor.Register - 3")
+        WriteLog(LogType.lDebug, "frmEditor.Register - 3")
         For x As Integer = 0 To UBound(arrFiles)
             ToolStripComboFiles.Items.Insert(x, GetOnlyFilename(arrFiles(x)))
         Next
-        WriteLog(3, "frmEditor.Register - 4")
+        WriteLog(LogType.lDebug, "frmEditor.Register - 4")
         ' This raises SelectedIndexChanged, which loads the first file before the zoom is set.
         ToolStripComboFiles.SelectedIndex = 0
-        WriteLog(3, "frmEditor.Register - 5")
+        WriteLog(LogType.lDebug, "frmEditor.Register - 5")
         ToolStripComboZoom.SelectedIndex = 0 'FIT
         DoZoom()
         ' Loading and zooming are not edits, so the photo starts clean.
