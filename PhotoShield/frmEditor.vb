@@ -226,11 +226,11 @@ Public Class frmEditor
     End Sub
     ''' <summary>
     ''' Items are addressed by designer order. Indexes 0 to 13 are the normal tools, 14 is OK and 15
-    ''' is Cancel, so reordering ToolStrip1 breaks this routine. strKey is an item index, shown
+    ''' is Cancel, so reordering ToolStrip1 breaks this routine. intKey is an item index, shown
     ''' whatever bEnabled is, so the active tool (7 Red Eye, 8 Crop) stays visible beside OK/Cancel.
     ''' When disabling, items 0 to 13 are shown anyway, so the index passed does not matter.
     ''' </summary>
-    Private Sub EnableOKCancelButtons(ByVal bEnabled As Boolean, ByVal strKey As Integer)
+    Private Sub EnableOKCancelButtons(ByVal bEnabled As Boolean, ByVal intKey As Integer)
         'bEnabled = True: enable OK/Cancel and disable everything else
         'bEnabled = False: disable OK/Cancel and enable everything else
         ToolStrip1.SuspendLayout()
@@ -252,7 +252,7 @@ Public Class frmEditor
         ToolStrip1.Items.Item(14).Visible = bEnabled
         ToolStrip1.Items.Item(15).Visible = bEnabled
 
-        ToolStrip1.Items.Item(strKey).Visible = True
+        ToolStrip1.Items.Item(intKey).Visible = True
         ToolStrip1.ResumeLayout()
     End Sub
     Private Sub SaveImage()
