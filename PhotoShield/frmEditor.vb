@@ -914,9 +914,8 @@ Public Class frmEditor
 
         Me.WindowState = My.Settings.EditorState
         Me.Size = My.Settings.EditorSize
-        Dim p As Point = My.Settings.EditorLocation
         ' A coordinate of -1 means no location was stored, so Windows keeps the default position.
-        If p.X <> -1 And My.Settings.EditorLocation.Y <> -1 Then
+        If My.Settings.EditorLocation.X <> -1 And My.Settings.EditorLocation.Y <> -1 Then
             Me.Location = My.Settings.EditorLocation
         End If
     End Sub
