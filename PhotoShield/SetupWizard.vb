@@ -143,13 +143,13 @@ Public Class SetupWizard
     Private Sub ButtonBrowseSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseSource.Click
         Dim strStartFolder As String
         Dim strSelectedFolder As String = Nothing
-        Dim file As Object
+        Dim objCmnDlg As Object
         Dim myMedia As CMedia
         Dim device As Object
         Dim myres As Integer
         If RadioTWAIN.Checked Then
             On Error Resume Next
-            file = CreateObject("WIA.CommonDialog")
+            objCmnDlg = CreateObject("WIA.CommonDialog")
             If Err.Number <> 0 Then
                 MsgBox("This feature only works with Windows XP (with the latest service pack installed). Please select a different method to connect to your computer.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
                 stepsCompleted = 0
@@ -161,7 +161,7 @@ Public Class SetupWizard
                 ' stepsCompleted.
                 TabControl1.SelectedIndex = 0
             End If
-            device = file.ShowSelectDevice(, True, True)
+            device = objCmnDlg.ShowSelectDevice(, True, True)
             ' With On Error Resume Next in force, Err carries the result of ShowSelectDevice. The
             ' first code leaves the source unchanged without a message. The second tells the user
             ' no device is connected. Any other failure also leaves the source unchanged.
