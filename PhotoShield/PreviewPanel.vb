@@ -626,7 +626,7 @@ Public Class PreviewPanel
 
         ' Entry i of this setting controls EXIF comment i, so it needs at least 245 entries. Val
         ' gives non-zero to switch a comment on. "0" or non-numeric text turns it off.
-        Dim expropability As System.Collections.Specialized.StringCollection = My.Settings.ExifProperties
+        Dim exifProperties As System.Collections.Specialized.StringCollection = My.Settings.ExifProperties
 
         ' Any failing statement below is skipped and the text is built from the calls that
         ' succeed.
@@ -649,7 +649,7 @@ Public Class PreviewPanel
 
         'Read Exif Comments
         For i = 0 To 244
-            If Not Val(expropability(i)) = 0 Then
+            If Not Val(exifProperties(i)) = 0 Then
                 vCommentContent = Me.AxLEAD1.ReadComment(strFileName, 1, CShort(i))
                 ' Column 1 of arrComments picks the display. 1 formats a string as a date. 4 or 5
                 ' shows a number pair as "numerator/denominator". Other codes only affect strings
@@ -814,13 +814,13 @@ Public Class PreviewPanel
         arrComments(237, 1) = 2
         arrComments(239, 1) = 2
 
-        Dim cu As Integer = 0
+        Dim iMaxLen As Integer = 0
 
         'calculate the longest comment string
         For i = 0 To 244
             iLen = Len(arrComments(i, 0))
-            If iLen > cu Then
-                cu = iLen
+            If iLen > iMaxLen Then
+                iMaxLen = iLen
             End If
         Next
 
