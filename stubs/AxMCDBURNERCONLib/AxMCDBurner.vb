@@ -5,7 +5,7 @@
 '   PHOTOSHIELD_DISC_MB   the disc size in MB (default 700, a CD-R; above 900 the disc is a DVD-R)
 '   PHOTOSHIELD_BURNERS   the number of burner drives, 1 (default) or 0 for a machine without one
 '   PHOTOSHIELD_BURN_KBPS the write speed in KB per second (default: as fast as the files copy)
-' Only the members the program calls are here (GAPS.md section 9.3).
+' Only the members the program calls are here.
 Option Strict On
 Option Explicit On
 

@@ -4,7 +4,7 @@
 ' One camera, whose pictures are the image files of a folder:
 '   PHOTOSHIELD_CAMERA   the camera folder (default <temporary folder>/PhotoShield/camera);
 '                        when it does not exist, no camera is connected.
-' Only the members the program calls are here (GAPS.md section 9.5).
+' Only the members the program calls are here.
 Option Strict On
 Option Explicit On
 
