@@ -2,8 +2,8 @@ Imports System.IO
 Imports PhotoShield
 
 ''' <summary>
-''' Burn to disc (issue: burn and Setup Wizard): the burner list (J8), a burn (J9), media
-''' information (J10) and finalize (J11), on the stand-in burner whose disc is a folder.
+''' Burn to disc: the burner list, a burn, media information and finalize, on the stand-in
+''' burner whose disc is a folder.
 ''' </summary>
 Public Class BurnTests
     Implements IDisposable

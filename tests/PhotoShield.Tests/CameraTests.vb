@@ -3,9 +3,8 @@ Imports PhotoShield
 Imports PhotoShield.PhotoShieldDataSetTableAdapters
 
 ''' <summary>
-''' Download from a camera through WIA (issue: camera download): choosing the camera (J5), the
-''' download (J7) and the Setup Wizard's TWAIN choice (J2), with the stand-in camera whose pictures
-''' are the files of a folder.
+''' Download from a camera through WIA: choosing the camera, the download and the Setup
+''' Wizard's TWAIN choice, with the stand-in camera whose pictures are the files of a folder.
 ''' </summary>
 Public Class CameraTests
     Implements IDisposable

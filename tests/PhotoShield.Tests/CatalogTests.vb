@@ -5,8 +5,8 @@ Imports PhotoShield
 Imports PhotoShield.PhotoShieldDataSetTableAdapters
 
 ''' <summary>
-''' Preview and select (J13), find (J22), assign/remove/clear properties (J23-J25), act on the
-''' found photos (J26), catalog rescan/sync (J27) and manage lists (J28).
+''' Preview and select, find, assign/remove/clear properties, act on the found photos, catalog
+''' rescan/sync and manage lists.
 ''' </summary>
 Public Class CatalogTests
     <Fact>

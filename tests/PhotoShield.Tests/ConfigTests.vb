@@ -6,8 +6,7 @@ Imports System.Xml.Linq
 
 ''' <summary>
 ''' Auto Start with the steps chosen on the Config screen, the Config screen and its settings kept
-''' across a restart, and the Help logo's debug logging (issue: upgrade, auto start, config): J4,
-''' J29, J33.
+''' across a restart, and the Help logo's debug logging.
 ''' </summary>
 Public Class ConfigTests
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports PhotoShield.PhotoShieldDataSetTableAdapters
 
-''' <summary>Download from a removable-device folder (issue: download, preview, find): J6, J7.</summary>
+''' <summary>Download from a removable-device folder.</summary>
 Public Class DownloadTests
     <Fact>
     Public Sub DownloadCopiesThePhotosIntoAFolderNamedForTheLatestPhotoAndCataloguesThem()

@@ -98,7 +98,7 @@ Friend Module Pictures
     End Sub
 End Module
 
-''' <summary>The photo editor (issue: editor, slide show and EXIF details): J15 to J18.</summary>
+''' <summary>The photo editor.</summary>
 Public Class EditorTests
     <Fact>
     Public Sub EditSelectedShowsTheSelectedPhotosWithTheirDetailsFittedAndAtEachZoom()

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Linq
 Imports System.Threading
 
-''' <summary>The Exif fields of the previews (issue: editor, slide show and EXIF details): J30.</summary>
+''' <summary>The Exif fields of the previews.</summary>
 Public Class ExifTests
     ''' <summary>
     ''' Puts an Exif block, as a camera writes it (Intel order), after the start of a JPEG: Make, Model

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Upgrade to Full Version (issue: upgrade, auto start, config): J3. The licence check stays in
-''' force, so only keys that do not decode are entered.
+''' Upgrade to Full Version. The licence check stays in force, so only keys that do not decode
+''' are entered.
 ''' </summary>
 Public Class LicenceTests
     ''' <summary>Clicks Upgrade to Full Version, types key into the dialog and clicks button.</summary>

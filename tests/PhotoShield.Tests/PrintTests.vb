@@ -3,9 +3,9 @@ Imports System.IO
 Imports System.Linq
 
 ''' <summary>
-''' Printing (issue: print proof sheets and photos): J12 thumbnail proof sheets, J14 Print Selected,
-''' J29 the printer choices. Prints go to the PDF printer queue; its pages are read back as text
-''' (pdftotext) and as pictures at 20 dots to the inch (pdftoppm).
+''' Printing: thumbnail proof sheets, Print Selected, the printer choices. Prints go to the PDF
+''' printer queue; its pages are read back as text (pdftotext) and as pictures at 20 dots to the
+''' inch (pdftoppm).
 ''' </summary>
 Public Class PrintTests
     ''' <summary>The colours of the photos made for the tests, one each.</summary>

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.IO
 Imports System.Linq
 
-''' <summary>Share photos by e-mail and as a web album (issue: share): J19, J20.</summary>
+''' <summary>Share photos by e-mail and as a web album.</summary>
 Public Class ShareTests
     Private Shared ReadOnly Outbox As String = Environment.GetEnvironmentVariable("PHOTOSHIELD_OUTBOX")
     Private Shared ReadOnly Temp As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Temp")

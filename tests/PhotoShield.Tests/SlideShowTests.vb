@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Linq
 Imports System.Threading
 
-''' <summary>The slide show (issue: editor, slide show and EXIF details): J21.</summary>
+''' <summary>The slide show.</summary>
 Public Class SlideShowTests
     ''' <summary>Slide Show on the Share screen for a folder's photos; gives the show once its first photo is on.</summary>
     Private Shared Function StartShow(dir As String, count As Integer) As PhotoShield.frmSlideShow

@@ -1,4 +1,4 @@
-''' <summary>The start (issue: build and start): main window, evaluation state, lists from the catalogue.</summary>
+''' <summary>The start: main window, evaluation state, lists from the catalogue.</summary>
 Public Class StartTests
     <Fact>
     Public Sub StartsOnTheStartScreenAsEvaluationWithItsListsFromTheCatalogue()

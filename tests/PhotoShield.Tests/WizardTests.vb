@@ -1,6 +1,6 @@
 Imports PhotoShield
 
-''' <summary>The Setup Wizard (issue: burn and Setup Wizard): J2.</summary>
+''' <summary>The Setup Wizard.</summary>
 Public Class WizardTests
     <Fact>
     Public Sub TheWizardStepsThroughItsTabsAndHandsTheChoicesOn()
