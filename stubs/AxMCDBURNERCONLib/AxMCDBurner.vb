@@ -61,13 +61,13 @@ Namespace AxMCDBURNERCONLib
         Private m_Dirs As New List(Of String)
         Private m_Files As New SortedDictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         Private m_bImported As Boolean
-        Private m_lngImageSize As Integer
+        Private m_iImageSize As Integer
 
         ' Burn state, shared with the writing thread.
         Private m_bBusy As Boolean
         Private m_bDone As Boolean
         Private m_bSuccess As Boolean
-        Private m_lngBlocksWritten As Integer
+        Private m_iBlocksWritten As Integer
         Private WithEvents m_DoneTimer As System.Windows.Forms.Timer
 #End Region
 
@@ -275,7 +275,7 @@ Namespace AxMCDBURNERCONLib
             m_Dirs.Clear()
             m_Files.Clear()
             m_bImported = False
-            m_lngImageSize = 0
+            m_iImageSize = 0
             m_strVolumeID = Nothing
         End Sub
 
@@ -365,7 +365,7 @@ Namespace AxMCDBURNERCONLib
                     lngBlocks += (New FileInfo(strSource).Length + BLOCK_SIZE - 1) \ BLOCK_SIZE
                 End If
             Next
-            m_lngImageSize = CInt(Math.Min(lngBlocks, Integer.MaxValue))
+            m_iImageSize = CInt(Math.Min(lngBlocks, Integer.MaxValue))
             Return True
         End Function
 
@@ -374,7 +374,7 @@ Namespace AxMCDBURNERCONLib
         ''' </summary>
         Public ReadOnly Property ImageSize() As Integer
             Get
-                Return m_lngImageSize
+                Return m_iImageSize
             End Get
         End Property
 
@@ -383,7 +383,7 @@ Namespace AxMCDBURNERCONLib
         ''' </summary>
         Public ReadOnly Property BlocksWritten() As Integer
             Get
-                Return Thread.VolatileRead(m_lngBlocksWritten)
+                Return Thread.VolatileRead(m_iBlocksWritten)
             End Get
         End Property
 #End Region
@@ -396,15 +396,15 @@ Namespace AxMCDBURNERCONLib
         Public Function Burn() As Boolean
             If m_bBusy OrElse Not DeviceIsBurner Then Return False
             If Not Writable Then Return False
-            If m_lngImageSize = 0 Then Prepare()
-            If m_lngImageSize > FreeBlocksOnDisc Then Return False
+            If m_iImageSize = 0 Then Prepare()
+            If m_iImageSize > FreeBlocksOnDisc Then Return False
 
             Dim job As New BurnJob
             job.Disc = DiscFolder()
             job.Dirs = New List(Of String)(m_Dirs)
             job.Files = New List(Of KeyValuePair(Of String, String))(m_Files)
             job.Imported = m_bImported
-            job.Blocks = m_lngImageSize
+            job.Blocks = m_iImageSize
             job.Label = VolumeID
             job.CloseDisc = m_bFinalizeDisc
             job.KBps = EnvInteger("PHOTOSHIELD_BURN_KBPS", 0)
@@ -412,7 +412,7 @@ Namespace AxMCDBURNERCONLib
             m_bBusy = True
             m_bDone = False
             m_bSuccess = False
-            Thread.VolatileWrite(m_lngBlocksWritten, 0)
+            Thread.VolatileWrite(m_iBlocksWritten, 0)
 
             ' The timer runs on this thread, so OnWriteDone reaches the form where its handlers
             ' may touch the controls.
@@ -478,7 +478,7 @@ Namespace AxMCDBURNERCONLib
             Catch ex As Exception
                 bSuccess = False
             End Try
-            If bSuccess Then Thread.VolatileWrite(m_lngBlocksWritten, job.Blocks)
+            If bSuccess Then Thread.VolatileWrite(m_iBlocksWritten, job.Blocks)
             m_bSuccess = bSuccess
             Thread.MemoryBarrier()
             m_bDone = True
@@ -486,7 +486,7 @@ Namespace AxMCDBURNERCONLib
 
         Private Sub ReportProgress(ByVal job As BurnJob, ByVal lngBytes As Long, ByVal started As DateTime)
             Dim lngBlocks As Long = Math.Min(lngBytes \ BLOCK_SIZE, CLng(job.Blocks))
-            Thread.VolatileWrite(m_lngBlocksWritten, CInt(lngBlocks))
+            Thread.VolatileWrite(m_iBlocksWritten, CInt(lngBlocks))
             If job.KBps > 0 Then
                 ' Waits until the bytes written fit the speed asked for.
                 Dim dblDue As Double = lngBytes / 1024.0 / job.KBps
@@ -539,10 +539,10 @@ Namespace AxMCDBURNERCONLib
             Return mb
         End Function
 
-        Private Shared Function EnvInteger(ByVal strName As String, ByVal lngDefault As Integer) As Integer
+        Private Shared Function EnvInteger(ByVal strName As String, ByVal iDefault As Integer) As Integer
             Dim n As Integer
             If Integer.TryParse(Environment.GetEnvironmentVariable(strName), n) Then Return n
-            Return lngDefault
+            Return iDefault
         End Function
 
         Private Shared Function ReadSessions() As DiscSessions
