@@ -449,7 +449,7 @@ Namespace AxMCDBURNERCONLib
                 End If
 
                 Dim started As DateTime = DateTime.UtcNow
-                Dim lngBytes As Long = CLng(FS_BLOCKS) * BLOCK_SIZE
+                Dim lngBytes As Long = FS_BLOCKS * BLOCK_SIZE
                 Dim strDir As String
                 For Each strDir In job.Dirs
                     If strDir.Length > 0 Then Directory.CreateDirectory(Path.Combine(job.Disc, strDir))
@@ -485,7 +485,7 @@ Namespace AxMCDBURNERCONLib
         End Sub
 
         Private Sub ReportProgress(ByVal job As BurnJob, ByVal lngBytes As Long, ByVal started As DateTime)
-            Dim lngBlocks As Long = Math.Min(lngBytes \ BLOCK_SIZE, CLng(job.Blocks))
+            Dim lngBlocks As Long = Math.Min(lngBytes \ BLOCK_SIZE, job.Blocks)
             Thread.VolatileWrite(m_iBlocksWritten, CInt(lngBlocks))
             If job.KBps > 0 Then
                 ' Waits until the bytes written fit the speed asked for.
