@@ -115,14 +115,14 @@ Public Module App
                    End Sub)
     End Sub
 
-    Private Function FindForm(test As Func(Of Form, Boolean)) As Form
+    Public Function FindForm(test As Func(Of Form, Boolean)) As Form
         For Each f As Form In Application.OpenForms
             If test(f) Then Return f
         Next
         Return Nothing
     End Function
 
-    Private Function WaitFor(Of T As Class)(probe As Func(Of T), seconds As Integer) As T
+    Public Function WaitFor(Of T As Class)(probe As Func(Of T), seconds As Integer) As T
         Dim until As Date = Now.AddSeconds(seconds)
         Do
             Dim found As T = Nothing

@@ -361,16 +361,7 @@ Public Class PrintTests
     ''' gives the printer it showed.
     ''' </summary>
     Private Shared Function PrintDialog(button As String, Optional page As Integer = 0) As String
-        Dim box As Form = Nothing
-        Wait(Function()
-                 Try
-                     For Each f As Form In Application.OpenForms
-                         If f.GetType().Name = "DialogForm" AndAlso f.Visible Then box = f
-                     Next
-                 Catch ex As InvalidOperationException ' the list of forms changed while it was read
-                 End Try
-                 Return box IsNot Nothing
-             End Function)
+        Dim box As Form = App.WaitFor(Function() App.FindForm(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible), 30)
         Return CStr(box.Invoke(Function()
                                    Dim controls As New List(Of Control)({box})
                                    Dim printer As String = Nothing
