@@ -185,7 +185,7 @@ Public Class BurnTests
                                                        For Each c As Control In box.Controls
                                                            If TypeOf c Is TextBox Then c.Text = text
                                                        Next
-                                                       CType(box.AcceptButton, Button).PerformClick()
+                                                       box.AcceptButton.PerformClick()
                                                        Return True
                                                    End If
                                                Next
