@@ -115,6 +115,7 @@ Public Module App
                    End Sub)
     End Sub
 
+    ''' <summary>The first open window that test accepts, or Nothing.</summary>
     Public Function FindForm(test As Func(Of Form, Boolean)) As Form
         For Each f As Form In Application.OpenForms
             If test(f) Then Return f
@@ -122,6 +123,7 @@ Public Module App
         Return Nothing
     End Function
 
+    ''' <summary>Waits up to seconds for probe to give something; gives it, or Nothing.</summary>
     Public Function WaitFor(Of T As Class)(probe As Func(Of T), seconds As Integer) As T
         Dim until As Date = Now.AddSeconds(seconds)
         Do
