@@ -175,7 +175,7 @@ Public Class CatalogTests
         App.OnUi(Function(f) f.BeginInvoke(Sub() f.btnCatalogRemove.PerformClick()))
         Assert.StartsWith("Are you sure you want to remove all properties", App.Answer("Yes"))
         For i As Integer = 1 To 100 ' the removal runs on once the box has closed
-            If Properties(dir, "a0.jpg")(0) = "" Then Exit For
+            If String.Concat(Properties(dir, "a0.jpg")) = "" Then Exit For
             Threading.Thread.Sleep(100)
         Next
         Assert.Equal({"", ""}, Properties(dir, "a0.jpg"))
