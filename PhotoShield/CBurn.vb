@@ -247,9 +247,9 @@ Public Class CBurn
                 End If
             End If
 
-            ' This exact text marks a burn of find results. It must match the caller's string
-            ' character for character. SetFiles must be called first.
-            If strFolder = "(Photos from the last find)" Then
+            ' QUERY_FOLDER in place of a folder marks a burn of find results. SetFiles must be
+            ' called first.
+            If strFolder = QUERY_FOLDER Then
 
                 If m_MCDBurner.CreateDir("\", strDestCatFindFolder) Then
 

@@ -470,7 +470,7 @@ Public Class CMain
             ' This marker text is set by DoCatalogAction when the files come from a catalog
             ' search. There is no real folder then, so a folder name for the disc is asked for
             ' instead.
-            If fMain.txtBurnFolder.Text = "(Photos from the last find)" Then
+            If fMain.txtBurnFolder.Text = QUERY_FOLDER Then
                 strSessionLabel = InputBox("Please enter the name of the folder where you want the selected files to be burned:")
                 If strSessionLabel.Length = 0 Then
                     Return False
@@ -804,7 +804,7 @@ Public Class CMain
         ' An empty string equals Nothing in a VB string comparison, so this matches the "" test
         ' used elsewhere.
         If Len(strFolder) = 0 Or Dir(strFolder, FileAttribute.Directory) = Nothing Then
-            If strFolder <> "(Photos from the last find)" Then
+            If strFolder <> QUERY_FOLDER Then
                 MsgBox("You must select a valid folder.", MsgBoxStyle.Information)
                 fMain.txtThumbnailFolder.Focus()
                 Return False
@@ -984,7 +984,7 @@ Public Class CMain
 
         ' Reloads only when the folder changed and the panel is idle. The catalog marker is
         ' skipped because DoCatalogAction already filled the panel from the search results.
-        If Not fMain.PreviewPanel1.Busy And fMain.PreviewPanel1.Folder <> fMain.txtPrintFolder.Text And fMain.txtPrintFolder.Text <> "(Photos from the last find)" Then
+        If Not fMain.PreviewPanel1.Busy And fMain.PreviewPanel1.Folder <> fMain.txtPrintFolder.Text And fMain.txtPrintFolder.Text <> QUERY_FOLDER Then
             DirectCast(fMain.StatusStrip1.Items.Item("Progress"), ToolStripProgressBar).Value = 0
             fMain.StatusStrip1.Items.Item("Progress").Visible = True
             fMain.PreviewPanel1.Init(fMain.txtPrintFolder.Text, m_Mask, False, My.Settings.ShowExif, False)
@@ -996,7 +996,7 @@ Public Class CMain
 
     Public Sub RefreshSharePreview()
 
-        If Not fMain.PreviewPanel3.Busy And fMain.PreviewPanel3.Folder <> fMain.txtShareFolder.Text And fMain.txtShareFolder.Text <> "(Photos from the last find)" Then
+        If Not fMain.PreviewPanel3.Busy And fMain.PreviewPanel3.Folder <> fMain.txtShareFolder.Text And fMain.txtShareFolder.Text <> QUERY_FOLDER Then
             DirectCast(fMain.StatusStrip1.Items.Item("Progress"), ToolStripProgressBar).Value = 0
             fMain.StatusStrip1.Items.Item("Progress").Visible = True
             fMain.PreviewPanel3.Init(fMain.txtShareFolder.Text, m_Mask, False, My.Settings.ShowExif, False)
@@ -1345,7 +1345,7 @@ Public Class CMain
             My.Settings.Cleanup = fMain.chkCleanup.Checked
 
             ' Burn Group
-            If fMain.txtBurnFolder.Text <> "(Photos from the last find)" Then
+            If fMain.txtBurnFolder.Text <> QUERY_FOLDER Then
                 My.Settings.BurnFolder = fMain.txtBurnFolder.Text
             End If
             My.Settings.Burner = fMain.cmbBurnerDevice.SelectedIndex
@@ -1354,7 +1354,7 @@ Public Class CMain
             My.Settings.DiskNumber = CInt(Val(fMain.txtAppendDiskNo.Text))
 
             ' Thumbnail
-            If fMain.txtThumbnailFolder.Text <> "(Photos from the last find)" Then
+            If fMain.txtThumbnailFolder.Text <> QUERY_FOLDER Then
                 My.Settings.ThumbnailFolder = fMain.txtThumbnailFolder.Text
             End If
 
@@ -1381,7 +1381,7 @@ Public Class CMain
             End Select
 
             ' Print
-            If fMain.txtPrintFolder.Text <> "(Photos from the last find)" Then
+            If fMain.txtPrintFolder.Text <> QUERY_FOLDER Then
                 My.Settings.PrintFolder = fMain.txtPrintFolder.Text
             End If
             My.Settings.PrintSizeIndex = fMain.cmbPrintSize.SelectedIndex
@@ -1389,7 +1389,7 @@ Public Class CMain
             My.Settings.Border = CSng(Val(fMain.txtPrintBorder.Text))
 
             ' Share
-            If fMain.txtShareFolder.Text <> "(Photos from the last find)" Then
+            If fMain.txtShareFolder.Text <> QUERY_FOLDER Then
                 My.Settings.ShareFolder = fMain.txtShareFolder.Text
             End If
             My.Settings.EmailSizeIndex = fMain.cmbEmailSize.SelectedIndex
@@ -1411,7 +1411,7 @@ Public Class CMain
         ' For a catalog search there is no folder, so the count comes from the list
         ' DoCatalogAction stored in clsThumbnail.m_files.
         If Len(strFolder) = 0 Or Dir(strFolder, FileAttribute.Directory) = "" Then
-            If strFolder = "(Photos from the last find)" Then
+            If strFolder = QUERY_FOLDER Then
                 Return clsThumbnail.m_files.Length
             End If
             Return 0
@@ -2479,25 +2479,25 @@ exit_sub:
                 ' Each action sets the target tab's folder box to the catalog marker that DoBurn,
                 ' DoThumbnails, GetThumbCnt, the preview refreshes and UpdateConfig all recognise.
                 Case 0 ' Burn
-                    fMain.txtBurnFolder.Text = "(Photos from the last find)"
+                    fMain.txtBurnFolder.Text = QUERY_FOLDER
                     fMain.HandleToolbar(2)
                     fMain.txtBurnFolder.BackColor = Drawing.Color.LightYellow
                     lngFiles = fMain.PreviewPanel2.SelectedImages(strFiles)
                     clsBurn.SetFiles(strFiles)
                 Case 1 ' Thumbnail
-                    fMain.txtThumbnailFolder.Text = "(Photos from the last find)"
+                    fMain.txtThumbnailFolder.Text = QUERY_FOLDER
                     fMain.txtThumbnailFolder.BackColor = Drawing.Color.LightYellow
                     lngFiles = fMain.PreviewPanel2.SelectedImages(strFiles)
                     clsThumbnail.m_files = strFiles
                     fMain.HandleToolbar(3)
                 Case 2 ' Print
-                    fMain.txtPrintFolder.Text = "(Photos from the last find)"
+                    fMain.txtPrintFolder.Text = QUERY_FOLDER
                     fMain.HandleToolbar(5)
                     fMain.txtPrintFolder.BackColor = Drawing.Color.LightYellow
                     lngFiles = fMain.PreviewPanel2.SelectedImages(strFiles)
                     fMain.PreviewPanel1.Init(strFiles, False, My.Settings.ShowExif, True)
                 Case 3 ' Share
-                    fMain.txtShareFolder.Text = "(Photos from the last find)"
+                    fMain.txtShareFolder.Text = QUERY_FOLDER
                     fMain.HandleToolbar(6)
                     fMain.txtShareFolder.BackColor = Drawing.Color.LightYellow
                     lngFiles = fMain.PreviewPanel2.SelectedImages(strFiles)

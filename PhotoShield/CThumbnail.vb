@@ -79,9 +79,9 @@ Public Class CThumbnail
 
         clsMedia = New CMedia
 
-        ' This literal must match the entry the caller passes for the last find. With it, m_files
+        ' QUERY_FOLDER in place of a folder stands for the last find. With it, m_files
         ' is the source instead of a folder.
-        If strPath = "(Photos from the last find)" Then
+        If strPath = QUERY_FOLDER Then
             m_lngImageCount = clsMedia.SetSourceFilesArray(m_files, fMain.cmbThumbSort.SelectedIndex)
         Else
             m_lngImageCount = clsMedia.SetSourceFolder(m_strPath, strMask, fMain.cmbThumbSort.SelectedIndex)
