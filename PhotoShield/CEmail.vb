@@ -123,8 +123,8 @@ Public Class CEmail
 
                 ' If a sibling "<name>__PS.JPEG" exists, it is resized in place of the original
                 ' file.
-                If Len(Dir(GetOnlyFoldername(tmpFile) & FieldRetrieve(GetOnlyFilename(tmpFile), ".", 1) & "__PS.JPEG", FileAttribute.Normal)) Then _
-                    tmpFile = GetOnlyFoldername(tmpFile) & FieldRetrieve(GetOnlyFilename(tmpFile), ".", 1) & "__PS.JPEG"
+                If Len(Dir(GetOnlyFoldername(tmpFile) & FieldRetrieve(GetOnlyFilename(tmpFile), ".", 1) & PS_EDIT_EXTENSION, FileAttribute.Normal)) Then _
+                    tmpFile = GetOnlyFoldername(tmpFile) & FieldRetrieve(GetOnlyFilename(tmpFile), ".", 1) & PS_EDIT_EXTENSION
 
                 objGraphics.StretchToFile(tmpFile, arrEmailFiles(ix), lngWidth, lngHeight)
 

@@ -47,7 +47,7 @@ Public Class CMedia
                 strFilename = Dir(strSourceFilepath & strMaskItem)
                 Do While Not strFilename = vbNullString
                     ' Skips names ending in "__PS.JPEG" in any case, e.g. "a__ps.jpeg".
-                    If UCase(Right(strFilename, 9)) <> "__PS.JPEG" Then
+                    If UCase(Right(strFilename, 9)) <> PS_EDIT_EXTENSION Then
                         ReDim Preserve m_strFiles(intFiles)
                         m_strFiles(intFiles) = strSourceFilepath & strFilename
                         If iSort = 1 Then
@@ -105,7 +105,7 @@ Public Class CMedia
         ReDim m_strFiles(0)
         m_bWIA = False
         For Each item In Files
-            If UCase(Right(item, 9)) <> "__PS.JPEG" Then
+            If UCase(Right(item, 9)) <> PS_EDIT_EXTENSION Then
                 ReDim Preserve m_strFiles(intFiles)
                 m_strFiles(intFiles) = item
                 If iSort = 1 Then

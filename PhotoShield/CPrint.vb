@@ -118,8 +118,8 @@ Public Class CPrint
 
             ' The edited copy "name__PS.JPEG", where there is one, is printed in place of the photo.
             strPicture = m_files(m_lngIndex)
-            If Len(Dir(GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & "__PS.JPEG")) Then
-                strPicture = GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & "__PS.JPEG"
+            If Len(Dir(GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & PS_EDIT_EXTENSION)) Then
+                strPicture = GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & PS_EDIT_EXTENSION
             End If
             clsGraphics.GetPictureSize(strPicture, lngWidth, lngHeight)
             clsGraphics.StretchPrinterPicture(e.Graphics, strPicture, (x + m_sngBorder) * 72, (y + m_sngBorder) * 72, (w - 2 * m_sngBorder) * 72, (h - 2 * m_sngBorder) * 72, 1, (lngWidth > lngHeight) <> (w > h), True)

@@ -275,8 +275,8 @@ Public Class CThumbnail
                     strTemp = strPicture
                     ' If a sibling file named like the picture with "__PS.JPEG" exists, that file
                     ' is printed in its place.
-                    If Len(Dir(GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & "__PS.JPEG")) Then
-                        strPicture = GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & "__PS.JPEG"
+                    If Len(Dir(GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & PS_EDIT_EXTENSION)) Then
+                        strPicture = GetOnlyFoldername(strPicture) & FieldRetrieve(GetOnlyFilename(strPicture), ".", 1) & PS_EDIT_EXTENSION
                     End If
                     clsGraphics.StretchPrinterPicture(e.Graphics, strPicture, sngLeft, sngTop, m_picWidth, m_picHeight, m_sngQuality, False, False)
 

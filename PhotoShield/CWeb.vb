@@ -121,8 +121,8 @@ Public Class CWeb
             End If
 
             strTemp = strFiles(lngIndex)
-            If Len(Dir(GetOnlyFoldername(strTemp) & FieldRetrieve(GetOnlyFilename(strTemp), ".", 1) & "__PS.JPEG")) Then
-                strTemp = GetOnlyFoldername(strTemp) & FieldRetrieve(GetOnlyFilename(strTemp), ".", 1) & "__PS.JPEG"
+            If Len(Dir(GetOnlyFoldername(strTemp) & FieldRetrieve(GetOnlyFilename(strTemp), ".", 1) & PS_EDIT_EXTENSION)) Then
+                strTemp = GetOnlyFoldername(strTemp) & FieldRetrieve(GetOnlyFilename(strTemp), ".", 1) & PS_EDIT_EXTENSION
             End If
             ' Actual Size copies the original file as it is, not the "__PS.JPEG" variant.
             If lngFullIndex = 6 Then
