@@ -294,7 +294,7 @@ Public Class CMain
 
         ' Both combos get the same printer names so UpdateUI can match saved names in either.
         For i = 0 To Drawing.Printing.PrinterSettings.InstalledPrinters.Count - 1
-            Dim s As String = CStr(Drawing.Printing.PrinterSettings.InstalledPrinters(i))
+            Dim s As String = Drawing.Printing.PrinterSettings.InstalledPrinters(i)
             fMain.cmbSelectPrinterThumb.Items.Add(s)
             fMain.cmbSelectPrinter.Items.Add(s)
         Next
@@ -607,7 +607,6 @@ Public Class CMain
     Public Function DoDownload() As Boolean
 
         Dim bSuccess As Boolean = False
-        Dim bLast As Boolean
         Dim strBaseName As String
 
         If Not ValidateDownload() Then Return False
@@ -698,7 +697,7 @@ Public Class CMain
             Return True
         End If
 
-        Return bLast
+        Return False
 
     End Function
 
@@ -1046,8 +1045,8 @@ Public Class CMain
                 ' describe LEAD comment i.
                 vValue = fMain.AxLEAD1.ReadComment(strFileName, 1, CShort(i))
 
-                ' 8209 is VariantType.Array (8192) plus Byte (17), a byte array. 8212 is Array
-                ' plus Long (20), a 64-bit integer array.
+                ' vbArray Or vbByte is a byte array, and vbArray Or vbLong an array of 64-bit
+                ' integers.
                 Select Case VarType(vValue)
                     Case vbEmpty, vbNull
                     Case vbInteger
@@ -1066,7 +1065,7 @@ Public Class CMain
                                 GetPhotoInfo &= arrComments(i, 0) & " - " & vValue & vbCrLf
                             End If
                         End If
-                    Case 8209
+                    Case vbArray Or vbByte
                         ' Wide char
                         strTemp = Nothing
                         For j = 0 To UBound(vValue)
@@ -1079,7 +1078,7 @@ Public Class CMain
                         If Len(strTemp) Then
                             GetPhotoInfo &= arrComments(i, 0) & " - " & strTemp & vbCrLf
                         End If
-                    Case 8212
+                    Case vbArray Or vbLong
                         ' Document data type
                         strTemp = Nothing
                         If arrComments(i, 1) = 4 Or arrComments(i, 1) = 5 Then
@@ -1145,7 +1144,7 @@ Public Class CMain
             Next
         End If
         If fMain.cmbSelectPrinterThumb.SelectedIndex = -1 Then
-            WriteLog(2, "clsConfig.UpdateUI - Error: No printer selected")
+            WriteLog(LogType.lInfo, "clsConfig.UpdateUI - Error: No printer selected")
         End If
 
         s = My.Settings.PrinterNamePrints
@@ -1167,7 +1166,7 @@ Public Class CMain
             Next
         End If
         If fMain.cmbSelectPrinter.SelectedIndex = -1 Then
-            WriteLog(2, "clsConfig.UpdateUI - Error: No printer selected")
+            WriteLog(LogType.lInfo, "clsConfig.UpdateUI - Error: No printer selected")
         End If
 
         fMain.chkShowPrintDialog.Checked = My.Settings.ShowPrintDialog
@@ -1237,7 +1236,7 @@ Public Class CMain
         fMain.txtMarginLeft.Text = My.Settings.MarginLeft.ToString
         fMain.txtMarginRight.Text = My.Settings.MarginRight.ToString
 
-        fMain.cmbThumbSort.SelectedIndex = CInt(My.Settings.Sort)
+        fMain.cmbThumbSort.SelectedIndex = My.Settings.Sort
         fMain.cmbThumbAlign.SelectedIndex = My.Settings.LabelAlignIndex
         fMain.txtThumbHeader.Text = My.Settings.HeaderString
         fMain.txtThumbFooter.Text = My.Settings.FooterString
