@@ -174,7 +174,7 @@ Public Class CThumbnail
         Dim lngRow As Integer
         Dim lngCol As Integer
         Dim lngIndex As Integer
-        Dim lngAcross As Integer
+        Dim lngLastIndex As Integer
         Dim lngPageOffset As Integer
         Dim strPicture As String
         Dim strTemp As String
@@ -231,25 +231,25 @@ Public Class CThumbnail
 
         lngRow = 1
         lngCol = 1
-        ' lngAcross holds the last image index on this page. Example: with 12 per page, page 2
+        ' lngLastIndex holds the last image index on this page. Example: with 12 per page, page 2
         ' covers indices 13 to 24, and the last page stops at m_lngImageCount.
         If m_lngCurrentPage = m_lngPageCount Then
-            lngAcross = m_lngImageCount
+            lngLastIndex = m_lngImageCount
         Else
-            lngAcross = m_lngCurrentPage * (m_lngAcross * m_lngDown)
+            lngLastIndex = m_lngCurrentPage * (m_lngAcross * m_lngDown)
         End If
 
         ' Indices are 1-based here. clsMedia.Item is read with lngIndex - 1.
-        For lngIndex = (m_lngCurrentPage - 1) * (m_lngAcross * m_lngDown) + 1 To lngAcross
+        For lngIndex = (m_lngCurrentPage - 1) * (m_lngAcross * m_lngDown) + 1 To lngLastIndex
             ' The percentage covers the whole job, not just this page.
             RaiseEvent PrintProgress(CInt(CLng(lngIndex / m_lngImageCount * 100)))
             ' Lets a cancel request set m_bCancelCurrentAction while the page is being drawn.
             Application.DoEvents()
             If m_bCancelCurrentAction Then Exit For
-            ' lngRow steps across a row. Once it passes m_lngAcross, lngCol moves down one line.
-            If lngRow > m_lngAcross Then
-                lngRow = 1
-                lngCol = lngCol + 1
+            ' lngCol steps across a row. Once it passes m_lngAcross, lngRow moves down one line.
+            If lngCol > m_lngAcross Then
+                lngCol = 1
+                lngRow = lngRow + 1
             End If
 
             strPicture = vbNullString
@@ -264,8 +264,8 @@ Public Class CThumbnail
 
                 ' Example: the third picture in a row sits at 2 * (m_picWidth + 0.125) plus the
                 ' left margin, minus the printable offset.
-                sngLeft = ((lngRow - 1) * m_picWidth) + ((lngRow - 1) * m_xSep) + CSng(m_sngMarginLeft) - printableLeftPageOrigin
-                sngTop = ((lngCol - 1) * m_picHeight) + ((lngCol - 1) * m_ySep) + CSng(m_sngMarginTop) - printableTopPageOrigin
+                sngLeft = ((lngCol - 1) * m_picWidth) + ((lngCol - 1) * m_xSep) + CSng(m_sngMarginLeft) - printableLeftPageOrigin
+                sngTop = ((lngRow - 1) * m_picHeight) + ((lngRow - 1) * m_ySep) + CSng(m_sngMarginTop) - printableTopPageOrigin
                 ' Picture caption
                 If bEval And ((lngIndex Mod 10) = 0) Then
                     ' In evaluation mode, every tenth image (indices 10, 20, ...) is printed as
@@ -305,7 +305,7 @@ Public Class CThumbnail
                 clsGraphics.DrawPrinterText(e.Graphics, strCaption, m_fontLabel, m_brushLabel, sngCaptionLeft, sngTop + m_picHeight, bPreview)
 
             End If
-            lngRow = lngRow + 1
+            lngCol = lngCol + 1
         Next lngIndex
 
         '**************
