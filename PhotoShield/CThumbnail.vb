@@ -7,9 +7,6 @@ Imports System.Drawing.Printing
 ''' </summary>
 Public Class CThumbnail
 
-    Private Declare Sub CopyMemory Lib "kernel32" Alias "RtlMoveMemory" (ByVal lpDestination As Integer, ByVal lpSource As Integer, ByVal length As Integer)
-    Private Declare Function GlobalFree Lib "kernel32" Alias "RtlMoveMemory" (ByVal lpDestination As IntPtr) As Integer
-
     Public Event PrintProgress(ByVal lngPercentCompleted As Integer)
     Public m_files() As String = Nothing
     Private WithEvents PrintDoc As PrintDocument
@@ -111,8 +108,8 @@ Public Class CThumbnail
 
         ' Margins are in hundredths of an inch, in the order left, right, top, bottom. Example:
         ' 0.5 inch becomes 50.
-        m_margins = New Drawing.Printing.Margins(CInt(CSng(m_sngMarginLeft * 100)), CInt(CSng(m_sngMarginRight * 100)), _
-                                                    CInt(CSng(m_sngMarginTop * 100)), CInt(CSng(m_sngMarginBottom * 100)))
+        m_margins = New Drawing.Printing.Margins(CInt(m_sngMarginLeft * 100), CInt(m_sngMarginRight * 100), _
+                                                    CInt(m_sngMarginTop * 100), CInt(m_sngMarginBottom * 100))
 
         PrintDoc = New PrintDocument()
         PrintDoc.PrinterSettings.DefaultPageSettings.Margins = m_margins
@@ -193,7 +190,6 @@ Public Class CThumbnail
 
         ' Drawing positions below are page positions minus these non-printable offsets.
         Dim printableLeftPageOrigin As Single = printerInfo.NonPrintableLeftMargin
-        Dim printableRightMargin As Single = printerInfo.NonPrintableRightMargin
         Dim printableTopPageOrigin As Single = printerInfo.NonPrintableTopMargin
         Dim printableBottomMargin As Single = printerInfo.NonPrintableBottomMargin
         Dim pageHeight As Single = printerInfo.PhysicalPageHeight
@@ -221,8 +217,8 @@ Public Class CThumbnail
 
             ' Example: an 8.5 inch page, 3 across and 0.5 inch side margins gives (8.5 - 0.25 - 1)
             ' / 3, about 2.42 inches per picture.
-            m_picWidth = (pageWidth - ((m_lngAcross - 1) * m_xSep) - CSng(m_sngMarginLeft) - CSng(m_sngMarginRight)) / m_lngAcross
-            m_picHeight = ((pageHeight - (m_lngDown * m_ySep) - CSng(m_sngMarginTop) - CSng(m_sngMarginBottom) - m_sngFooterFontHeight + 0.06) / m_lngDown)
+            m_picWidth = (pageWidth - ((m_lngAcross - 1) * m_xSep) - m_sngMarginLeft - m_sngMarginRight) / m_lngAcross
+            m_picHeight = ((pageHeight - (m_lngDown * m_ySep) - m_sngMarginTop - m_sngMarginBottom - m_sngFooterFontHeight + 0.06) / m_lngDown)
         End If
 
         '******************
@@ -242,7 +238,7 @@ Public Class CThumbnail
         ' Indices are 1-based here. clsMedia.Item is read with lngIndex - 1.
         For lngIndex = (m_lngCurrentPage - 1) * (m_lngAcross * m_lngDown) + 1 To lngLastIndex
             ' The percentage covers the whole job, not just this page.
-            RaiseEvent PrintProgress(CInt(CLng(lngIndex / m_lngImageCount * 100)))
+            RaiseEvent PrintProgress(CInt(lngIndex / m_lngImageCount * 100))
             ' Lets a cancel request set m_bCancelCurrentAction while the page is being drawn.
             Application.DoEvents()
             If m_bCancelCurrentAction Then Exit For
@@ -252,7 +248,6 @@ Public Class CThumbnail
                 lngRow = lngRow + 1
             End If
 
-            strPicture = vbNullString
             strPicture = clsMedia(lngIndex - 1)
             If strPicture <> vbNullString Then
                 'get picture date
@@ -264,8 +259,8 @@ Public Class CThumbnail
 
                 ' Example: the third picture in a row sits at 2 * (m_picWidth + 0.125) plus the
                 ' left margin, minus the printable offset.
-                sngLeft = ((lngCol - 1) * m_picWidth) + ((lngCol - 1) * m_xSep) + CSng(m_sngMarginLeft) - printableLeftPageOrigin
-                sngTop = ((lngRow - 1) * m_picHeight) + ((lngRow - 1) * m_ySep) + CSng(m_sngMarginTop) - printableTopPageOrigin
+                sngLeft = ((lngCol - 1) * m_picWidth) + ((lngCol - 1) * m_xSep) + m_sngMarginLeft - printableLeftPageOrigin
+                sngTop = ((lngRow - 1) * m_picHeight) + ((lngRow - 1) * m_ySep) + m_sngMarginTop - printableTopPageOrigin
                 ' Picture caption
                 If bEval And ((lngIndex Mod 10) = 0) Then
                     ' In evaluation mode, every tenth image (indices 10, 20, ...) is printed as
@@ -313,7 +308,6 @@ Public Class CThumbnail
         '**************
 
         YHeader = CSng(m_sngMarginTop - m_sngHeaderFontHeight - printableTopPageOrigin - 0.05)
-        strFormat = vbNullString
         strFormat = m_strHeaderString
         ' Tags are replaced in this order. <PAGENUM> must go before the <PAGENUM+n> handling so
         ' only the offset form is left.
@@ -336,28 +330,28 @@ Public Class CThumbnail
         ' The header is split on "|". The first field is left-aligned, the second centred between
         ' the margins, the third right-aligned. Empty fields are skipped.
         If Len(strResult) Then
-            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, CSng(m_sngMarginLeft) - printableLeftPageOrigin, YHeader, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, m_sngMarginLeft - printableLeftPageOrigin, YHeader, bPreview)
         End If
 
         ' Center-aligned Header
         strResult = FieldRetrieve(strFormat, strSep, 2)
         If Len(strResult) Then
             p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontHeader, bPreview)
-            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, ((pageWidth - CSng(m_sngMarginRight) - CSng(m_sngMarginLeft) - p_fSize.Width) / 2) + CSng(m_sngMarginLeft) - printableLeftPageOrigin, YHeader, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, ((pageWidth - m_sngMarginRight - m_sngMarginLeft - p_fSize.Width) / 2) + m_sngMarginLeft - printableLeftPageOrigin, YHeader, bPreview)
         End If
 
         ' Right-aligned Header
         strResult = FieldRetrieve(strFormat, strSep, 3)
         If Len(strResult) Then
             p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontHeader, bPreview)
-            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, pageWidth - CSng(m_sngMarginRight) - printableLeftPageOrigin - p_fSize.Width, YHeader, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontHeader, m_brushHeader, pageWidth - m_sngMarginRight - printableLeftPageOrigin - p_fSize.Width, YHeader, bPreview)
         End If
 
         '***********
         'print footer
         '***********
 
-        YFooter = CSng(pageHeight - printableTopPageOrigin - CSng(m_sngMarginBottom) - m_sngFooterFontHeight + 0.06)
+        YFooter = CSng(pageHeight - printableTopPageOrigin - m_sngMarginBottom - m_sngFooterFontHeight + 0.06)
         ' Keeps the footer inside the printable area when the bottom margin is smaller than the
         ' printer's non-printable strip.
         If YFooter > pageHeight - printableBottomMargin - printableTopPageOrigin - m_sngFooterFontHeight - 0.06 Then YFooter = CSng(pageHeight - printableBottomMargin - printableTopPageOrigin - m_sngFooterFontHeight - 0.06)
@@ -378,21 +372,21 @@ Public Class CThumbnail
         ' Left-aligned Footer
         strResult = FieldRetrieve(strFormat, strSep, 1)
         If Len(strResult) Then
-            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, CSng(m_sngMarginLeft) - printableLeftPageOrigin, YFooter, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, m_sngMarginLeft - printableLeftPageOrigin, YFooter, bPreview)
         End If
 
         ' Center-aligned Footer
         strResult = FieldRetrieve(strFormat, strSep, 2)
         If Len(strResult) Then
             p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontFooter, bPreview)
-            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, ((pageWidth - CSng(m_sngMarginRight) - CSng(m_sngMarginLeft) - p_fSize.Width) / 2) + CSng(m_sngMarginLeft) - printableLeftPageOrigin, YFooter, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, ((pageWidth - m_sngMarginRight - m_sngMarginLeft - p_fSize.Width) / 2) + m_sngMarginLeft - printableLeftPageOrigin, YFooter, bPreview)
         End If
 
         ' Right-aligned Footer
         strResult = FieldRetrieve(strFormat, strSep, 3)
         If Len(strResult) Then
             p_fSize = clsGraphics.MeasurePrinterText(e.Graphics, strResult, m_fontFooter, bPreview)
-            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, pageWidth - CSng(m_sngMarginRight) - printableLeftPageOrigin - p_fSize.Width, YFooter, bPreview)
+            clsGraphics.DrawPrinterText(e.Graphics, strResult, m_fontFooter, m_brushFooter, pageWidth - m_sngMarginRight - printableLeftPageOrigin - p_fSize.Width, YFooter, bPreview)
         End If
 
         ' Setting Cancel stops the print job after this page.
