@@ -647,9 +647,9 @@ Public Class CMain
             End If
         Else
             If fMain.optBaseLatest.Checked Then
-                ' Names the folder from clsMedia.OldestFileDate in yyyy-MM-dd form. The source set
+                ' Names the folder from clsMedia.LatestFileDate in yyyy-MM-dd form. The source set
                 ' above must already be in place for this value.
-                strBaseName &= Format(clsMedia.OldestFileDate, "yyyy-MM-dd")
+                strBaseName &= Format(clsMedia.LatestFileDate, "yyyy-MM-dd")
             Else
                 strBaseName &= Format(Now, "yyyy-MM-dd")
             End If

@@ -11,7 +11,7 @@ Public Class CMedia
     ''' <summary>
     ''' Keeps the latest file date seen, not the earliest. SetSourceFolder starts it afresh.
     ''' </summary>
-    Private m_dtOldestFileDate As Date
+    Private m_dtLatestFileDate As Date
     Private m_strWIASource As String
 
     Public WriteOnly Property CancelCurrentAction() As Boolean
@@ -33,7 +33,7 @@ Public Class CMedia
         ' The list always keeps one element. An empty first entry means no files, which the other
         ' methods test with Len(m_strFiles(0)) = 0.
         ReDim m_strFiles(0)
-        m_dtOldestFileDate = Nothing
+        m_dtLatestFileDate = Nothing
         ' A leading "*" selects WIA. CopyFolder matches the whole string against "*" plus a device
         ' name.
         If Left(strSourceFolder, 1) <> "*" Then
@@ -56,8 +56,8 @@ Public Class CMedia
                             ReDim Preserve dtDate(intFiles)
                             dtDate(intFiles) = FileDateTime(m_strFiles(intFiles))
                         End If
-                        If FileDateTime(m_strFiles(intFiles)) > m_dtOldestFileDate Then
-                            m_dtOldestFileDate = FileDateTime(m_strFiles(intFiles))
+                        If FileDateTime(m_strFiles(intFiles)) > m_dtLatestFileDate Then
+                            m_dtLatestFileDate = FileDateTime(m_strFiles(intFiles))
                         End If
                         intFiles = intFiles + 1
                     End If
@@ -79,8 +79,8 @@ Public Class CMedia
                             ReDim Preserve dtDate(intFiles)
                             dtDate(intFiles) = item.Properties("Item Time Stamp").Value
                         End If
-                        If item.Properties("Item Time Stamp").Value.Date > m_dtOldestFileDate Then
-                            m_dtOldestFileDate = item.Properties("Item Time Stamp").Value.Date
+                        If item.Properties("Item Time Stamp").Value.Date > m_dtLatestFileDate Then
+                            m_dtLatestFileDate = item.Properties("Item Time Stamp").Value.Date
                         End If
                         intFiles = intFiles + 1
                     Next item
@@ -112,8 +112,8 @@ Public Class CMedia
                     ReDim Preserve dtDate(intFiles)
                     dtDate(intFiles) = FileDateTime(m_strFiles(intFiles))
                 End If
-                If FileDateTime(m_strFiles(intFiles)) > m_dtOldestFileDate Then
-                    m_dtOldestFileDate = FileDateTime(m_strFiles(intFiles))
+                If FileDateTime(m_strFiles(intFiles)) > m_dtLatestFileDate Then
+                    m_dtLatestFileDate = FileDateTime(m_strFiles(intFiles))
                 End If
                 intFiles = intFiles + 1
             End If
@@ -127,9 +127,9 @@ Public Class CMedia
         Return m_lngFileCnt
     End Function
 
-    Public ReadOnly Property OldestFileDate() As Date
+    Public ReadOnly Property LatestFileDate() As Date
         Get
-            Return m_dtOldestFileDate
+            Return m_dtLatestFileDate
         End Get
     End Property
 
