@@ -23,12 +23,12 @@ Public Class CMedia
     Public Function SetSourceFolder(ByVal strSourceFolder As String, ByVal strMask As String, ByVal iSort As Integer) As Integer
         Dim intFiles As Integer = 0
         Dim dtDate(0) As Date
-        Dim oDeviceInfo, strDeviceID, item As Object
+        Dim oDeviceInfo, oDevice, item As Object
         Dim n As Integer
         Dim strFilename As String
         Dim strSourceFilepath As String
         Dim strMaskItem As String
-        Dim oWIADevice As Object
+        Dim oDeviceManager As Object
 
         ' The list always keeps one element. An empty first entry means no files, which the other
         ' methods test with Len(m_strFiles(0)) = 0.
@@ -67,12 +67,12 @@ Public Class CMedia
         Else
             m_bWIA = True
             m_strWIASource = strSourceFolder
-            oWIADevice = CreateObject("WIA.DeviceManager")
+            oDeviceManager = CreateObject("WIA.DeviceManager")
             ' Only the chosen device's items are listed, as CopyFolder copies only them.
-            For Each oDeviceInfo In oWIADevice.DeviceInfos
-                strDeviceID = oDeviceInfo.Connect
-                If Not strDeviceID Is Nothing AndAlso m_strWIASource = "*" & strDeviceID.Properties("Name").Value Then
-                    For Each item In strDeviceID.Items
+            For Each oDeviceInfo In oDeviceManager.DeviceInfos
+                oDevice = oDeviceInfo.Connect
+                If Not oDevice Is Nothing AndAlso m_strWIASource = "*" & oDevice.Properties("Name").Value Then
+                    For Each item In oDevice.Items
                         ReDim Preserve m_strFiles(intFiles)
                         m_strFiles(intFiles) = item.Properties("Item Name").Value
                         If iSort = 1 Then
@@ -136,7 +136,7 @@ Public Class CMedia
     Public Function CopyFolder(ByVal strDestFolder As String) As Boolean
         Dim n As Integer
         Dim strShortFilename As String
-        Dim oDeviceInfo, item, strDeviceID, objImageFile, oWIADevice As Object
+        Dim oDeviceInfo, item, oDevice, objImageFile, oDeviceManager As Object
         Dim lngFiles As Integer
 
         ' Each action clears the flag first, so a cancel set before the call is ignored.
@@ -147,13 +147,13 @@ Public Class CMedia
         MkDir(strDestFolder)
         On Error GoTo 0
         If m_bWIA Then
-            oWIADevice = CreateObject("WIA.DeviceManager")
+            oDeviceManager = CreateObject("WIA.DeviceManager")
             lngFiles = 0
-            For Each oDeviceInfo In oWIADevice.DeviceInfos
-                strDeviceID = oDeviceInfo.Connect
-                If Not strDeviceID Is Nothing Then
-                    If m_strWIASource = "*" & strDeviceID.Properties("Name").Value Then
-                        For Each item In strDeviceID.Items
+            For Each oDeviceInfo In oDeviceManager.DeviceInfos
+                oDevice = oDeviceInfo.Connect
+                If Not oDevice Is Nothing Then
+                    If m_strWIASource = "*" & oDevice.Properties("Name").Value Then
+                        For Each item In oDevice.Items
                             objImageFile = item.Transfer
                             If Not objImageFile Is Nothing Then
                                 objImageFile.SaveFile(strDestFolder & "\" & item.Properties("Item Name").Value)
@@ -198,7 +198,6 @@ Public Class CMedia
         On Error Resume Next
         Catalog.CreateFolder(strDestFolder)
         Dim lngFolderID As Integer = Catalog.GetFolderID(strDestFolder)
-        Dim oGraphics As New CGraphics
         For n = 0 To UBound(m_strFiles)
             strShortFilename = GetOnlyFilename(m_strFiles(n))
             Catalog.CreatePhoto(lngFolderID, strShortFilename, FileDateTime(m_strFiles(n)))
