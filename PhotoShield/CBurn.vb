@@ -209,13 +209,10 @@ Public Class CBurn
     Public Function PrepareMedia(ByVal strFolder As String, _
         ByVal strLabel As String, ByVal strDestCatFindFolder As String) As Integer
 
-        Dim iCode As Integer = 0
-
-        Dim strPreCDFolder As String
+        Dim lngImageSize As Integer = 0
 
         ' A trailing backslash is removed, so "C:\Photos\" and "C:\Photos" are treated the same.
         If Right(strFolder, 1) = "\" Then strFolder = Left(strFolder, Len(strFolder) - 1)
-        strPreCDFolder = Mid(strFolder, 3)
 
         m_MCDBurner.AuthorizationName = "Sample Licensee"
         m_MCDBurner.AuthorizationKey = "<AUTHORIZATION_KEY>"
@@ -283,11 +280,11 @@ Public Class CBurn
             ' Prepare must run before ImageSize is read; both sizes are in blocks.
             m_MCDBurner.Prepare()
 
-            iCode = m_MCDBurner.ImageSize
+            lngImageSize = m_MCDBurner.ImageSize
 
             ' Keeps 500 blocks spare: an image of 300000 blocks fails when 300400 are free,
             ' because 300500 is more.
-            If iCode + 500 > m_MCDBurner.FreeBlocksOnDisc Then
+            If lngImageSize + 500 > m_MCDBurner.FreeBlocksOnDisc Then
                 m_MCDBurner.UnlockMedium()
                 Return (-1)
             End If
