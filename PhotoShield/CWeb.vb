@@ -104,7 +104,7 @@ Public Class CWeb
         strThemeFile = APP_PATH & "template.html"
         For lngIndex = 0 To upper
             ' The percentage is over all files. Example: 10 files, index 4 gives 50.
-            RaiseEvent WebProgress(CInt(CLng((lngIndex + 1) / (UBound(strFiles) + 1) * 100)))
+            RaiseEvent WebProgress(CInt((lngIndex + 1) / (UBound(strFiles) + 1) * 100))
             Application.DoEvents()
             If m_bCancelCurrentAction Then Exit For
             strTemp = GetOnlyFilename(strFiles(lngIndex))
