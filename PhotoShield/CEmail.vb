@@ -29,13 +29,13 @@ Public Class CEmail
     ''' Resets the cancel flag so an earlier cancel cannot stop this run. lngSize 0 to 4 picks a
     ''' bounding box; 5 sends the original files.
     ''' </summary>
-    Public Function DoEmail(ByVal hwnd As Integer, ByRef a() As String, ByVal strPath As String, ByVal strTo As String, ByVal strSubject As String, ByVal lngSize As Integer) As Boolean
+    Public Function DoEmail(ByVal hwnd As Integer, ByRef strFiles() As String, ByVal strPath As String, ByVal strTo As String, ByVal strSubject As String, ByVal lngSize As Integer) As Boolean
 
         Dim blnSuccess As Boolean
 
         m_bCancelCurrentAction = False
 
-        If MakeEmailFiles(a, strPath, lngSize) Then
+        If MakeEmailFiles(strFiles, strPath, lngSize) Then
 
             blnSuccess = SendEmail(hwnd, strTo, strSubject)
 
@@ -49,7 +49,7 @@ Public Class CEmail
 
     End Function
 
-    Private Function MakeEmailFiles(ByRef a() As String, ByVal strPath As String, ByVal lngSize As Integer) As Boolean
+    Private Function MakeEmailFiles(ByRef strFiles() As String, ByVal strPath As String, ByVal lngSize As Integer) As Boolean
 
         Dim blnSuccess As Boolean = True
 
@@ -84,14 +84,14 @@ Public Class CEmail
             max = 0
             MsgBox("The evaluation version of PhotoShield only allows you to send 1 email picture. Please purchase the full version to enable this feature.", MsgBoxStyle.Information)
         Else
-            max = UBound(a, 1)
+            max = UBound(strFiles, 1)
         End If
 
         For ix = 0 To max
 
             ' Percent is based on the full list length, even in evaluation. With 4 files, the
             ' first reports 25.
-            RaiseEvent EmailProgress(CInt((ix + 1) / (UBound(a, 1) + 1) * 100))
+            RaiseEvent EmailProgress(CInt((ix + 1) / (UBound(strFiles, 1) + 1) * 100))
             ' Lets the UI set CancelCurrentAction between files.
             System.Windows.Forms.Application.DoEvents()
             If m_bCancelCurrentAction Then
@@ -103,7 +103,7 @@ Public Class CEmail
             ' file this loop tried to write.
             ReDim Preserve arrEmailFiles(ix)
 
-            Dim curFile As String = GetOnlyFilename(a(ix))
+            Dim curFile As String = GetOnlyFilename(strFiles(ix))
             ' Resized copies are saved as JPEG, so the extension is replaced; size 5 keeps the
             ' original name.
             If lngSize <> 5 Then
@@ -114,12 +114,12 @@ Public Class CEmail
 
             If lngSize = 5 Then
 
-                FileCopy(a(ix), arrEmailFiles(ix))
+                FileCopy(strFiles(ix), arrEmailFiles(ix))
 
             Else
 
                 Dim tmpFile As String
-                tmpFile = a(ix)
+                tmpFile = strFiles(ix)
 
                 ' If a sibling "<name>__PS.JPEG" exists, it is resized in place of the original
                 ' file.
@@ -161,7 +161,6 @@ Public Class CEmail
             bDLLInit = True
         End If
 
-        Dim ix As Integer = FieldCount(strTo, ",")
         Dim NewLogonStatus As Integer
         NewLogonStatus = SSPULogon(hwnd)
 

@@ -37,10 +37,10 @@ Public Class CPrint
     ''' 4 5x7 (2), 5 8x10 (1). sngBorder is in inches. Returns False when the print dialog or the
     ''' job was cancelled.
     ''' </summary>
-    Public Function DoPrint(ByRef a() As String, ByVal lngSize As Integer, ByVal bPrintDates As Boolean, ByVal sngBorder As Single, ByVal bPrintPreview As Boolean) As Boolean
+    Public Function DoPrint(ByRef strFiles() As String, ByVal lngSize As Integer, ByVal bPrintDates As Boolean, ByVal sngBorder As Single, ByVal bPrintPreview As Boolean) As Boolean
 
         m_bCancelCurrentAction = False
-        m_files = a
+        m_files = strFiles
         m_lngSize = lngSize
         m_bPrintDates = bPrintDates
         m_sngBorder = sngBorder
