@@ -20,7 +20,7 @@ Public Class CGraphics
         Dim OldBitmap As Bitmap
         Dim Outputh, Outputw, Outputy, Outputx As Single
         Dim NewImageG As Graphics
-        Dim NewWidth, NewHeight As Integer
+        Dim OldWidth, OldHeight As Integer
 
         ' This code defines the destination points for the image that
         ' will be stretched so that it will fit into a parallelogram
@@ -34,9 +34,9 @@ Public Class CGraphics
         ' A factor of 0 would make a zero-size bitmap, so it becomes 0.05.
         If QualityFactor = 0 Then QualityFactor = 0.05
 
-        NewHeight = OldBitmap.Height
-        NewWidth = OldBitmap.Width
-        NewBitmap = New Bitmap(CInt(QualityFactor * NewWidth), CInt(QualityFactor * NewHeight))
+        OldHeight = OldBitmap.Height
+        OldWidth = OldBitmap.Width
+        NewBitmap = New Bitmap(CInt(QualityFactor * OldWidth), CInt(QualityFactor * OldHeight))
 
         NewImageG = System.Drawing.Graphics.FromImage(NewBitmap)
 
@@ -56,44 +56,44 @@ Public Class CGraphics
             If bRotate = True Then
                 sx = 0
                 sy = 0
-                srcw = NewWidth
-                srch = NewHeight
+                srcw = OldWidth
+                srch = OldHeight
 
                 ' When rotated, the box is turned, so the picture's ratio is compared with h / w.
-                If NewWidth / NewHeight < h / w Then
-                    srch = NewWidth * w / h
-                    sy = (NewHeight - srch) / 2
+                If OldWidth / OldHeight < h / w Then
+                    srch = OldWidth * w / h
+                    sy = (OldHeight - srch) / 2
                 Else
-                    srcw = NewHeight * h / w
-                    sx = (NewWidth - srcw) / 2
+                    srcw = OldHeight * h / w
+                    sx = (OldWidth - srcw) / 2
                 End If
             Else
                 sx = 0
                 sy = 0
-                srcw = NewWidth
-                srch = NewHeight
+                srcw = OldWidth
+                srch = OldHeight
 
                 ' Crops the source to the box ratio: 4000x3000 into w=6, h=4 gives srch 2666 and
                 ' sy 167.
-                If NewWidth / NewHeight < w / h Then
-                    srch = NewWidth * h / w
-                    sy = (NewHeight - srch) / 2
+                If OldWidth / OldHeight < w / h Then
+                    srch = OldWidth * h / w
+                    sy = (OldHeight - srch) / 2
                 Else
-                    srcw = NewHeight * w / h
-                    sx = (NewWidth - srcw) / 2
+                    srcw = OldHeight * w / h
+                    sx = (OldWidth - srcw) / 2
                 End If
             End If
         Else
             sx = 0
             sy = 0
-            srcw = NewWidth
-            srch = NewHeight
+            srcw = OldWidth
+            srch = OldHeight
 
 
             ' Letterbox: 4000x3000 into w=600, h=300 gives Outputw 400, shifted right by 100. A turned
             ' picture lies with its width along h, so its ratio on the page is the inverse: 4000x3000
             ' turned into w=600, h=300 gives Outputw 225, shifted right by 187.5.
-            Dim sngRatio As Single = If(bRotate, NewHeight / NewWidth, NewWidth / NewHeight)
+            Dim sngRatio As Single = If(bRotate, OldHeight / OldWidth, OldWidth / OldHeight)
             If sngRatio < w / h Then
                 Outputw = h * sngRatio
                 Outputx = Outputx + ((w - Outputw) / 2)
@@ -107,9 +107,9 @@ Public Class CGraphics
         ' sx, sy, srcw and srch are in original pixels; the whole scaled bitmap is the
         ' destination. The whole picture is drawn, placed so that the source rectangle covers the
         ' destination, because Mono's GDI+ draws a source rectangle as if it started at 0,0.
-        Scr1 = New Rectangle(0, 0, QualityFactor * NewWidth, QualityFactor * NewHeight)
+        Scr1 = New Rectangle(0, 0, QualityFactor * OldWidth, QualityFactor * OldHeight)
 
-        NewImageG.DrawImage(OldBitmap, New RectangleF(-sx * Scr1.Width / srcw, -sy * Scr1.Height / srch, NewWidth * Scr1.Width / srcw, NewHeight * Scr1.Height / srch))
+        NewImageG.DrawImage(OldBitmap, New RectangleF(-sx * Scr1.Width / srcw, -sy * Scr1.Height / srch, OldWidth * Scr1.Width / srcw, OldHeight * Scr1.Height / srch))
 
         If bRotate = True Then
 
@@ -196,18 +196,18 @@ Public Class CGraphics
         Dim OutputX, OutputY As Integer
         Dim OutputH, OutputW As Integer
         Dim NewImageG As Graphics
-        Dim NewWidth, NewHeight As Integer
+        Dim OldWidth, OldHeight As Integer
 
-        NewHeight = OldBitmap.Height
-        NewWidth = OldBitmap.Width
+        OldHeight = OldBitmap.Height
+        OldWidth = OldBitmap.Width
 
         ' The canvas is w x h when the scaled picture would be smaller than the box in either
         ' direction.
-        If w > QualityFactor * NewWidth Or
-            h > QualityFactor * NewHeight Then
+        If w > QualityFactor * OldWidth Or
+            h > QualityFactor * OldHeight Then
             NewBitmap = New Bitmap(w, h)
         Else
-            NewBitmap = New Bitmap(CInt(QualityFactor * NewWidth), CInt(QualityFactor * NewHeight))
+            NewBitmap = New Bitmap(CInt(QualityFactor * OldWidth), CInt(QualityFactor * OldHeight))
             ' The picture then fills the whole canvas, not a w x h corner of it.
             w = NewBitmap.Width
             h = NewBitmap.Height
@@ -225,11 +225,11 @@ Public Class CGraphics
         OutputH = h
 
         ' Centres the picture: 4000x3000 into 200x200 gives OutputH 150 and OutputY 25.
-        If NewWidth / NewHeight < w / h Then
-            OutputW = CInt(h * NewWidth / NewHeight)
+        If OldWidth / OldHeight < w / h Then
+            OutputW = CInt(h * OldWidth / OldHeight)
             OutputX = CInt((w - OutputW) / 2)
         Else
-            OutputH = CInt(w * NewHeight / NewWidth)
+            OutputH = CInt(w * OldHeight / OldWidth)
             OutputY = CInt((h - OutputH) / 2)
         End If
 
@@ -237,7 +237,7 @@ Public Class CGraphics
         Dim Src2 As System.Drawing.Rectangle
 
         Scr1 = New System.Drawing.Rectangle(OutputX, OutputY, OutputW, OutputH)
-        Src2 = New System.Drawing.Rectangle(0, 0, NewWidth, NewHeight)
+        Src2 = New System.Drawing.Rectangle(0, 0, OldWidth, OldHeight)
 
         NewImageG.DrawImage(OldBitmap, Scr1, Src2, GraphicsUnit.Pixel)
 
