@@ -48,7 +48,7 @@ Public Class CGraphics
         Outputy = y
         Outputx = x
 
-        Dim Scr1 As Rectangle
+        Dim rcDest As Rectangle
         Dim sx, sy, srcw, srch As Integer
 
         If bClip = True Then
@@ -107,9 +107,9 @@ Public Class CGraphics
         ' sx, sy, srcw and srch are in original pixels; the whole scaled bitmap is the
         ' destination. The whole picture is drawn, placed so that the source rectangle covers the
         ' destination, because Mono's GDI+ draws a source rectangle as if it started at 0,0.
-        Scr1 = New Rectangle(0, 0, QualityFactor * OldWidth, QualityFactor * OldHeight)
+        rcDest = New Rectangle(0, 0, QualityFactor * OldWidth, QualityFactor * OldHeight)
 
-        NewImageG.DrawImage(OldBitmap, New RectangleF(-sx * Scr1.Width / srcw, -sy * Scr1.Height / srch, OldWidth * Scr1.Width / srcw, OldHeight * Scr1.Height / srch))
+        NewImageG.DrawImage(OldBitmap, New RectangleF(-sx * rcDest.Width / srcw, -sy * rcDest.Height / srch, OldWidth * rcDest.Width / srcw, OldHeight * rcDest.Height / srch))
 
         If bRotate = True Then
 
@@ -233,13 +233,13 @@ Public Class CGraphics
             OutputY = CInt((h - OutputH) / 2)
         End If
 
-        Dim Scr1 As System.Drawing.Rectangle
-        Dim Src2 As System.Drawing.Rectangle
+        Dim rcDest As System.Drawing.Rectangle
+        Dim rcSource As System.Drawing.Rectangle
 
-        Scr1 = New System.Drawing.Rectangle(OutputX, OutputY, OutputW, OutputH)
-        Src2 = New System.Drawing.Rectangle(0, 0, OldWidth, OldHeight)
+        rcDest = New System.Drawing.Rectangle(OutputX, OutputY, OutputW, OutputH)
+        rcSource = New System.Drawing.Rectangle(0, 0, OldWidth, OldHeight)
 
-        NewImageG.DrawImage(OldBitmap, Scr1, Src2, GraphicsUnit.Pixel)
+        NewImageG.DrawImage(OldBitmap, rcDest, rcSource, GraphicsUnit.Pixel)
 
         NewImageG.Dispose()
         OldBitmap.Dispose()
@@ -281,11 +281,11 @@ Public Class CGraphics
         NewImageG.PageUnit = GraphicsUnit.Pixel
         NewImageG.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
 
-        Dim Scr1 As System.Drawing.Rectangle
+        Dim rcDest As System.Drawing.Rectangle
 
-        Scr1 = New System.Drawing.Rectangle(0, 0, OutputW, OutputH)
+        rcDest = New System.Drawing.Rectangle(0, 0, OutputW, OutputH)
 
-        NewImageG.DrawImage(OldBitmap, Scr1, 0, 0, OldWidth, OldHeight, GraphicsUnit.Pixel)
+        NewImageG.DrawImage(OldBitmap, rcDest, 0, 0, OldWidth, OldHeight, GraphicsUnit.Pixel)
 
         ' Always saves as JPEG, whatever the file extension.
         NewBitmap.Save(IO.Path.GetFullPath(strDestFileName), System.Drawing.Imaging.ImageFormat.Jpeg)
