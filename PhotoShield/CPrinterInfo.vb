@@ -30,15 +30,15 @@ Public Class CPrinterInfo
         ' CUPS keeps the paper and printable area of each page size in the printer's PPD file, in
         ' points from the lower left corner of the paper (Mono's page settings have no printable area).
         Dim strPPD As String = Runtime.InteropServices.Marshal.PtrToStringAnsi(cupsGetPPD(strPrinterName))
-        Dim strSize As String = "", p() As String = Nothing, a() As String = Nothing
+        Dim strSize As String = "", arrPaper() As String = Nothing, arrArea() As String = Nothing
         For Each strLine As String In IO.File.ReadAllLines(strPPD)
             If strLine.StartsWith("*DefaultPageSize:") Then strSize = Trim(Mid(strLine, 18))
-            If strLine.StartsWith("*PaperDimension " & strSize & "/") Then p = Split(FieldRetrieve(strLine, """", 2))
-            If strLine.StartsWith("*ImageableArea " & strSize & "/") Then a = Split(FieldRetrieve(strLine, """", 2))
+            If strLine.StartsWith("*PaperDimension " & strSize & "/") Then arrPaper = Split(FieldRetrieve(strLine, """", 2))
+            If strLine.StartsWith("*ImageableArea " & strSize & "/") Then arrArea = Split(FieldRetrieve(strLine, """", 2))
         Next
         IO.File.Delete(strPPD)
-        m_szPaper = New SizeF(Val(p(0)) / 0.72, Val(p(1)) / 0.72)
-        m_rcPrintable = RectangleF.FromLTRB(Val(a(0)) / 0.72, (Val(p(1)) - Val(a(3))) / 0.72, Val(a(2)) / 0.72, (Val(p(1)) - Val(a(1))) / 0.72)
+        m_szPaper = New SizeF(Val(arrPaper(0)) / 0.72, Val(arrPaper(1)) / 0.72)
+        m_rcPrintable = RectangleF.FromLTRB(Val(arrArea(0)) / 0.72, (Val(arrPaper(1)) - Val(arrArea(3))) / 0.72, Val(arrArea(2)) / 0.72, (Val(arrPaper(1)) - Val(arrArea(1))) / 0.72)
     End Sub
 
     Public ReadOnly Property NonPrintableTopMargin() As Single
