@@ -139,7 +139,6 @@ Public Class CEmail
     Private Function SendEmail(ByVal hwnd As Integer, ByVal strTo As String, ByVal strSubject As String) As Boolean
 
         Dim i As Integer
-        Dim Success As Boolean = False
 
         Dim lngMax As Integer
         If bEval Then
