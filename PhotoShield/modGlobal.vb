@@ -129,9 +129,9 @@ WriteErr:
 
     End Function
 
-    Public Function FieldReplace(ByVal strIn As String, ByVal String1 As String, ByVal String2 As String) As String
+    Public Function FieldReplace(ByVal strIn As String, ByVal strFind As String, ByVal strReplace As String) As String
 
-        If Len(strIn) = 0 Or Len(String1) = 0 Then
+        If Len(strIn) = 0 Or Len(strFind) = 0 Then
             Return Nothing
         End If
 
@@ -141,7 +141,7 @@ WriteErr:
 
         strTemp = Nothing
 
-        NumFields = FieldCount(strIn, String1)
+        NumFields = FieldCount(strIn, strFind)
 
         If NumFields > 0 Then
 
@@ -149,12 +149,12 @@ WriteErr:
             ' square of the delimiter count.
             For Occurrence = 1 To NumFields
 
-                strTemp = strTemp & FieldRetrieve(strIn, String1, Occurrence) & String2
+                strTemp = strTemp & FieldRetrieve(strIn, strFind, Occurrence) & strReplace
 
                 If Occurrence = NumFields Then
                     ' After the last delimiter, this adds the trailing field, which has no
                     ' replacement text after it.
-                    strTemp = strTemp & FieldRetrieve(strIn, String1, Occurrence + 1)
+                    strTemp = strTemp & FieldRetrieve(strIn, strFind, Occurrence + 1)
                 End If
 
             Next
