@@ -372,11 +372,11 @@ Public Class CMain
     ''' </summary>
     Public Function BrowseFolder(ByVal strStartFolder As String) As String
 
-        Dim strFileBrowser As FolderBrowserDialog
+        Dim dlgFolder As FolderBrowserDialog
         Dim strRetFolder As String = Nothing
 
-        strFileBrowser = New FolderBrowserDialog
-        With strFileBrowser
+        dlgFolder = New FolderBrowserDialog
+        With dlgFolder
             .Description = "Select Folder"
             .ShowNewFolderButton = True
             ' Len of a non-empty string is nonzero, which VB treats as True.
@@ -1613,21 +1613,21 @@ Public Class CMain
             Return False
         End If
 
-        Dim strTempFolder As String
+        Dim strAppFolder As String
         Dim lngFileCnt As Integer
         Dim strFileName As String
         Dim strDir As String
 
-        strTempFolder = APP_PATH
+        strAppFolder = APP_PATH
 
         ' Dir returns "" when the file is missing, and "" equals Nothing here.
-        If Dir(strTempFolder & "template.html") = Nothing Then
-            MsgBox("The '" & "Template.html" & "' file must be located in the application folder before starting this process. Please add the template file to the '" & strTempFolder & "' folder, and try again.", MsgBoxStyle.Exclamation)
+        If Dir(strAppFolder & "template.html") = Nothing Then
+            MsgBox("The '" & "Template.html" & "' file must be located in the application folder before starting this process. Please add the template file to the '" & strAppFolder & "' folder, and try again.", MsgBoxStyle.Exclamation)
             Return False
         End If
 
         MsgBox("Please select an empty folder for the web site files. This folder will contain the index web page, thumbnail photo images, and full size photo images for the web site.", MsgBoxStyle.Information)
-        strDir = BrowseFolder(strTempFolder)
+        strDir = BrowseFolder(strAppFolder)
         If Len(strDir) = 0 Then
             Return False
         End If
