@@ -235,7 +235,7 @@ Public Class CThumbnail
             lngLastIndex = m_lngCurrentPage * (m_lngAcross * m_lngDown)
         End If
 
-        ' Indices are 1-based here. clsMedia.Item is read with lngIndex - 1.
+        ' Indices are 1-based here. clsMedia.Files is read with lngIndex - 1.
         For lngIndex = (m_lngCurrentPage - 1) * (m_lngAcross * m_lngDown) + 1 To lngLastIndex
             ' The percentage covers the whole job, not just this page.
             RaiseEvent PrintProgress(CInt(lngIndex / m_lngImageCount * 100))
