@@ -24,18 +24,18 @@ Public Class CBurn
     End Sub
 
     ''' <summary>
-    ''' Fills a with one name per device, in the index order that SelectBurner takes. With no
-    ''' devices it returns False and leaves a unchanged.
+    ''' Fills strBurners with one name per device, in the index order that SelectBurner takes.
+    ''' With no devices it returns False and leaves strBurners unchanged.
     ''' </summary>
-    Public Function GetBurners(ByRef a() As String) As Boolean
+    Public Function GetBurners(ByRef strBurners() As String) As Boolean
         If m_MCDBurner.DeviceCount <= 0 Then
             Return (False)
         Else
-            ReDim Preserve a(m_MCDBurner.DeviceCount - 1)
+            ReDim Preserve strBurners(m_MCDBurner.DeviceCount - 1)
             Dim i As Integer
             With m_MCDBurner
                 For i = 0 To .DeviceCount - 1
-                    a(i) = .DeviceName(i)
+                    strBurners(i) = .DeviceName(i)
                 Next i
             End With
         End If
