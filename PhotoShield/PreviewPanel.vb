@@ -167,7 +167,7 @@ Public Class PreviewPanel
                 Do Until strfile = Nothing
 
                     ' if not photoshield insert file added image
-                    If Not strfile.EndsWith("__PS.JPEG", StringComparison.OrdinalIgnoreCase) Then
+                    If Not strfile.EndsWith(PS_EDIT_EXTENSION, StringComparison.OrdinalIgnoreCase) Then
                         ' The array grows by one per match. With no matches, sFiles stays as the
                         ' caller passed it.
                         ReDim Preserve sFiles(iCtr)
@@ -290,7 +290,7 @@ Public Class PreviewPanel
                 Dim strfile As String = Dir(strFolder & strMask, FileAttribute.Normal)
 
                 Do Until strfile = Nothing Or BackgroundWorker1.CancellationPending
-                    If Not strfile.EndsWith("__PS.JPEG", StringComparison.OrdinalIgnoreCase) Then
+                    If Not strfile.EndsWith(PS_EDIT_EXTENSION, StringComparison.OrdinalIgnoreCase) Then
                         thmbCnt += 1
                     End If
                     strfile = Dir()
@@ -317,7 +317,7 @@ Public Class PreviewPanel
                 Dim strfile As String = Dir(strFolder & strMask, FileAttribute.Normal)
 
                 Do Until strfile = Nothing Or BackgroundWorker1.CancellationPending
-                    If Not strfile.EndsWith("__PS.JPEG", StringComparison.OrdinalIgnoreCase) Then
+                    If Not strfile.EndsWith(PS_EDIT_EXTENSION, StringComparison.OrdinalIgnoreCase) Then
                         ToolTipString = "File name: " & strfile & vbNewLine
                         ToolTipString &= "Location: " & strFolder
                         If _showdata Then

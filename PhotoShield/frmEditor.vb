@@ -271,7 +271,7 @@ Public Class frmEditor
         Dim tmp As String
         ' Restore and file switching rebuild this same "__PS.JPEG" name to find the edited copy.
         ' Keep all three in step.
-        tmp = FieldRetrieve(s, ".", 1) & "__PS.JPEG"
+        tmp = FieldRetrieve(s, ".", 1) & PS_EDIT_EXTENSION
         ' The folder string and file name are joined without adding a separator.
         Dim strFolder As String = GetOnlyFoldername(arrFiles(lngFileIndex))
         AxLEAD1.Save(strFolder & tmp, 10, 24, 10, 0)
@@ -313,7 +313,7 @@ Public Class frmEditor
             'load original image if available:
             Dim a As String = arrFiles(ToolStripComboFiles.SelectedIndex)
             Dim sa As String = GetOnlyFoldername(a)
-            Dim s As String = sa & FieldRetrieve(ToolStripComboFiles.Text, ".", 1) & "__PS.JPEG"
+            Dim s As String = sa & FieldRetrieve(ToolStripComboFiles.Text, ".", 1) & PS_EDIT_EXTENSION
             ' Restore returns to the last saved edit when one exists, not to the untouched
             ' original.
             If Len(Dir(s)) > 0 Then
@@ -531,7 +531,7 @@ Public Class frmEditor
         Dim t, b As String
         Dim u As String = arrFiles(ToolStripComboFiles.SelectedIndex)
         Dim y As String = GetOnlyFoldername(u)
-        t = y & FieldRetrieve(ToolStripComboFiles.Text, ".", 1) & "__PS.JPEG"
+        t = y & FieldRetrieve(ToolStripComboFiles.Text, ".", 1) & PS_EDIT_EXTENSION
         ' This name must match the one SaveImage builds. Otherwise edits saved earlier are not
         ' reopened, and Restore falls back to the original.
         If Len(Dir(t)) > 0 Then

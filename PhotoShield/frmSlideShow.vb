@@ -100,7 +100,7 @@ Public Class frmSlideShow
 
         StatusStrip1.Items.Item(0).Text = arrFiles(iCnt)
 
-        strFile = GetOnlyFoldername(arrFiles(iCnt)) & FieldRetrieve(GetOnlyFilename(arrFiles(iCnt)), ".", 1) & "__PS.JPEG"
+        strFile = GetOnlyFoldername(arrFiles(iCnt)) & FieldRetrieve(GetOnlyFilename(arrFiles(iCnt)), ".", 1) & PS_EDIT_EXTENSION
 
         ' If the protected copy exists, it is shown in place of the original.
         If Len(Dir(strFile)) > 0 Then
